@@ -1,0 +1,40 @@
+''' <summary>
+''' Sorts ListView rows by parsing one column as a date. Text that is not a date makes CDate throw
+''' during the sort.
+''' </summary>
+Public NotInheritable Class DateColumnComparer
+    Implements IComparer
+
+    Private _column As Integer
+    Private _sortOrder As SortOrder
+
+    Public Sub New(ByVal column As Integer, ByVal order As SortOrder)
+        _column = column
+        _sortOrder = order
+    End Sub
+
+    Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
+        Dim itemX As ListViewItem = CType(x, ListViewItem)
+        Dim itemY As ListViewItem = CType(y, ListViewItem)
+
+        ' Or evaluates both sides, so the column must exist on both items. A blank on either side
+        ' counts as equal, so blank rows keep no fixed place.
+        If itemX.SubItems(_column).Text = String.Empty Or itemY.SubItems(_column).Text = String.Empty Then
+            Return 0
+        End If
+
+        Dim result As Integer
+        If _column = 0 Then
+            ' The item text is column 0's text. CDate parses it with the current culture.
+            result = DateTime.Compare(CDate(itemX.Text), CDate(itemY.Text))
+        Else
+            result = DateTime.Compare(CDate(itemX.SubItems(_column).Text), CDate(itemY.SubItems(_column).Text))
+        End If
+
+        If _sortOrder = SortOrder.Descending Then
+            result = -result
+        End If
+        Return result
+    End Function
+
+End Class

@@ -1,0 +1,245 @@
+''' <summary>
+''' Panel that fills its client area with a ForeColor-to-BackColor linear gradient and draws a
+''' caption centred on it.
+''' </summary>
+Public NotInheritable Class GradientLabelPanel : Inherits Panel
+#Region "Fields"
+    Private m_GradAngle As Single
+    Private m_GradBrush As Brush = New SolidBrush(SystemColors.Control)
+    Private m_isUserPaint As Boolean = False
+    Private m_isRepainted As Boolean = False
+    Private m_Text As String = String.Empty
+    Private m_TextColor As Color = Color.FromKnownColor(KnownColor.ControlDarkDark)
+    Private m_TextFont As Font = New Font("Arial", 12, FontStyle.Regular, GraphicsUnit.Point, 0)
+    Private m_TextOffsetY As Integer = 0
+
+#End Region
+
+#Region "Properties"
+
+
+    Public Function GetGradientAngle() As Single
+
+        Return Me.m_GradAngle
+
+    End Function
+    ''' <summary>
+    ''' Degrees; with isAngleScaleable True the angle is scaled with the rectangle's aspect ratio.
+    ''' </summary>
+    Public Sub SetGradientAngle(ByVal GradAngle As Single)
+
+        Me.m_GradAngle = GradAngle
+        Me.RePaint()
+
+    End Sub
+#End Region
+
+#Region "Constructor"
+
+    Public Sub New()
+        ' Background and caption are drawn in one double-buffered pass to avoid flicker.
+        Me.SetStyle(ControlStyles.UserPaint Or ControlStyles.DoubleBuffer Or ControlStyles.AllPaintingInWmPaint, True)
+        Me.UpdateStyles()
+    End Sub
+
+#End Region
+
+    Public Overrides Property ForeColor() As Color
+
+        Set(ByVal value As Color)
+
+
+            MyBase.ForeColor = value
+            Me.RePaint()
+
+        End Set
+        Get
+
+            Return MyBase.ForeColor
+
+
+        End Get
+
+    End Property
+
+    Public Overrides Property BackColor() As Color
+
+        Set(ByVal value As Color)
+
+            MyBase.BackColor = value
+            Me.RePaint()
+
+        End Set
+
+        Get
+
+            Return MyBase.BackColor
+
+        End Get
+
+    End Property
+
+#Region "Methods"
+
+    Public Function IsLayoutSuspended() As Boolean
+
+        Return Me.m_isRepainted
+
+    End Function
+    ''' <summary>
+    ''' While True, OnResize returns at once: the brush keeps its old size and the base Resize
+    ''' handling is skipped.
+    ''' </summary>
+    Public Sub SetLayoutSuspended(ByVal IsRepainted As Boolean)
+
+        Me.m_isRepainted = IsRepainted
+
+    End Sub
+
+    Public Function GetText() As String
+
+        Return Me.m_Text
+
+    End Function
+
+
+    Public Sub SetText(ByVal Text As String)
+
+        Me.m_Text = Text
+        Me.RePaint()
+
+    End Sub
+
+    Public Function GetTextColor() As Color
+
+        Return Me.m_TextColor
+
+    End Function
+
+
+    Public Sub SetTextColor(ByVal TextColor As Color)
+
+        Me.m_TextColor = TextColor
+        Me.RePaint()
+
+    End Sub
+
+
+    Public Function GetTextFont() As Font
+
+        Return Me.m_TextFont
+
+    End Function
+
+
+    Public Sub SetTextFont(ByVal TextFont As Font)
+
+        Me.m_TextFont = TextFont
+        Me.RePaint()
+
+    End Sub
+
+
+    Public Function GetTextOffsetY() As Integer
+
+        Return Me.m_TextOffsetY
+
+    End Function
+
+
+    ''' <summary>
+    ''' No repaint here; the new offset shows on the next paint.
+    ''' </summary>
+    Public Sub SetTextOffsetY(ByVal TextOffsetY As Integer)
+
+        Me.m_TextOffsetY = TextOffsetY
+
+    End Sub
+
+
+    Private Sub RePaint()
+
+        ' Disposes the old brush first. An empty ClientRectangle makes LinearGradientBrush throw,
+        ' leaving the disposed brush in the field; OnPaintBackground then falls back to the plain
+        ' background.
+        If Me.m_GradBrush IsNot Nothing Then Me.m_GradBrush.Dispose()
+
+        Me.m_GradBrush = New Drawing2D.LinearGradientBrush(Me.ClientRectangle, Me.ForeColor, Me.BackColor, Me.m_GradAngle, True)
+
+        Me.Invalidate(True)
+
+    End Sub
+
+#End Region
+
+
+#Region "Overrided Methods"
+
+    Protected Overrides Sub OnCreateControl()
+
+        Me.RePaint()
+        MyBase.OnCreateControl()
+
+    End Sub
+    Protected Overrides Sub OnLayout(ByVal levent As System.Windows.Forms.LayoutEventArgs)
+
+        If Me.Parent IsNot Nothing Then MyBase.OnLayout(levent)
+
+    End Sub
+    Protected Overrides Sub OnPaintBackground(ByVal e As System.Windows.Forms.PaintEventArgs)
+
+        MyBase.OnPaintBackground(e)
+        Try
+            ' Paint background with gradient
+
+            e.Graphics.FillRectangle(Me.m_GradBrush, Me.ClientRectangle)
+
+        Catch ex As Exception
+
+            ' call base, this occurs when no proper gradient is specified
+            MyBase.OnPaintBackground(e)
+            Return
+
+        End Try
+
+
+        ' Create a StringFormat object with the each line of text, and the block 
+        ' of text centered on the page.
+        Dim stringFormat As New StringFormat()
+        ' Caption centre is the client centre moved down by m_TextOffsetY: a 200 x 25 client with
+        ' offset 4 gives (100, 16), as Convert.ToInt32 rounds 12.5 to 12.
+        With stringFormat
+            stringFormat.Alignment = StringAlignment.Center
+            stringFormat.LineAlignment = StringAlignment.Center
+
+        End With
+
+        ' Draw text to screen.
+        e.Graphics.DrawString(Me.m_Text, Me.m_TextFont, New SolidBrush(Me.m_TextColor), Convert.ToInt32(Me.ClientSize.Width / 2), Convert.ToInt32(Me.ClientSize.Height / 2) + m_TextOffsetY, stringFormat)
+
+
+    End Sub
+    Protected Overrides Sub OnResize(ByVal e As System.EventArgs)
+
+        If Me.m_isRepainted = True Then Exit Sub
+
+        Try
+            Me.RePaint()
+
+        Catch ex As Exception
+
+            ' Base OnResize, which raises the Resize event, runs only when RePaint throws.
+            MyBase.OnResize(e)
+        End Try
+
+    End Sub
+    Protected Overrides Sub OnBackColorChanged(ByVal e As System.EventArgs)
+
+        MyBase.OnBackColorChanged(e)
+        Me.RePaint()
+
+    End Sub
+
+#End Region
+
+End Class

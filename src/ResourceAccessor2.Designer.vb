@@ -1,0 +1,35 @@
+<Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+ Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "2.0.0.0"), _
+ Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+Friend Module ResourceAccessor2
+
+    Private resourceMan As Global.System.Resources.ResourceManager
+
+    Private resourceCulture As Global.System.Globalization.CultureInfo
+
+    '<summary>
+    '  Returns the cached ResourceManager instance used by this module.
+    '</summary>
+    Friend Function GetResourceManager() As Global.System.Resources.ResourceManager
+        If Object.ReferenceEquals(resourceMan, Nothing) Then
+            Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("ProgBar.General", GetType(ResourceAccessor2).Assembly)
+            resourceMan = temp
+        End If
+        Return resourceMan
+    End Function
+
+    '<summary>
+    '  Returns the culture used for resource lookups.
+    '</summary>
+    Friend Function GetResourceCulture() As Global.System.Globalization.CultureInfo
+        Return resourceCulture
+    End Function
+
+    '<summary>
+    '  Overrides the current thread's CurrentUICulture property for all
+    '  resource lookups using this strongly typed resource module.
+    '</summary>
+    Friend Sub SetResourceCulture(ByVal value As Global.System.Globalization.CultureInfo)
+        resourceCulture = value
+    End Sub
+End Module

@@ -1,0 +1,51 @@
+Partial Class frmMainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents playFileTimePosLabel As System.Windows.Forms.Label
+    Friend WithEvents playerProgressBar2 As ProgressBarXp
+    Friend WithEvents playerProgressBar1 As ProgressBarXp
+    Friend WithEvents audioPlaybackVolumeTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents audioEqualizerControl As EqualizerPanel
+    Friend WithEvents fileNameLabel As System.Windows.Forms.Label
+    Friend WithEvents playlistPanelTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents playlistToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents playlistLoadButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents playlistLoadFilesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents playlistLoadFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents playlistSaveButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents playlistClearButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents playlistRemoveTracksButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents playlistLyricsButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents audioPlaylistListView As ReorderableListView
+    Friend WithEvents playerSeriesIdColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents playerFullFileNameColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents playerFileNameColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents playerArtistColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents playerAlbumColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents playerTrackNumberColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents playerTrackTitleColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents playerTrackTimeColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents audioPlaylistPanel As System.Windows.Forms.Panel
+    Friend WithEvents playlistFileNameLabel As System.Windows.Forms.Label
+    Friend WithEvents playlistEqualizerControl As EqualizerPanel
+    Friend WithEvents playlistVolumeTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents playlistProgressBar1 As ProgressBarXp
+    Friend WithEvents playlistProgressBar2 As ProgressBarXp
+    Friend WithEvents playlistTimePosLabel As System.Windows.Forms.Label
+    Friend WithEvents playlistTrackPositionTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents playlistTimeTagLabel As System.Windows.Forms.Label
+    Friend WithEvents playlistAlbumGenreTagLabel As System.Windows.Forms.Label
+    Friend WithEvents playlistArtistTitleTagLabel As System.Windows.Forms.Label
+    Friend WithEvents playlistPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents playerHasLyricsColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents taggingListContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents taggingAddToPlaylistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents playlistContextMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents playlistMoveToTopMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents playlistMoveToBottomMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents playlistRemoveTracksMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents playerCustomEqSettingsColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents playlistSaveEqSettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingCommentsColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents taggingPrefixTitleWithTrackNumberMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmMainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents _taggingCloneFoldersToArtistAndAlbumMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingCloneFolderToArtistMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingCloneFileNameToArtistAndTitleMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingCloneFolderToAlbumMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingBulkRenameFilesMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingRenameSelectedFileMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingRenameFilesToMatchTitleMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingRenameOpenExplorerMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingMoveFilesMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingMoveFolderContainingFilesMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingMoveFilesToAlbumFolderMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingMoveQuarantineFilesMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingCopyFilesMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingCopyFilesToArtistAlbumMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingCopyOpenExplorerMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingCloneInsertArtistIntoTitleMenuItem As ToolStripMenuItem
+    Friend WithEvents _mainRipAudioCdMenuItem As ToolStripMenuItem
+    Friend WithEvents _internetLookupAlbumMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingSetMp3GainMenuItem As ToolStripMenuItem
+    Friend WithEvents _musicLibraryPlayFileMenuItem As ToolStripMenuItem
+    Friend WithEvents _musicLibraryCopyToMenuItem As ToolStripMenuItem
+    Friend WithEvents _musicLibraryMoveToMenuItem As ToolStripMenuItem
+    Friend WithEvents _musicLibraryCopyToFolderMenuItem As ToolStripMenuItem
+    Friend WithEvents _musicLibraryCopyToArtistFolderMenuItem As ToolStripMenuItem
+    Friend WithEvents _musicLibraryCopyToArtistAlbumFolderMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingRefreshButton As ToolStripButton
+    Friend WithEvents _bitRateValueLabel As Label
+    Friend WithEvents _bitRateLabel As Label
+    Friend WithEvents _frequencyValueLabel As Label
+    Friend WithEvents _frequencyLabel As Label
+    Friend WithEvents _taggingSecondPictureBox As PictureBox
+    Friend WithEvents _autoLookupContextMenu As ContextMenuStrip
+    Friend WithEvents _copyMenuItem As ToolStripMenuItem
+    Friend WithEvents _copyAlbumDetailsMenuItem As ToolStripMenuItem
+    Friend WithEvents _copyArtworkMenuItem As ToolStripMenuItem
+    Friend WithEvents _pasteMenuItem As ToolStripMenuItem
+    Friend WithEvents _pasteAlbumDetailsMenuItem As ToolStripMenuItem
+    Friend WithEvents _pasteArtworkMenuItem As ToolStripMenuItem
+    Friend WithEvents _removeItemsFromListMenuItem As ToolStripMenuItem
+    Friend WithEvents _resetForLookupMenuItem As ToolStripMenuItem
+    Friend WithEvents _internetAutoLookupTracksMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingColumnVisibilityContextMenu As ContextMenuStrip
+    Friend WithEvents _taggingColumnVisibilityFileMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingColumnVisibilityArtistMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingColumnVisibilityAlbumMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingColumnVisibilityTrackMenuItem As ToolStripMenuItem
+    Friend WithEvents _taggingColumnVisibilityTitleMenuItem As ToolStripMenuItem
+End Class

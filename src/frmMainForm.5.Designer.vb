@@ -1,0 +1,54 @@
+Partial Class frmMainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents _autoLookupArtworkHqRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents _autoLookupArtworkAverageRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents _autoLookupLabel4 As System.Windows.Forms.Label
+    Friend WithEvents _autoLookupBestGuessRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents _autoLookupLabel3 As System.Windows.Forms.Label
+    Friend WithEvents _autoLookupDeepScanRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents _autoSaveCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _autoLookupArtworkPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents _beginLookupButton As System.Windows.Forms.Button
+    Friend WithEvents _applyChangesButton As System.Windows.Forms.Button
+    Friend WithEvents _replaceOptionsGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents _replaceComposersCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _replaceLyricsCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _replaceArtworkCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _replaceGenreCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _replaceTrackTitleCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _replaceTrackNumCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _replaceYearCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _replaceAlbumCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _replaceArtistCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents _autoLookupCurrentProgressLabel As System.Windows.Forms.Label
+    Friend WithEvents _autoLookupProgressBar As GradientProgressBar
+    Friend WithEvents _autoLookupToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents _autoLookupLoadButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents _autoLookupAddFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _autoLookupAddFilesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _autoLookupClearListButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents _autoLookupRemoveButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents _autoLookupSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents _autoLookupDisplayLyricsButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents _mainFormToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents _musicFpLookupSelectAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _devMakeRegistrationMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingListBatchLookupArtworkMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingListBatchLookupLyricsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingListArtworkViewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingListArtworkCopyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingListArtworkPasteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingListArtworkLoadMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingListArtworkSaveMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingListArtworkRemoveMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingListEditCommentsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingListCopyFromGroupingMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingListPasteToGroupingMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _mainDebugMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _mainDebugRestoreSettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _mainDebugTestExceptionHandlerMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _mainDebugSizeCustomMsgBoxMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingEditRemoveTrackNumbersMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents _taggingRemoveTrackNumbersMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmMainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents taggingListRemoveTrackNumbersMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingListRemoveFromListMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents playFileTimeLabel As System.Windows.Forms.Label
+    Friend WithEvents taggingListRemoveGainPrefixMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryTestUpdatingMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryMoveToFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryMoveToArtistFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryMoveToArtistAlbumFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryMultiEditMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryEditArtistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryEditGenreMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryCopyFromMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryCopyArtistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryPasteToMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryPasteToArtistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryCopyAlbumMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryPasteToAlbumMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryCopyAlbumDetailsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryEditAlbumMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents musicLibraryPasteAlbumDetailsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingRenameFilesToArtistAlbumTitleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingListRenameFilesToArtistAlbumTitleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mainDebugTestCreditDeductionMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingListInsertTextMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingListInsertTextIntoTitleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingListInsertTextIntoFileNameMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingEditInsertMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingEditInsertIntoTitleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingEditInsertIntoFileNameMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingRenameFilesToArtistTitleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingRenameFilesToAlbumTitleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mainOptionsSetSeparationCharactersMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents taggingListRenameFilesToArtistTitleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingListRenameFilesToAlbumTitleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingEditInsertArtistIntoTitleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingListInsertArtistIntoTitleMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingAlbumArtistColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents taggingCopyAlbumArtistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingPasteAlbumArtistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingListCopyFromAlbumArtistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingListPasteToAlbumArtistMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingRenameFilesByNumberMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingListRenameFilesWithAutoNumberingMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents taggingEditAppendMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
