@@ -32,7 +32,7 @@ Friend NotInheritable Class AlbumLookupPresenter
     ''' <param name="RequestingAssembly">Name of the requesting assembly.</param>
     Public Sub New(ByVal RequestingAssembly As String)
         ' * This should be enough to stop people for now..
-        If Not RequestingAssembly = "Mp3TagExpress" Then
+        If Not RequestingAssembly = StringDecryptor.DecryptString(493757217) Then
             MsgBox("Invalid create call, please contact developer.")
             Application.Exit()
         End If
@@ -109,6 +109,13 @@ Friend NotInheritable Class AlbumLookupPresenter
     Public Sub SetArtistName(ByVal value As String)
         Me.m_state_ArtistName = value
     End Sub
+
+    ''' <summary>
+    ''' The lookup window itself (Nothing once it has been closed).
+    ''' </summary>
+    Public Function GetForm() As SelectionState
+        Return Me.FormAlbumLookupUI
+    End Function
 
     Public Function GetAlbumTitle() As String
         Return Me.m_state_AlbumTitle

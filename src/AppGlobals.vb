@@ -18,13 +18,20 @@ Module AppGlobals
     Public AutoSave As Boolean = False
     Public DebugMode As Boolean = False
     Public UseProxy As Boolean = False
-    Public _sharedState As New TrackList
+    Public _sharedState As New FileLoadErrorLog
+    Public FontSelected As System.Drawing.Font
+
+    Public Function GetLoadingWindow() As frmLoadingWindow
+        Return FormLoadingWindow
+    End Function
 
     Public NotInheritable Class Startup
         <System.STAThread()> _
         Shared Sub Main()
             Application.EnableVisualStyles()
             Application.SetCompatibleTextRenderingDefault(False)
+            ' Exceptions a UI handler does not catch go to the exception dialog.
+            AddHandler Application.ThreadException, AddressOf OnThreadException
 
             FormLoadingWindow = New frmLoadingWindow
             FormLoadingWindow.CurrentStatus = StringDecryptor.DecryptString(493822614)
@@ -93,6 +100,14 @@ Module AppGlobals
                 End Try
             End If
 
+            ' The trial check decides the trial mode. A check that cannot reach the licence server
+            ' leaves the load limitation in force, and a failure is caught so start-up goes on.
+            _licenseChecker = New TrialLicense()
+            Try
+                _licenseChecker.ValidateLoadState()
+            Catch ex As Exception
+            End Try
+
             'Check for updates
             If SkipUpdateCheck = False Then
                 Dim CurrentDate As Date = Date.Now.Date
@@ -122,6 +137,9 @@ Module AppGlobals
             MainForm = New frmMainForm
 
             Application.Run(MainForm)
+            ' With this custom Main, My.Application's shutdown auto-save does not run, so the
+            ' settings are saved here when the main window has closed.
+            SettingsHolder.Settings.Save()
         End Sub
 
 
@@ -165,8 +183,21 @@ Module AppGlobals
             End Try
         End Sub
 
+        ''' <summary>
+        ''' Shows the exception dialog for an exception a UI handler did not catch; its Exit
+        ''' button ends the program.
+        ''' </summary>
+        Private Shared Sub OnThreadException(ByVal sender As Object, ByVal e As System.Threading.ThreadExceptionEventArgs)
+            ExceptionTracker.Add(e.Exception)
+            Dim dlg As New dlgExceptionHandler
+            dlg.txtExceptionDetails.Text = e.Exception.ToString()
+            If dlg.ShowDialog() = DialogResult.Abort Then
+                Application.Exit()
+            End If
+        End Sub
+
         Private Shared Function IsLicenseActivated() As Boolean
-            Dim app_cfg As String = My.Computer.FileSystem.ReadAllText(_paths.DataFolder() & StringDecryptor.DecryptString(493816682), System.Text.Encoding.ASCII)
+            Dim app_cfg As String = My.Computer.FileSystem.ReadAllText(_paths.GetDataFolder() & StringDecryptor.DecryptString(493816682), System.Text.Encoding.ASCII)
             If app_cfg.Contains(StringDecryptor.DecryptString(493815961) & _session.GetCopyright()) OrElse _
                 app_cfg.Contains(StringDecryptor.DecryptString(493816011) & _session.GetCopyright()) Then
                 Return True

@@ -48,6 +48,7 @@ Public NotInheritable Class AudioPlayer
     Private _IsPaused As Boolean = False
     Private _timePos As Integer = 0
     Private _countDown As Integer = 0
+    Private _Loop As Boolean = False
 
 #End Region
 
@@ -384,6 +385,17 @@ Public NotInheritable Class AudioPlayer
     End Function
 
     ''' <summary>
+    ''' True plays the file again from the start each time it reaches its end.
+    ''' </summary>
+    Public Function GetLoop() As Boolean
+        Return _Loop
+    End Function
+
+    Public Sub SetLoop(ByVal value As Boolean)
+        _Loop = value
+    End Sub
+
+    ''' <summary>
     ''' Closes first any current stream before opening
     ''' a new stream
     ''' </summary>
@@ -417,7 +429,7 @@ Public NotInheritable Class AudioPlayer
                 m_lngChannel = Un4seen.Bass.AddOn.Aac.BassAac.BASS_MP4_StreamCreateFile(_CurrentFile, 0, 0, BASSStream.BASS_DEFAULT)
             Case ".wma"
                 ' WMA is rejected before any stream is created, so no new channel is opened.
-                RaiseEvent ErrorOccurred("Bass does not support '.wma (Windows Media Audio' Audio format" & AppGlobals._paths.edt())
+                RaiseEvent ErrorOccurred("Bass does not support '.wma (Windows Media Audio' Audio format" & AppGlobals._paths.GetSupportUrl())
                 Exit Sub
             Case Else
                 'Otherwise just get stream
@@ -720,7 +732,10 @@ Public NotInheritable Class AudioPlayer
 
                 Dim t1 As BASSActive = Bass.BASS_ChannelIsActive(m_lngChannel)
 
-                If t1 = BASSActive.BASS_ACTIVE_STOPPED Then
+                If t1 = BASSActive.BASS_ACTIVE_STOPPED AndAlso _Loop AndAlso Not _IsPaused Then
+                    Bass.BASS_ChannelPlay(m_lngChannel, True)
+                    _timePos = 0
+                ElseIf t1 = BASSActive.BASS_ACTIVE_STOPPED Then
                     _Level1 = 0
                     _Level2 = 0
                     ' Once the channel stops, position is pinned to the file length so the

@@ -141,9 +141,9 @@ Partial Friend NotInheritable Class AudioTagEditor
 
     Public Function HasNoTags() As Boolean
         If Not _hasGeneralTag And Not _hasId3v1Tag And Not _hasId3v2Tag Then
-            Return False
+            Return True
         End If
-        Return True
+        Return False
     End Function
 
     Public Function GetBitrate() As Integer
@@ -497,7 +497,7 @@ Partial Friend NotInheritable Class AudioTagEditor
 
     Public Sub New(ByVal filePath As String)
         _filePath = filePath
-        _extension = PathHelper.GetExtension(_filePath)
+        _extension = PathUtil.GetExtension(_filePath)
     End Sub
 
     ''' <summary>

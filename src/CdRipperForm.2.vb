@@ -3,24 +3,9 @@ Partial Friend NotInheritable Class CdRipperForm
 
 #Region " Member Variables "
     Friend WithEvents TrackEventsTimer As System.Windows.Forms.Timer
-    Friend WithEvents AutoPrefixCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents RefreshDeviceButton As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents PrintTrackListButton As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents CopyTrackNamesButton As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents NormalizeTrackNamesButton As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents TotalTimeTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents FolderBrowserDialog As System.Windows.Forms.FolderBrowserDialog
-    Friend WithEvents CdDiscNumberTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents DiscNumberLabel As System.Windows.Forms.Label
-    Friend WithEvents ToolTip8 As System.Windows.Forms.ToolTip
-    Friend WithEvents SelectTracksMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents UncheckAllMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UncheckSelectedMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CheckAllMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CheckSelectedMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     Friend WithEvents CurrentDrive As Ripper.CDDrive
-    Friend WithEvents GenreList As NameTable
+    Friend WithEvents GenreList As NameTable = New NameTable()
     Private WithEvents CdDevice As DeviceController.CDDevice
     Private WithEvents FreeDbLookup As FreedbClient
     Private WithEvents RipTask As TrackRipper
@@ -100,7 +85,7 @@ Partial Friend NotInheritable Class CdRipperForm
     Private Sub OnFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         'stop any cd playing
         If CdDevice IsNot Nothing Then
-            If CdDevice.Status = DeviceController.CDDevice.PlayStatus.stsPlaying Then
+            If CdDevice.Status = DeviceController.CDDevice.PlayStatus.Playing Then
                 CdDevice.Stop()
                 ' The timer is stopped only when playback was running.
                 TrackEventsTimer.Enabled = False

@@ -3,7 +3,7 @@ Imports System.IO
 Partial Friend NotInheritable Class CdRipperForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub StartRipping(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub StartRipping(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpMenuButton.Click
 
         ' The button caption doubles as the run-state flag. It matches the caption set before the
         ' ripper starts, so a click while ripping cancels the task and resets the button instead
@@ -87,9 +87,9 @@ Partial Friend NotInheritable Class CdRipperForm
         End If
 
         Dim droveinf As System.IO.DriveInfo
-        ' The drive letter comes from the full target path, so the free-space check applies to the
+        ' The drive root comes from the full target path, so the free-space check applies to the
         ' drive being written to.
-        droveinf = New System.IO.DriveInfo(GetDriveLetter(_discTitleCache))
+        droveinf = New System.IO.DriveInfo(Path.GetPathRoot(Path.GetFullPath(_discTitleCache)))
         ' This is free space in MB, e.g. 1,610,612,736 bytes / 1024 / 1024 = 1536, which passes.
         ' Anything under 1000 MB stops the rip.
         Dim Espacild As Integer = CInt(droveinf.AvailableFreeSpace / 1024 / 1024)
@@ -211,7 +211,7 @@ Partial Friend NotInheritable Class CdRipperForm
 
     End Sub
 
-    Private Sub EjectDisc(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub EjectDisc(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolsMenuButton.Click
 
         GetStatusLabel().Text = "Ejecting CD->" & CdDrive & StringDecryptor.DecryptString(493758948)
         Application.DoEvents()
@@ -223,11 +223,11 @@ Partial Friend NotInheritable Class CdRipperForm
 
     End Sub
 
-    Private Sub NoOpHandler(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NoOpHandler(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionsMenuButton.Click
 
     End Sub
 
-    Private Sub CloseForm(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CloseForm(ByVal sender As Object, ByVal e As System.EventArgs) Handles FileMenuButton.Click
         ' Closing is refused while _isBusy is set.
         If _isBusy Then
             MsgBox("wait please process is running")
@@ -236,7 +236,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.Close()
     End Sub
 
-    Private Sub CopyTrackListToClipboard(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CopyTrackListToClipboard(ByVal sender As Object, ByVal e As System.EventArgs) Handles CopyTrackNamesButton.Click
 
         ' A hidden rip button means no disc has been read yet, so there is no track list to copy.
         If Not GetRipButton().Visible Then
@@ -282,7 +282,7 @@ Partial Friend NotInheritable Class CdRipperForm
 
     End Sub
 
-    Private Sub ProperCaseFields(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ProperCaseFields(ByVal sender As Object, ByVal e As System.EventArgs) Handles NormalizeTrackNamesButton.Click
 
         If Not GetRipButton().Visible Then
             MsgBox("Sorry please read the disk it's not posible clipboard empty!")
@@ -320,7 +320,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Application.DoEvents()
     End Sub
 
-    Private Sub UncheckAllTracks(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UncheckAllTracks(ByVal sender As Object, ByVal e As System.EventArgs) Handles UncheckAllMenuItem.Click
 
         ' Check handling is switched off during bulk changes so OnTrackItemCheck does not block
         ' them. It is switched back on afterwards.
@@ -332,7 +332,7 @@ Partial Friend NotInheritable Class CdRipperForm
 
     End Sub
 
-    Private Sub UncheckSelectedTracks(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub UncheckSelectedTracks(ByVal sender As Object, ByVal e As System.EventArgs) Handles UncheckSelectedMenuItem.Click
 
         GetTrackList().SetInvokeCheck(False)
         For Each albumT As ListViewItem In GetTrackList().SelectedItems
@@ -342,7 +342,7 @@ Partial Friend NotInheritable Class CdRipperForm
         GetTrackList().SetInvokeCheck(True)
     End Sub
 
-    Private Sub CheckAllTracks(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckAllTracks(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckAllMenuItem.Click
 
 
         GetTrackList().SetInvokeCheck(False)
@@ -352,7 +352,7 @@ Partial Friend NotInheritable Class CdRipperForm
         GetTrackList().SetInvokeCheck(True)
     End Sub
 
-    Private Sub CheckSelectedTracks(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckSelectedTracks(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckSelectedMenuItem.Click
 
 
         GetTrackList().SetInvokeCheck(False)
@@ -362,7 +362,7 @@ Partial Friend NotInheritable Class CdRipperForm
         GetTrackList().SetInvokeCheck(True)
     End Sub
 
-    Private Sub OnTrackItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs)
+    Private Sub OnTrackItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles TrackList.ItemCheck
         ' When check handling is on, NewValue is forced back to CurrentValue, so a direct click
         ' leaves the check state unchanged. Only the bulk commands change checks.
         If GetTrackList().GetInvokeCheck() = False Then Exit Sub
@@ -379,7 +379,7 @@ Partial Friend NotInheritable Class CdRipperForm
 
     End Sub
 
-    Private Sub BrowseTargetFolder(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub BrowseTargetFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
 
         GetFolderBrowserDialog().Description = " Search and Select MP3 Folder "
         ' The dialog opens at the current target folder when there is one.
@@ -395,7 +395,7 @@ Partial Friend NotInheritable Class CdRipperForm
         End If
     End Sub
 
-    Private Sub FetchAlbumInfo(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FetchAlbumInfo(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrowseButton.Click
 
         If GetAlbumBox().Text.Length = 0 Or GetArtistBox().Text.Length = 0 Then
             MsgBox("You never can do this job without artist and album name!")
@@ -434,14 +434,14 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ResizeTrackColumns(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ResizeTrackColumns(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackList.Resize
         ' The artist column fills the remaining width, with 4 px slack. For example, 600 - (50 +
         ' 80 + 4) = 466.
         Dim iWidth As Integer = GetTitleColumn().Width + GetAlbumColumn().Width + 4
         GetArtistColumn().Width = GetTrackList().Width - iWidth
     End Sub
 
-    Private Sub OnEncoderPresetChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnEncoderPresetChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GenreBox.TextChanged
         ' While AutoTagEnabled is set, preset changes are ignored.
         If AutoTagEnabled Then Exit Sub
 
@@ -454,7 +454,7 @@ Partial Friend NotInheritable Class CdRipperForm
         EncoderConfig = CType(GetEncoderPlugin().Config, Yeti.MMedia.Mp3.Mp3WriterConfig)
     End Sub
 
-    Private Sub OnDriveChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDriveChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PresetCombo.SelectedIndexChanged
         ' While AutoTagEnabled is set, drive changes are ignored.
         If AutoTagEnabled Then Exit Sub
 
@@ -475,7 +475,7 @@ Partial Friend NotInheritable Class CdRipperForm
         End If
     End Sub
 
-    Private Sub OnTargetFolderChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnTargetFolderChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchBox.TextChanged
         DiscTitle = GetSearchBox().Text
     End Sub
 

@@ -107,11 +107,11 @@ Partial Friend NotInheritable Class CdRipperForm
     Private Sub SaveTrackListFile(ByVal folder As String, ByVal lines As Collection, ByVal album As String, ByVal artist As String)
         Dim fileName As String = String.Empty
         ' The name is album, then " - artist" when an artist is given. An empty album gives " -
-        ' artist.lrc", and both empty give ".lrc".
+        ' artist.m3u", and both empty give ".m3u".
         If Len(album) > 0 Then fileName = album
         If Len(artist) > 0 Then fileName = fileName & " - " & artist
 
-        fileName = fileName & ".lrc"
+        fileName = fileName & ".m3u"
 
         Dim fileNumber As Integer = FreeFile()
         ' OpenMode.Output replaces any existing file of this name.
@@ -177,21 +177,21 @@ Partial Friend NotInheritable Class CdRipperForm
 
         Me.GetStatusLabel().Text = StringDecryptor.DecryptString(493843581)
 
-        Me.GetAlbumBox().Text = Me.GetDiscInfo().GetAlbum()
-        Me.GetArtistBox().Text = Me.GetDiscInfo().GetArtist()
-        ' The disc number is read from the last character of the artist only. Val yields 0 for a
-        ' non-digit, which leaves the box empty. An artist ending in "12" gives 2.
-        Dim discNumber As Integer = CInt(Val(Strings.Right(Me.GetDiscInfo().GetArtist(), 1)))
+        Me.GetAlbumBox().Text = Me.GetDiscInfo().GetArtist()
+        Me.GetArtistBox().Text = Me.GetDiscInfo().GetTitle()
+        ' The disc number is read from the last character of the disc title only. Val yields 0 for a
+        ' non-digit, which leaves the box empty. A title ending in "12" gives 2.
+        Dim discNumber As Integer = CInt(Val(Strings.Right(Me.GetDiscInfo().GetTitle(), 1)))
         If discNumber > 0 Then
             Me.GetCdDiscNumberTextBox().Text = discNumber.ToString
         Else
             Me.GetCdDiscNumberTextBox().Text = String.Empty
         End If
 
-        Me.GetEncodingBox().Text = Me.GetDiscInfo().GetCategory()
-        Me.GetTitleBox().Text = Me.GetDiscInfo().GetDiscId().ToString
+        Me.GetEncodingBox().Text = Me.GetDiscInfo().GetGenre()
+        Me.GetTitleBox().Text = Me.GetDiscInfo().GetYear().ToString
 
-        If Not Me.PopulateTrackList(Me.CdDrive & "\", Me.GetDiscInfo().GetEntry(), Me.GetCurrentDrive().GetNumTracks()) Then
+        If Not Me.PopulateTrackList(Me.CdDrive & "\", Me.GetDiscInfo().GetCdEntry(), Me.GetCurrentDrive().GetNumTracks()) Then
             Me.GetStatusLabel().Text = StringDecryptor.DecryptString(493844225)
             Me.GetToolsMenuButton().Visible = True
             Application.DoEvents()
@@ -293,7 +293,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Catch ex As Exception
         End Try
 
-        ' A checked flag only logs the track number. Such a track never reaches _trackList.
+        ' A checked flag only logs the track number. Such a track never reaches _rippedFiles.
         If CBool(data(4)) Then
             Me.AppendLog(Me.GetOutputBox(), StringDecryptor.DecryptString(493843946) & data(0).ToString)
         Else
@@ -307,9 +307,9 @@ Partial Friend NotInheritable Class CdRipperForm
             ' stored follows the same check order as the log line above.
             If Me.GetVbrCheck().Checked Then
                 If Me.GetWriteTagCheck().Checked Then
-                    Me._trackList.Add(data(2))
+                    Me._rippedFiles.Add(data(2))
                 ElseIf Me.GetLameCheck().Checked Then
-                    Me._trackList.Add(data(1))
+                    Me._rippedFiles.Add(data(1))
                 End If
             End If
         End If
@@ -320,6 +320,7 @@ Partial Friend NotInheritable Class CdRipperForm
     Friend Sub StartRipping()
         Dim message As String = String.Empty
         Me.GetRipButton().Text = StringDecryptor.DecryptString(493767516)
+        Me._rippedFiles.Clear()
         Me.GetArtworkViewer().Visible = True
         Me.GetArtworkViewer().SetValue(0)
         ' Progress runs from 0 to the track count. UpdateTrackRow sets each value from the
@@ -352,7 +353,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.GetArtworkViewer().SetValue(0)
         ' A cancelled run skips saving the list and ejecting the disc. Rows are still recoloured
         ' and the button reset below.
-        If Me.GetRipTask().IsCancelled() Then
+        If Me.GetRipTask().GetCancelRequested() Then
             Me.GetStatusLabel().Text = StringDecryptor.DecryptString(493845135)
             Me.AppendLog(Me.GetOutputBox(), Me.GetStatusLabel().Text)
             Me.AppendLog(Me.GetOutputBox(), String.Empty)
@@ -360,7 +361,7 @@ Partial Friend NotInheritable Class CdRipperForm
 
             If Me.GetVbrCheck().Checked Then
                 ' The list file is written into the folder held in _discTitleCache.
-                Me.SaveTrackListFile(Me._discTitleCache, Me._trackList, Me.GetAlbumBox().Text, Me.GetArtistBox().Text)
+                Me.SaveTrackListFile(Me._discTitleCache, Me._rippedFiles, Me.GetAlbumBox().Text, Me.GetArtistBox().Text)
             End If
 
             Me.GetStatusLabel().Text = StringDecryptor.DecryptString(493845162)
@@ -389,7 +390,7 @@ Partial Friend NotInheritable Class CdRipperForm
         End If
     End Sub
 
-    Private Sub PlayButtonClick(ByVal button As Button)
+    Private Sub PlayButtonClick(ByVal button As Button) Handles PlaybackPanel.PlayClicked
         If Me.GetTrackList().Items.Count = 0 Then
             MsgBox(StringDecryptor.DecryptString(493845022))
             Return
@@ -426,7 +427,7 @@ Partial Friend NotInheritable Class CdRipperForm
         End If
     End Sub
 
-    Private Sub StopButtonClick(ByVal button As Button)
+    Private Sub StopButtonClick(ByVal button As Button) Handles PlaybackPanel.StopClicked
         If Not Me.GetCdDevice() Is Nothing Then
             ' Stopping a stopped device returns at once and leaves the controls as they are.
             If Me.GetCdDevice().Status = CDDevice.PlayStatus.Stopped Then
@@ -442,7 +443,7 @@ Partial Friend NotInheritable Class CdRipperForm
         End If
     End Sub
 
-    Private Sub PreviousButtonClick(ByVal button As Button)
+    Private Sub PreviousButtonClick(ByVal button As Button) Handles PlaybackPanel.PreviousClicked
         If Me.GetTrackList().Items.Count = 0 Then
             MsgBox(StringDecryptor.DecryptString(493845022))
             Return

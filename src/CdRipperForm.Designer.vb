@@ -125,7 +125,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.RefreshDeviceButton.Name = "tsAddSong"
         Me.RefreshDeviceButton.ShowDropDownArrow = False
         Me.RefreshDeviceButton.Size = New System.Drawing.Size(50, 35)
-        Me.RefreshDeviceButton.Text = "Tracks"
+        Me.RefreshDeviceButton.Text = "Read disc"
         Me.RefreshDeviceButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'tsLink
@@ -136,7 +136,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.HelpMenuButton.Name = "tsLink"
         Me.HelpMenuButton.ShowDropDownArrow = False
         Me.HelpMenuButton.Size = New System.Drawing.Size(55, 35)
-        Me.HelpMenuButton.Text = "Link UTube"
+        Me.HelpMenuButton.Text = "Rip"
         Me.HelpMenuButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.HelpMenuButton.Visible = False
         '
@@ -148,7 +148,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.ToolsMenuButton.Name = "tsUnlink"
         Me.ToolsMenuButton.ShowDropDownArrow = False
         Me.ToolsMenuButton.Size = New System.Drawing.Size(36, 35)
-        Me.ToolsMenuButton.Text = "Unlink"
+        Me.ToolsMenuButton.Text = "Eject"
         Me.ToolsMenuButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.ToolsMenuButton.Visible = False
         '
@@ -160,7 +160,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.OptionsMenuButton.Name = "tsRemove"
         Me.OptionsMenuButton.ShowDropDownArrow = False
         Me.OptionsMenuButton.Size = New System.Drawing.Size(80, 35)
-        Me.OptionsMenuButton.Text = "Remove"
+        Me.OptionsMenuButton.Text = "Options"
         Me.OptionsMenuButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         Me.OptionsMenuButton.Visible = False
         '
@@ -172,7 +172,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.FileMenuButton.Name = "tsEdit"
         Me.FileMenuButton.ShowDropDownArrow = False
         Me.FileMenuButton.Size = New System.Drawing.Size(29, 35)
-        Me.FileMenuButton.Text = "Edit"
+        Me.FileMenuButton.Text = "Exit"
         Me.FileMenuButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'tsSeperator2
@@ -189,7 +189,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.CopyTrackNamesButton.Name = "tsPlaylist"
         Me.CopyTrackNamesButton.ShowDropDownArrow = False
         Me.CopyTrackNamesButton.Size = New System.Drawing.Size(76, 35)
-        Me.CopyTrackNamesButton.Text = "Playlists"
+        Me.CopyTrackNamesButton.Text = "Copy list"
         Me.CopyTrackNamesButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'tsProperties
@@ -200,7 +200,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.PrintTrackListButton.Name = "tsProperties"
         Me.PrintTrackListButton.ShowDropDownArrow = False
         Me.PrintTrackListButton.Size = New System.Drawing.Size(73, 35)
-        Me.PrintTrackListButton.Text = "Properties"
+        Me.PrintTrackListButton.Text = "Print list"
         Me.PrintTrackListButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'tsSkinBuilder
@@ -211,7 +211,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.NormalizeTrackNamesButton.Name = "tsSkinBuilder"
         Me.NormalizeTrackNamesButton.ShowDropDownArrow = False
         Me.NormalizeTrackNamesButton.Size = New System.Drawing.Size(65, 35)
-        Me.NormalizeTrackNamesButton.Text = "Skin Btn"
+        Me.NormalizeTrackNamesButton.Text = "Proper case"
         Me.NormalizeTrackNamesButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
         '
         'StatusStrip1
@@ -247,25 +247,25 @@ Partial Friend NotInheritable Class CdRipperForm
         '
         Me.UncheckAllMenuItem.Name = "OpenTagEditorToolStripMenuItem"
         Me.UncheckAllMenuItem.Size = New System.Drawing.Size(167, 22)
-        Me.UncheckAllMenuItem.Text = "Open Tag Editor"
+        Me.UncheckAllMenuItem.Text = "Uncheck all"
         '
         'RemoveToolStripMenuItem
         '
         Me.UncheckSelectedMenuItem.Name = "RemoveToolStripMenuItem"
         Me.UncheckSelectedMenuItem.Size = New System.Drawing.Size(167, 22)
-        Me.UncheckSelectedMenuItem.Text = "Remove"
+        Me.UncheckSelectedMenuItem.Text = "Uncheck selected"
         '
         'DeleteToolStripMenuItem
         '
         Me.CheckAllMenuItem.Name = "DeleteToolStripMenuItem"
         Me.CheckAllMenuItem.Size = New System.Drawing.Size(167, 22)
-        Me.CheckAllMenuItem.Text = "Delete from Disk"
+        Me.CheckAllMenuItem.Text = "Check all"
         '
         'ToolStripMenuItem1
         '
         Me.CheckSelectedMenuItem.Name = "ToolStripMenuItem1"
         Me.CheckSelectedMenuItem.Size = New System.Drawing.Size(167, 22)
-        Me.CheckSelectedMenuItem.Text = "Return Selected Files"
+        Me.CheckSelectedMenuItem.Text = "Check selected"
         '
         'GradientPanel1
         '
@@ -294,7 +294,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.CoverGroup.Size = New System.Drawing.Size(463, 292)
         Me.CoverGroup.TabIndex = 5
         Me.CoverGroup.TabStop = False
-        Me.CoverGroup.Text = "Lyric Box"
+        Me.CoverGroup.Text = "Progress"
         Me.CoverGroup.Visible = False
         '
         'tbLyricBox
@@ -381,7 +381,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.LameGroup.Size = New System.Drawing.Size(463, 49)
         Me.LameGroup.TabIndex = 4
         Me.LameGroup.TabStop = False
-        Me.LameGroup.Text = "Cue Options:"
+        Me.LameGroup.Text = "Other options:"
         '
         'chkBoxFadeIn
         '
@@ -391,8 +391,8 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.VbrCheck.Name = "chkBoxFadeIn"
         Me.VbrCheck.Size = New System.Drawing.Size(126, 17)
         Me.VbrCheck.TabIndex = 2
-        Me.VbrCheck.Text = "Fade In ( 50 Seconds )"
-        Me.ToolTip8.SetToolTip(Me.VbrCheck, "By selecting this, it will fade in the music after music is changed.")
+        Me.VbrCheck.Text = "Create M3U list"
+        Me.ToolTip8.SetToolTip(Me.VbrCheck, "Write an M3U list of the ripped tracks into the target folder.")
         Me.VbrCheck.UseVisualStyleBackColor = True
         '
         'chkBoxShowLyrics
@@ -403,8 +403,8 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.CrcCheck.Name = "chkBoxShowLyrics"
         Me.CrcCheck.Size = New System.Drawing.Size(126, 17)
         Me.CrcCheck.TabIndex = 1
-        Me.CrcCheck.Text = "Show Lyric Panel"
-        Me.ToolTip8.SetToolTip(Me.CrcCheck, "Display the Lyric panle")
+        Me.CrcCheck.Text = "Eject when done"
+        Me.ToolTip8.SetToolTip(Me.CrcCheck, "Eject the disc when ripping has finished.")
         Me.CrcCheck.UseVisualStyleBackColor = True
         '
         'chkBoxShowTrack
@@ -415,8 +415,8 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.LameCheck.Name = "chkBoxShowTrack"
         Me.LameCheck.Size = New System.Drawing.Size(108, 17)
         Me.LameCheck.TabIndex = 3
-        Me.LameCheck.Text = "TrackDisplay"
-        Me.ToolTip8.SetToolTip(Me.LameCheck, "By selecting this, the selected track details will change with mouse hover.")
+        Me.LameCheck.Text = "Keep WAV files"
+        Me.ToolTip8.SetToolTip(Me.LameCheck, "Keep the WAV files beside the MP3 files.")
         Me.LameCheck.UseVisualStyleBackColor = True
         '
         'ButtonBox 
@@ -435,7 +435,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.OptionsGroup.Size = New System.Drawing.Size(463, 48)
         Me.OptionsGroup.TabIndex = 3
         Me.OptionsGroup.TabStop = False
-        Me.OptionsGroup.Text = "Visualization Methode"
+        Me.OptionsGroup.Text = "MP3 encoding:"
         '
         'chkBoxVisual
         '
@@ -445,8 +445,8 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.WriteTagCheck.Name = "chkBoxVisual"
         Me.WriteTagCheck.Size = New System.Drawing.Size(103, 17)
         Me.WriteTagCheck.TabIndex = 1
-        Me.WriteTagCheck.Text = "Visualization"
-        Me.ToolTip8.SetToolTip(Me.WriteTagCheck, "Display Visualization")
+        Me.WriteTagCheck.Text = "Encode to MP3"
+        Me.ToolTip8.SetToolTip(Me.WriteTagCheck, "Encode the ripped tracks to MP3.")
         Me.WriteTagCheck.UseVisualStyleBackColor = True
         '
         'btnTimerRemove
@@ -456,9 +456,9 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.CloseButton.Name = "btnTimerRemove"
         Me.CloseButton.Size = New System.Drawing.Size(70, 25)
         Me.CloseButton.TabIndex = 4
-        Me.CloseButton.Text = "Remove"
+        Me.CloseButton.Text = "Advanced..."
         Me.CloseButton.UseVisualStyleBackColor = True
-        Me.CloseButton.Visible = False
+        Me.CloseButton.Visible = True
         '
         'bassVisual1
         '
@@ -477,18 +477,17 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.FileSizeLabel.Name = "Label9"
         Me.FileSizeLabel.Size = New System.Drawing.Size(48, 13)
         Me.FileSizeLabel.TabIndex = 13
-        Me.FileSizeLabel.Text = "fft Level:"
+        Me.FileSizeLabel.Text = "Bit rate:"
         '
         'ComboBoxfft
         '
         Me.GenreBox.FormattingEnabled = True
-        Me.GenreBox.Items.AddRange(New Object() {"256", "512", "1024", "2048", "4096", "8192", "16384", "32768"})
+        Me.GenreBox.Items.AddRange(New Object() {"96", "128", "160", "192", "256", "320"})
         Me.GenreBox.Location = New System.Drawing.Point(201, 17)
         Me.GenreBox.Name = "ComboBoxfft"
         Me.GenreBox.Size = New System.Drawing.Size(58, 21)
         Me.GenreBox.TabIndex = 2
-        Me.ToolTip8.SetToolTip(Me.GenreBox, "This is equivalent to the quality of the visualization. The higher, the deeper t" & _
-                "he visualization.")
+        Me.ToolTip8.SetToolTip(Me.GenreBox, "MP3 bit rate in kbit/s.")
         '
         'chkBoxcPeak
         '
@@ -498,8 +497,8 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.CoverCheck.Name = "chkBoxcPeak"
         Me.CoverCheck.Size = New System.Drawing.Size(106, 17)
         Me.CoverCheck.TabIndex = 3
-        Me.CoverCheck.Text = "Use Peak Bars"
-        Me.ToolTip8.SetToolTip(Me.CoverCheck, "Show also the peak meters.")
+        Me.CoverCheck.Text = "Tag tracks"
+        Me.ToolTip8.SetToolTip(Me.CoverCheck, "Write artist, album, title, track, year, genre and cover into the MP3 files.")
         Me.CoverCheck.UseVisualStyleBackColor = True
         '
         'PrefGroup
@@ -521,7 +520,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.TagGroup.Size = New System.Drawing.Size(463, 106)
         Me.TagGroup.TabIndex = 2
         Me.TagGroup.TabStop = False
-        Me.TagGroup.Text = "Media Player Settings:"
+        Me.TagGroup.Text = "Save tracks to:"
         '
         'chkBoxSaveOnExit
         '
@@ -531,10 +530,8 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.AutoPrefixCheckBox.Name = "chkBoxSaveOnExit"
         Me.AutoPrefixCheckBox.Size = New System.Drawing.Size(205, 17)
         Me.AutoPrefixCheckBox.TabIndex = 7
-        Me.AutoPrefixCheckBox.Text = "Save Playlist on Auto Save File on  Exit"
-        Me.ToolTip8.SetToolTip(Me.AutoPrefixCheckBox, "Play list will be saved everytime the media player closes, this will ensure you " & _
-                "will always have the same playlist regardless of crash or closing the media play" & _
-                "er via the task manager.")
+        Me.AutoPrefixCheckBox.Text = "Prefix titles with track no."
+        Me.ToolTip8.SetToolTip(Me.AutoPrefixCheckBox, "Put the track number before each track title in the tags.")
         Me.AutoPrefixCheckBox.UseVisualStyleBackColor = True
         '
         'btnLaunchBrowser
@@ -570,7 +567,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.SearchCaption.Name = "Label17"
         Me.SearchCaption.Size = New System.Drawing.Size(41, 13)
         Me.SearchCaption.TabIndex = 15
-        Me.SearchCaption.Text = "Cache:"
+        Me.SearchCaption.Text = "Folder:"
         '
         'chkBoxMinAuto
         '
@@ -580,9 +577,8 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.KeepDateCheck.Name = "chkBoxMinAuto"
         Me.KeepDateCheck.Size = New System.Drawing.Size(140, 17)
         Me.KeepDateCheck.TabIndex = 5
-        Me.KeepDateCheck.Text = "Player Method: Auto"
-        Me.ToolTip8.SetToolTip(Me.KeepDateCheck, "When checked this will activate auto player, it compares the next track with the" & _
-                " first end time so not to cued the next track to long.")
+        Me.KeepDateCheck.Text = "Prefix album folder with year"
+        Me.ToolTip8.SetToolTip(Me.KeepDateCheck, "Put the year before the album folder name.")
         Me.KeepDateCheck.UseVisualStyleBackColor = True
         '
         'chkBoxRandomize
@@ -593,8 +589,8 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.KeepTagCheck.Name = "chkBoxRandomize"
         Me.KeepTagCheck.Size = New System.Drawing.Size(199, 17)
         Me.KeepTagCheck.TabIndex = 6
-        Me.KeepTagCheck.Text = "Randomly Cue Track by Playlist"
-        Me.ToolTip8.SetToolTip(Me.KeepTagCheck, "Randomly auto cue track when ends")
+        Me.KeepTagCheck.Text = "Prefix file names with track no."
+        Me.ToolTip8.SetToolTip(Me.KeepTagCheck, "Put the track number before each file name.")
         Me.KeepTagCheck.UseVisualStyleBackColor = True
         '
         'chkBoxPlayFolder
@@ -605,9 +601,8 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.StripTagCheck.Name = "chkBoxPlayFolder"
         Me.StripTagCheck.Size = New System.Drawing.Size(131, 17)
         Me.StripTagCheck.TabIndex = 4
-        Me.StripTagCheck.Text = "Play Folder By Folder"
-        Me.ToolTip8.SetToolTip(Me.StripTagCheck, "By selecting this, the program will remove the extract play list and play only ab" & _
-                "ums.")
+        Me.StripTagCheck.Text = "Create album folder"
+        Me.ToolTip8.SetToolTip(Me.StripTagCheck, "Create a folder for the album.")
         Me.StripTagCheck.UseVisualStyleBackColor = True
         '
         'chkBoxRename
@@ -618,8 +613,8 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.PaddingCheck.Name = "chkBoxRename"
         Me.PaddingCheck.Size = New System.Drawing.Size(125, 17)
         Me.PaddingCheck.TabIndex = 3
-        Me.PaddingCheck.Text = "Rename to (A,B,C)"
-        Me.ToolTip8.SetToolTip(Me.PaddingCheck, "Rename all songs by Alphabetized numbering.")
+        Me.PaddingCheck.Text = "Create artist folder"
+        Me.ToolTip8.SetToolTip(Me.PaddingCheck, "Create a folder for the artist.")
         Me.PaddingCheck.UseVisualStyleBackColor = True
         '
         'GroupBox2
@@ -654,7 +649,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.FormatGroup.Size = New System.Drawing.Size(519, 516)
         Me.FormatGroup.TabIndex = 1
         Me.FormatGroup.TabStop = False
-        Me.FormatGroup.Text = "Track Selections:"
+        Me.FormatGroup.Text = "Disc:"
         '
         'txtPlaylistCount
         '
@@ -674,7 +669,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.DiscNumberLabel.Name = "Label12"
         Me.DiscNumberLabel.Size = New System.Drawing.Size(38, 13)
         Me.DiscNumberLabel.TabIndex = 66
-        Me.DiscNumberLabel.Text = "Count:"
+        Me.DiscNumberLabel.Text = "Disc no.:"
         '
         'txtBoxTotalTime
         '
@@ -707,9 +702,8 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.BrowseButton.Name = "btnPlayReset"
         Me.BrowseButton.Size = New System.Drawing.Size(120, 25)
         Me.BrowseButton.TabIndex = 6
-        Me.BrowseButton.Text = "Reset Play Time"
-        Me.ToolTip8.SetToolTip(Me.BrowseButton, "Reset the time past and allow to hear the beginning of the track. When the user " & _
-                "is singing the entire track.")
+        Me.BrowseButton.Text = "Fetch cover"
+        Me.ToolTip8.SetToolTip(Me.BrowseButton, "Look up the album cover.")
         Me.BrowseButton.UseVisualStyleBackColor = True
         '
         'Label4
@@ -810,23 +804,23 @@ Partial Friend NotInheritable Class CdRipperForm
         '
         'ColumnHeader1
         '
-        Me.TitleColumn.Text = "Status"
+        Me.TitleColumn.Text = "File"
         Me.TitleColumn.Width = 108
         '
         'ColumnHeader2
         '
-        Me.ArtistColumn.Text = "Track"
+        Me.ArtistColumn.Text = "Title"
         Me.ArtistColumn.Width = 323
         '
         'ColumnHeader3
         '
-        Me.AlbumColumn.Text = "Year "
+        Me.AlbumColumn.Text = "Time"
         Me.AlbumColumn.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.AlbumColumn.Width = 45
         '
         'ColumnHeader4
         '
-        Me.GenreColumn.Text = "Location"
+        Me.GenreColumn.Text = "No."
         Me.GenreColumn.Width = 0
         '
         'FilesListBox
@@ -848,7 +842,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.BitrateLabel.Name = "Label2"
         Me.BitrateLabel.Size = New System.Drawing.Size(54, 13)
         Me.BitrateLabel.TabIndex = 18
-        Me.BitrateLabel.Text = "Duration: "
+        Me.BitrateLabel.Text = "Genre:"
         '
         'txtBoxDuration
         '
@@ -877,7 +871,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.ArtistBox.Name = "txtTrackYear"
         Me.ArtistBox.Size = New System.Drawing.Size(240, 22)
         Me.ArtistBox.TabIndex = 2
-        Me.ToolTip8.SetToolTip(Me.ArtistBox, "Enter in the Year of the release of song")
+        Me.ToolTip8.SetToolTip(Me.ArtistBox, "Album title")
         '
         'Label9
         '
@@ -889,7 +883,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.ArtistCaption.Name = "Label9"
         Me.ArtistCaption.Size = New System.Drawing.Size(28, 13)
         Me.ArtistCaption.TabIndex = 6
-        Me.ArtistCaption.Text = "Year:"
+        Me.ArtistCaption.Text = "Album:"
         '
         'txtBoxTitle
         '
@@ -898,7 +892,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.AlbumBox.Name = "txtBoxTitle"
         Me.AlbumBox.Size = New System.Drawing.Size(326, 22)
         Me.AlbumBox.TabIndex = 1
-        Me.ToolTip8.SetToolTip(Me.AlbumBox, "Enter in the name of the media track.")
+        Me.ToolTip8.SetToolTip(Me.AlbumBox, "Artist")
         '
         'Label16
         '
@@ -910,7 +904,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.AlbumCaption.Name = "Label16"
         Me.AlbumCaption.Size = New System.Drawing.Size(34, 13)
         Me.AlbumCaption.TabIndex = 4
-        Me.AlbumCaption.Text = "Title:  "
+        Me.AlbumCaption.Text = "Artist:"
         '
         'MusicPlayer
         '
@@ -924,7 +918,7 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.Name = "MusicPlayer"
         Me.ShowIcon = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
-        Me.Text = "Media Player"
+        Me.Text = "CD Ripper"
         Me.Toolbar.ResumeLayout(False)
         Me.Toolbar.PerformLayout()
         Me.StatusBar.ResumeLayout(False)
@@ -949,5 +943,61 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.PerformLayout()
 
     End Sub
+
+    Friend WithEvents Toolbar As System.Windows.Forms.ToolStrip
+    Friend WithEvents PresetCombo As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents HelpMenuButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolsMenuButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents OptionsMenuButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents FileMenuButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Player As BackgroundPanel
+    Friend WithEvents CoverGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents OutputBox As System.Windows.Forms.TextBox
+    Friend WithEvents ArtworkViewer As GradientProgressBar
+    Friend WithEvents LameGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents VbrCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents CrcCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents LameCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents OptionsGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents WriteTagCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents CloseButton As System.Windows.Forms.Button
+    Friend WithEvents TagWriter As Yeti.MMedia.Mp3.EditMp3Writer
+    Friend WithEvents FileSizeLabel As System.Windows.Forms.Label
+    Friend WithEvents GenreBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CoverCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents TagGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents SaveButton As System.Windows.Forms.Button
+    Friend WithEvents SearchBox As System.Windows.Forms.TextBox
+    Friend WithEvents SearchCaption As System.Windows.Forms.Label
+    Friend WithEvents KeepDateCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents KeepTagCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents StripTagCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents PaddingCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents FormatGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents PlaybackPanel As PlaybackControl
+    Friend WithEvents BrowseButton As System.Windows.Forms.Button
+    Friend WithEvents PathLabel As System.Windows.Forms.Label
+    Friend WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents CoverPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents SizeLabel As System.Windows.Forms.Label
+    Friend WithEvents SeekTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents ArtPicture As System.Windows.Forms.PictureBox
+    Friend WithEvents VolumeTrackBar As System.Windows.Forms.TrackBar
+    Friend WithEvents TrackList As ReorderListView
+    Friend WithEvents TitleColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ArtistColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AlbumColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents GenreColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents EncodingBox As System.Windows.Forms.ComboBox
+    Friend WithEvents BitrateLabel As System.Windows.Forms.Label
+    Friend WithEvents TitleBox As System.Windows.Forms.TextBox
+    Friend WithEvents TitleCaption As System.Windows.Forms.Label
+    Friend WithEvents ArtistBox As System.Windows.Forms.TextBox
+    Friend WithEvents ArtistCaption As System.Windows.Forms.Label
+    Friend WithEvents AlbumBox As System.Windows.Forms.TextBox
+    Friend WithEvents AlbumCaption As System.Windows.Forms.Label
 
 End Class

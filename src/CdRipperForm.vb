@@ -7,21 +7,21 @@ Partial Friend NotInheritable Class CdRipperForm
     'Required by the Windows Form Designer
     Private _components As System.ComponentModel.IContainer
 
-    Friend WithEvents _autoPrefixCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents _refreshDeviceButton As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents _printTrackListButton As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents _copyTrackNamesButton As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents _normalizeTrackNamesButton As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents _totalTimeTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents _folderBrowserDialog As System.Windows.Forms.FolderBrowserDialog
-    Friend WithEvents _cdDiscNumberTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents _discNumberLabel As System.Windows.Forms.Label
-    Friend WithEvents _toolTip As System.Windows.Forms.ToolTip
-    Friend WithEvents _selectTracksContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents _uncheckAllMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _uncheckSelectedMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _checkAllMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _checkSelectedMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoPrefixCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents RefreshDeviceButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents PrintTrackListButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents CopyTrackNamesButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents NormalizeTrackNamesButton As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents TotalTimeTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FolderBrowserDialog As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents CdDiscNumberTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DiscNumberLabel As System.Windows.Forms.Label
+    Friend WithEvents ToolTip8 As System.Windows.Forms.ToolTip
+    Friend WithEvents SelectTracksMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents UncheckAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UncheckSelectedMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckSelectedMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 #Region "*** Class Level Variables Declarations ***"
 
@@ -30,7 +30,7 @@ Partial Friend NotInheritable Class CdRipperForm
     ''' <summary>
     ''' This is a Visual Basic Collection, so its items are indexed from 1, not 0.
     ''' </summary>
-    Private _trackList As Collection = New Collection()
+    Private _rippedFiles As Collection = New Collection()
     ''' <summary>
     ''' This stays Nothing until a configuration is assigned, so code that reads it must handle
     ''' Nothing.
@@ -68,16 +68,9 @@ Partial Friend NotInheritable Class CdRipperForm
     Private _playbackStatus As PlaybackState
     Private _ejectStatus As EjectState
     ''' <summary>
-    ''' Because it is initialised in its declaration, its Handles subscriptions are active as soon
-    ''' as the form is constructed.
-    ''' </summary>
-    Friend WithEvents _genreList As NameTable = New NameTable()
-    Friend WithEvents _cdDevice As DeviceController.CDDevice
-    ''' <summary>
     ''' The mixer is created with the form, so it exists before any playback starts.
     ''' </summary>
-    Private _player As VolumeMixer = New VolumeMixer()
-    Friend WithEvents _freeDbLookup As FreedbClient
+    Private _volumeMixer As VolumeMixer = New VolumeMixer()
     Friend WithEvents _ripJob As TrackRipper
     Private _discId As String = String.Empty
 #End Region

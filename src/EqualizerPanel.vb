@@ -83,6 +83,11 @@ Public NotInheritable Class EqualizerPanel
     ''' <remarks></remarks>
     Private myEqBand10 As Integer = 0
 
+    ''' <summary>
+    ''' Loop switch the host reads for its player with GetLoopMenuItem and sets with SetLoop.
+    ''' </summary>
+    Private myLoopMenuItem As New ToolStripMenuItem With {.CheckOnClick = True}
+
 #End Region
 
 #Region "Custom events"
@@ -234,6 +239,14 @@ Public NotInheritable Class EqualizerPanel
 #End Region
 
 #Region "Public properties"
+
+    Public Function GetLoopMenuItem() As ToolStripMenuItem
+        Return myLoopMenuItem
+    End Function
+
+    Public Sub SetLoop(ByVal value As Boolean)
+        myLoopMenuItem.Checked = value
+    End Sub
 
     Public Function GetSaveOptionVisible() As Boolean
         Return mySaveOptionVisible

@@ -70,6 +70,29 @@ Friend Module ErrorReporter
 
     End Sub
 
+    ''' <summary>
+    ''' Mails the machine details and the exception to the error-report address; False when the
+    ''' mail could not be sent.
+    ''' </summary>
+    Public Function SendExceptionEmailReport(ByVal info As SystemInfo, ByVal e As Exception) As Boolean
+        Try
+            Dim body As New System.Text.StringBuilder
+            body.AppendLine("Application: " & info.GetMachineName())
+            body.AppendLine("Computer: " & info.GetSecondaryInfo())
+            body.AppendLine("OS: " & info.GetOsFullName() & " " & info.GetOsVersion() & " " & info.GetOsPlatform())
+            body.AppendLine("Processor: " & info.GetTertiaryInfo())
+            If e IsNot Nothing Then
+                body.AppendLine(e.ToString())
+            End If
+            Using client As New System.Net.Mail.SmtpClient(My.Settings.ErrorReportSmtpServer)
+                client.Send(My.Settings.ErrorReportMailAddress, My.Settings.ErrorReportMailAddress, "Error report", body.ToString())
+            End Using
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
     Private Function cleanStackTrace(ByVal st As String) As String
 
         Dim result As String = st

@@ -166,6 +166,22 @@ Public NotInheritable Class FileDownloader
         RaiseEvent StatusChanged(Me, newDownPos)
     End Sub
 
+    Public Sub AddStatusChanged(ByVal handler As StatusChangedHandler)
+        AddHandler StatusChanged, handler
+    End Sub
+
+    Public Sub RemoveStatusChanged(ByVal handler As StatusChangedHandler)
+        RemoveHandler StatusChanged, handler
+    End Sub
+
+    Public Sub AddProgressChanged(ByVal handler As ProgressCallback)
+        AddHandler ProgressChanged, handler
+    End Sub
+
+    Public Sub RemoveProgressChanged(ByVal handler As ProgressCallback)
+        RemoveHandler ProgressChanged, handler
+    End Sub
+
 #Region "download info props"
 
     Public Function GetState() As FileDownloader.DownloadState

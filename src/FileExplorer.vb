@@ -209,12 +209,12 @@ Public Class FileExplorer
 
         ' The path is kept only if the folder still exists; otherwise it is cleared to an empty
         ' string.
-        If My.Application.FileSystem.DirectoryExists(Me.SelectedPath) = True Then
+        If My.Computer.FileSystem.DirectoryExists(Me.SelectedPath) = True Then
             SettingsHolder.Settings.LastFileIOTaggingComputerExplorerPath = Me.SelectedPath
-            AppGlobals.MainForm.ActivityTracker.LastWorkingFolder = Me.SelectedPath
+            AppGlobals.MainForm.Settings.FifthText = Me.SelectedPath
         Else
             SettingsHolder.Settings.LastFileIOTaggingComputerExplorerPath = String.Empty
-            AppGlobals.MainForm.ActivityTracker.LastWorkingFolder = String.Empty
+            AppGlobals.MainForm.Settings.FifthText = String.Empty
         End If
 
         SettingsHolder.Settings.Save()
@@ -298,6 +298,89 @@ Public Class FileExplorer
 #End Region
 
 #Region " SUBROUTINES "
+
+    ''' <summary>
+    ''' A picked folder is loaded, with its subfolders, into the tagging list; the loader reports to
+    ''' the main form (progress, then OnFolderBrowseCompleted). A load already running is left alone.
+    ''' </summary>
+    Private Sub ExpTree1_ExpTreeNodeSelected(ByVal SelPath As String, ByVal Item As ExpTreeLib.CShItem)
+        Me.SelectedPath = Item.Path
+        If mb_IsSearchActive Then Exit Sub
+
+        m_clsLoadTaggingListView = New FileLoader(AppGlobals.MainForm._fileTaggingListView, Item.Path, "*.mp3", True, False, True)
+        mb_IsLoadingAllFilesInCurrentNode = True
+        mb_IsFileLoadCancelRequested = False
+        mb_IsSearchActive = True
+        btnRefresh.Text = "Cancel Search"
+        Me.Cursor = Cursors.WaitCursor
+        ExpTree1.Cursor = Cursors.WaitCursor
+
+        Dim searchThread As New Threading.Thread(AddressOf StartFileSearch)
+        searchThread.IsBackground = True
+        searchThread.Start()
+    End Sub
+
+    Private Sub m_clsLoadTaggingListView_Progress(ByVal TotalItems As Integer) Handles m_clsLoadTaggingListView.Progress
+        AppGlobals.MainForm.Invoke(New IntAction(AddressOf AppGlobals.MainForm.ResetProgressMaximum), TotalItems)
+    End Sub
+
+    Private Sub m_clsLoadTaggingListView_FileProcessed(ByVal ProcessedItems As Integer, ByVal LastFileProcessed As String) Handles m_clsLoadTaggingListView.FileProcessed
+        AppGlobals.MainForm.Invoke(New ObjectAction(AddressOf AppGlobals.MainForm.UpdateProgressValue2), New Object() {New Object() {ProcessedItems, LastFileProcessed}})
+    End Sub
+
+    Private Sub m_clsLoadTaggingListView_Completed(ByVal Canceled As Boolean, ByVal FilesProcessed As Integer, ByVal FileLoadLimit As Boolean) Handles m_clsLoadTaggingListView.Completed
+        Me.Invoke(New ObjectCallback(AddressOf EndFileSearch), New Object() {New Object() {Canceled, FilesProcessed, FileLoadLimit}})
+    End Sub
+
+    ''' <summary>Runs on the UI thread when the loader has finished.</summary>
+    Private Sub EndFileSearch(ByVal args As Object)
+        mb_IsSearchActive = False
+        Me.Cursor = Cursors.Arrow
+        ExpTree1.Cursor = Cursors.Arrow
+        AppGlobals.MainForm.OnFolderBrowseCompleted(args)
+    End Sub
+
+    ''' <summary>
+    ''' Deletes every empty folder below a folder, deepest first, and returns how many were deleted.
+    ''' </summary>
+    Private Function RemoveEmptyFoldersInScope(ByVal strFolder As String) As Integer
+        Dim intCount As Integer = 0
+        For Each strSubFolder As String In IO.Directory.GetDirectories(strFolder)
+            intCount += RemoveEmptyFoldersInScope(strSubFolder)
+            If IO.Directory.GetFileSystemEntries(strSubFolder).Length = 0 Then
+                IO.Directory.Delete(strSubFolder)
+                intCount += 1
+            End If
+        Next
+        Return intCount
+    End Function
+
+    Public Function GetExpTree() As ExpTreeLib.ExpTree
+        Return ExpTree1
+    End Function
+
+    Public Function GetTreeControl() As ExpTreeLib.ExpTree
+        Return ExpTree1
+    End Function
+
+    Public Function GetTaggingListView() As FileLoader
+        Return m_clsLoadTaggingListView
+    End Function
+
+    Public Sub SetTaggingListView(ByVal value As FileLoader)
+        m_clsLoadTaggingListView = value
+    End Sub
+
+    Public Function GetRefreshButton() As Button
+        Return btnRefresh
+    End Function
+
+    Private Sub FileExplorer_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' A stored folder is opened and selected again, which loads it.
+        If mb_AutoLoadSelectedPath AndAlso Not String.IsNullOrEmpty(m_strSelectedPath) Then
+            ExpTree1.ExpandANode(m_strSelectedPath)
+        End If
+    End Sub
 
     Private Sub ThrowExceptionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestExceptionHandlerToolStripMenuItem.Click
         ExpTree1.ThrowException()

@@ -147,7 +147,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
 
         Dim FilesFound As Integer = 0
 
-        AppGlobals._sharedState.AddHeader()
+        AppGlobals._sharedState.Clear()
 
         Try
             Me.m_FileSearch.StartSearch(Me.m_XMLFile, Me.m_RootDirectory, Nothing, Me.m_AllFolders)
@@ -198,7 +198,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                                     ' results are added, not as rows reach the list view, so
                                     ' pending rows count toward the limit. Stopping here leaves
                                     ' FilesFound one short of the files seen.
-                                    If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvwFiles.FileCount >= AppGlobals._paths.Limits(1) Then
+                                    If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._fileTaggingListView.FileCount >= AppGlobals._paths.FileLoadLimits(1) Then
                                         'load limit exceeded
                                         Exit For
                                     End If
@@ -216,7 +216,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                                     ' entry but still counts in FilesFound.
                                     If Not objMusicFile.HasNoTags() Then
 
-                                        If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvwFiles.FileCount >= AppGlobals._paths.Limits(1) Then
+                                        If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._fileTaggingListView.FileCount >= AppGlobals._paths.FileLoadLimits(1) Then
                                             'load limit exceeded
                                             Exit For
                                         End If
@@ -232,11 +232,11 @@ Public NotInheritable Class FileLoader : Implements IDisposable
 
 
                             Else
-                                AppGlobals._sharedState.AddItem(sFile, objMusicFile.GetErrorMessage())
+                                AppGlobals._sharedState.RecordFailure(sFile, objMusicFile.GetErrorMessage())
                             End If
 
                         Catch ex As Exception
-                            AppGlobals._sharedState.AddItem(sFile, ex.Message)
+                            AppGlobals._sharedState.RecordFailure(sFile, ex.Message)
                         Finally
                             objMusicFile = Nothing
                         End Try
@@ -261,7 +261,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
 
                                 If Not Me.m_PlaylistLoad Then
 
-                                    If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvwFiles.FileCount >= AppGlobals._paths.Limits(1) Then
+                                    If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._fileTaggingListView.FileCount >= AppGlobals._paths.FileLoadLimits(1) Then
                                         'load limit exceeded
                                         Exit For
                                     End If
@@ -271,7 +271,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                                 Else
                                     If Not objMusicFile.HasNoTags() Then
 
-                                        If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvwFiles.FileCount >= AppGlobals._paths.Limits(1) Then
+                                        If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._fileTaggingListView.FileCount >= AppGlobals._paths.FileLoadLimits(1) Then
                                             'load limit exceeded
                                             Exit For
                                         End If
@@ -282,11 +282,11 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                                 End If
 
                             Else
-                                AppGlobals._sharedState.AddItem(sFile, objMusicFile.GetErrorMessage())
+                                AppGlobals._sharedState.RecordFailure(sFile, objMusicFile.GetErrorMessage())
                             End If
 
                         Catch ex As Exception
-                            AppGlobals._sharedState.AddItem(sFile, ex.Message)
+                            AppGlobals._sharedState.RecordFailure(sFile, ex.Message)
                         Finally
                             objMusicFile = Nothing
                         End Try
@@ -311,7 +311,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
 
         ' The limit flag is worked out again here. It is True whenever the limit is reached, even
         ' if the loop ran out of files on its own at exactly the limit.
-        RaiseEvent Completed(Me.m_Canceled, FilesFound, AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvwFiles.FileCount >= AppGlobals._paths.Limits(1))
+        RaiseEvent Completed(Me.m_Canceled, FilesFound, AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._fileTaggingListView.FileCount >= AppGlobals._paths.FileLoadLimits(1))
 
     End Sub
 
@@ -331,22 +331,22 @@ Public NotInheritable Class FileLoader : Implements IDisposable
     ''' </summary>
     Public Sub ReloadFromListView()
 
-        AppGlobals._sharedState.AddHeader()
+        AppGlobals._sharedState.Clear()
 
         Dim arrFilePaths As New List(Of PendingItem)
 
         ' Paths are gathered first, because the item collection is cleared before the reload.
-        For Each itmListItem As ListViewItem In AppGlobals.MainForm.lvwFiles.Items
+        For Each itmListItem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.Items
 
             Dim objListViewStruct As New PendingItem()
 
             'check whether the current item is a signature item, if so do not reload it!
-            If (itmListItem.SubItems(AppGlobals.MainForm.colStatus.Index).Text = StringDecryptor.DecryptString(493758853)) Then
+            If (itmListItem.SubItems(AppGlobals.MainForm._taggingIsRowHeaderColumn.Index).Text = StringDecryptor.DecryptString(493758853)) Then
                 objListViewStruct.FromListView = True
                 ' A marker row keeps its folder path in the file name column.
-                objListViewStruct.FilePath = itmListItem.SubItems(AppGlobals.MainForm.colFileName.Index).Text
+                objListViewStruct.FilePath = itmListItem.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text
             Else
-                objListViewStruct.FilePath = itmListItem.SubItems(AppGlobals.MainForm.colFilePath.Index).Text
+                objListViewStruct.FilePath = itmListItem.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
             End If
 
             arrFilePaths.Add(objListViewStruct)
@@ -354,7 +354,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
         Next
 
         'clear all items from the list view
-        AppGlobals.MainForm.lvwFiles.Items.Clear()
+        AppGlobals.MainForm._fileTaggingListView.Items.Clear()
 
         For Each objListViewStruct As PendingItem In arrFilePaths
 
@@ -370,10 +370,10 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                     If objMusicFile.GetErrorMessage().Length = 0 Then
                         Me.AddListViewItem(objMusicFile)
                     Else
-                        AppGlobals._sharedState.AddItem(objListViewStruct.FilePath, objMusicFile.GetErrorMessage())
+                        AppGlobals._sharedState.RecordFailure(objListViewStruct.FilePath, objMusicFile.GetErrorMessage())
                     End If
                 Catch ex As Exception
-                    AppGlobals._sharedState.AddItem(objListViewStruct.FilePath, ex.Message)
+                    AppGlobals._sharedState.RecordFailure(objListViewStruct.FilePath, ex.Message)
                 Finally
                     objMusicFile = Nothing
                 End Try
@@ -385,7 +385,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
 
         Next
 
-        AppGlobals.MainForm.lvwFiles.Items.AddRange(CType(Me.GetItems().ToArray(GetType(ListViewItem)), ListViewItem()))
+        AppGlobals.MainForm._fileTaggingListView.Items.AddRange(CType(Me.GetItems().ToArray(GetType(ListViewItem)), ListViewItem()))
 
     End Sub
 
@@ -399,7 +399,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
     ''' </summary>
     Private Sub SearchFiles(ByVal sFiles As String())
 
-        AppGlobals._sharedState.AddHeader()
+        AppGlobals._sharedState.Clear()
 
         Dim FilesFound As Integer = 0
 
@@ -419,7 +419,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                 If (objMusicFile.GetErrorMessage().Length = 0) Then
 
                     ' The same trial check as Search. Later files are neither read nor logged.
-                    If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvwFiles.FileCount >= AppGlobals._paths.Limits(1) Then
+                    If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._fileTaggingListView.FileCount >= AppGlobals._paths.FileLoadLimits(1) Then
                         'load limit exceeded
                         Exit For
                     End If
@@ -429,12 +429,12 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                     FilesFound += 1
                     Continue For
                 Else
-                    AppGlobals._sharedState.AddItem(sFile, objMusicFile.GetErrorMessage())
+                    AppGlobals._sharedState.RecordFailure(sFile, objMusicFile.GetErrorMessage())
                     Continue For
                 End If
 
             Catch ex As Exception
-                AppGlobals._sharedState.AddItem(sFile, ex.Message)
+                AppGlobals._sharedState.RecordFailure(sFile, ex.Message)
                 Continue For
             Finally
                 objMusicFile = Nothing
@@ -456,9 +456,9 @@ Public NotInheritable Class FileLoader : Implements IDisposable
         Dim lvItem As System.Windows.Forms.ListViewItem = Nothing
 
         'prepare the subitems for the list view item
-        Dim arrSubItems(AppGlobals.MainForm.lvwFiles.Columns.Count - 1) As Object
+        Dim arrSubItems(AppGlobals.MainForm._fileTaggingListView.Columns.Count - 1) As Object
 
-        For iCount As Integer = 0 To AppGlobals.MainForm.lvwFiles.Columns.Count - 1
+        For iCount As Integer = 0 To AppGlobals.MainForm._fileTaggingListView.Columns.Count - 1
             arrSubItems(iCount) = String.Empty
         Next
 
@@ -480,61 +480,61 @@ Public NotInheritable Class FileLoader : Implements IDisposable
         arrSubItems(1) = String.Empty
         arrSubItems(2) = objMusicFile.GetFilePath()
         arrSubItems(3) = StringDecryptor.DecryptString(493758860)
-        arrSubItems(AppGlobals.MainForm.colFileName.Index) = Utilities.GetFileNameFromPath(objMusicFile.GetFilePath())
-        arrSubItems(AppGlobals.MainForm.colArtist.Index) = objMusicFile.GetArtist()
-        arrSubItems(AppGlobals.MainForm.colAlbumArtist.Index) = objMusicFile.GetAlbumArtist()
-        arrSubItems(AppGlobals.MainForm.colAlbum.Index) = objMusicFile.GetAlbum()
+        arrSubItems(AppGlobals.MainForm._taggingFileNameColumn.Index) = Utilities.GetFileNameFromPath(objMusicFile.GetFilePath())
+        arrSubItems(AppGlobals.MainForm._taggingArtistColumn.Index) = objMusicFile.GetArtist()
+        arrSubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index) = objMusicFile.GetAlbumArtist()
+        arrSubItems(AppGlobals.MainForm._taggingAlbumColumn.Index) = objMusicFile.GetAlbum()
 
         ' A track of zero or less shows blank; year and disc below follow the same rule.
         If objMusicFile.GetTrack() > 0 Then
-            arrSubItems(AppGlobals.MainForm.colTrack.Index) = objMusicFile.GetTrack()
+            arrSubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index) = objMusicFile.GetTrack()
         Else
-            arrSubItems(AppGlobals.MainForm.colTrack.Index) = String.Empty
+            arrSubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index) = String.Empty
         End If
 
-        arrSubItems(AppGlobals.MainForm.colTitle.Index) = objMusicFile.GetTitle()
-        arrSubItems(AppGlobals.MainForm.colDuration.Index) = objMusicFile.GetDurationText()
+        arrSubItems(AppGlobals.MainForm._taggingTitleColumn.Index) = objMusicFile.GetTitle()
+        arrSubItems(AppGlobals.MainForm._taggingTimeColumn.Index) = objMusicFile.GetDurationText()
 
         ' When neither ID3 genre is set, the general genre fills both columns.
         If objMusicFile.GetId3v1Genre().Length = 0 AndAlso objMusicFile.GetId3v2Genre().Length = 0 Then
-            arrSubItems(AppGlobals.MainForm.colId3v1Genre.Index) = objMusicFile.GetGenre()
-            arrSubItems(AppGlobals.MainForm.colId3v2Genre.Index) = objMusicFile.GetGenre()
+            arrSubItems(AppGlobals.MainForm._taggingV1GenreColumn.Index) = objMusicFile.GetGenre()
+            arrSubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index) = objMusicFile.GetGenre()
         Else
-            arrSubItems(AppGlobals.MainForm.colId3v1Genre.Index) = objMusicFile.GetId3v1Genre()
-            arrSubItems(AppGlobals.MainForm.colId3v2Genre.Index) = objMusicFile.GetId3v2Genre()
+            arrSubItems(AppGlobals.MainForm._taggingV1GenreColumn.Index) = objMusicFile.GetId3v1Genre()
+            arrSubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index) = objMusicFile.GetId3v2Genre()
         End If
 
         ' The ID3v2 grouping comes before the general grouping.
         If objMusicFile.GetId3v2Grouping().Length > 0 Then
-            arrSubItems(AppGlobals.MainForm.colGrouping.Index) = objMusicFile.GetId3v2Grouping()
+            arrSubItems(AppGlobals.MainForm._taggingGroupingColumn.Index) = objMusicFile.GetId3v2Grouping()
         ElseIf objMusicFile.GetGrouping().Length > 0 Then
-            arrSubItems(AppGlobals.MainForm.colGrouping.Index) = objMusicFile.GetGrouping()
+            arrSubItems(AppGlobals.MainForm._taggingGroupingColumn.Index) = objMusicFile.GetGrouping()
         Else
-            arrSubItems(AppGlobals.MainForm.colGrouping.Index) = String.Empty
+            arrSubItems(AppGlobals.MainForm._taggingGroupingColumn.Index) = String.Empty
         End If
 
         If objMusicFile.GetYear() > 0 Then
-            arrSubItems(AppGlobals.MainForm.colYear.Index) = objMusicFile.GetYear()
+            arrSubItems(AppGlobals.MainForm._taggingYearColumn.Index) = objMusicFile.GetYear()
         Else
-            arrSubItems(AppGlobals.MainForm.colYear.Index) = String.Empty
+            arrSubItems(AppGlobals.MainForm._taggingYearColumn.Index) = String.Empty
         End If
 
         If (objMusicFile.GetDisc() > 0) Then
-            arrSubItems(AppGlobals.MainForm.colDisc.Index) = objMusicFile.GetDisc()
+            arrSubItems(AppGlobals.MainForm._taggingDiscNumberColumn.Index) = objMusicFile.GetDisc()
         Else
-            arrSubItems(AppGlobals.MainForm.colDisc.Index) = String.Empty
+            arrSubItems(AppGlobals.MainForm._taggingDiscNumberColumn.Index) = String.Empty
         End If
 
-        arrSubItems(AppGlobals.MainForm.colComposer.Index) = objMusicFile.GetComposer()
+        arrSubItems(AppGlobals.MainForm._taggingComposersColumn.Index) = objMusicFile.GetComposer()
 
-        arrSubItems(AppGlobals.MainForm.colPicture.Index) = IIf(objMusicFile.GetHasPicture(), StringDecryptor.DecryptString(493759120), String.Empty)
-        arrSubItems(AppGlobals.MainForm.colLyrics.Index) = IIf(objMusicFile.GetHasLyrics(), StringDecryptor.DecryptString(493759120), String.Empty)
-        arrSubItems(AppGlobals.MainForm.colBitrate.Index) = objMusicFile.GetAudioBitrate()
-        arrSubItems(AppGlobals.MainForm.colSampleRate.Index) = objMusicFile.GetSampleRate()
-        arrSubItems(AppGlobals.MainForm.colCreated.Index) = objMusicFile.GetCreationTime().ToString(StringDecryptor.DecryptString(493758908))
-        arrSubItems(AppGlobals.MainForm.colFileSize.Index) = String.Format(StringDecryptor.DecryptString(493758929), objMusicFile.GetFileSize())
+        arrSubItems(AppGlobals.MainForm._taggingHasArtworkColumn.Index) = IIf(objMusicFile.GetHasPicture(), StringDecryptor.DecryptString(493759120), String.Empty)
+        arrSubItems(AppGlobals.MainForm._taggingHasLyricsColumn.Index) = IIf(objMusicFile.GetHasLyrics(), StringDecryptor.DecryptString(493759120), String.Empty)
+        arrSubItems(AppGlobals.MainForm._taggingBitRateColumn.Index) = objMusicFile.GetAudioBitrate()
+        arrSubItems(AppGlobals.MainForm._taggingFrequencyColumn.Index) = objMusicFile.GetSampleRate()
+        arrSubItems(AppGlobals.MainForm._taggingFileDateColumn.Index) = objMusicFile.GetCreationTime().ToString(StringDecryptor.DecryptString(493758908))
+        arrSubItems(AppGlobals.MainForm._taggingFileSizeColumn.Index) = String.Format(StringDecryptor.DecryptString(493758929), objMusicFile.GetFileSize())
 
-        arrSubItems(AppGlobals.MainForm.colBpm.Index) = objMusicFile.GetBpm()
+        arrSubItems(AppGlobals.MainForm._taggingBpmColumn.Index) = objMusicFile.GetBpm()
 
         Dim strTagTypes As String = String.Empty
         ' The tagless text is replaced whenever either ID3 flag is set.
@@ -550,10 +550,10 @@ Public NotInheritable Class FileLoader : Implements IDisposable
             strTagTypes = StringDecryptor.DecryptString(493758494)
         End If
 
-        arrSubItems(AppGlobals.MainForm.colTagTypes.Index) = strTagTypes
+        arrSubItems(AppGlobals.MainForm._taggingId3TagVersionColumn.Index) = strTagTypes
 
-        arrSubItems(AppGlobals.MainForm.colChannels.Index) = objMusicFile.GetChannels()
-        arrSubItems(AppGlobals.MainForm.colComment.Index) = objMusicFile.GetComment()
+        arrSubItems(AppGlobals.MainForm._taggingAudioChannelsColumn.Index) = objMusicFile.GetChannels()
+        arrSubItems(AppGlobals.MainForm._taggingCommentsColumn.Index) = objMusicFile.GetComment()
 
         'create listviewitem
         lvItem = New System.Windows.Forms.ListViewItem()
@@ -571,7 +571,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
             Me.m_SearchResults.Add(lvItem)
 
             ' Only file rows raise FileCount; marker rows do not count toward the trial limit.
-            AppGlobals.MainForm.lvwFiles.FileCount = AppGlobals.MainForm.lvwFiles.FileCount + 1
+            AppGlobals.MainForm._fileTaggingListView.FileCount = AppGlobals.MainForm._fileTaggingListView.FileCount + 1
 
         Catch ex As Exception
         End Try
@@ -591,9 +591,9 @@ Public NotInheritable Class FileLoader : Implements IDisposable
         Dim lvItem As System.Windows.Forms.ListViewItem = Nothing
 
         'prepare the subitems for the list view item
-        Dim arrSubItems(AppGlobals.MainForm.lvwFiles.Columns.Count - 1) As Object
+        Dim arrSubItems(AppGlobals.MainForm._fileTaggingListView.Columns.Count - 1) As Object
 
-        For iCount As Integer = 0 To AppGlobals.MainForm.lvwFiles.Columns.Count - 1
+        For iCount As Integer = 0 To AppGlobals.MainForm._fileTaggingListView.Columns.Count - 1
             arrSubItems(iCount) = String.Empty
         Next
 
@@ -615,29 +615,29 @@ Public NotInheritable Class FileLoader : Implements IDisposable
         arrSubItems(1) = StringDecryptor.DecryptString(493758853)
         arrSubItems(2) = String.Empty
         arrSubItems(3) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colFileName.Index) = sPlaylist
-        arrSubItems(AppGlobals.MainForm.colArtist.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colAlbumArtist.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colAlbum.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colTrack.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colTitle.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colDuration.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colId3v1Genre.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colId3v2Genre.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colGrouping.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colYear.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colDisc.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colComposer.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colPicture.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colLyrics.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colBitrate.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colSampleRate.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colCreated.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colFileSize.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colBpm.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colTagTypes.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colChannels.Index) = String.Empty
-        arrSubItems(AppGlobals.MainForm.colComment.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingFileNameColumn.Index) = sPlaylist
+        arrSubItems(AppGlobals.MainForm._taggingArtistColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingAlbumColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingTitleColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingTimeColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingV1GenreColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingGroupingColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingYearColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingDiscNumberColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingComposersColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingHasArtworkColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingHasLyricsColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingBitRateColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingFrequencyColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingFileDateColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingFileSizeColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingBpmColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingId3TagVersionColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingAudioChannelsColumn.Index) = String.Empty
+        arrSubItems(AppGlobals.MainForm._taggingCommentsColumn.Index) = String.Empty
 
         lvItem = New System.Windows.Forms.ListViewItem
         lvItem.ForeColor = Drawing.Color.Black

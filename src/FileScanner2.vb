@@ -144,7 +144,7 @@ Public NotInheritable Class FileScanner2
     ''' <remarks></remarks>
     Public Sub Start()
         Dim a As Integer = 0
-        AppGlobals._sharedState.dbs()
+        AppGlobals._sharedState.Clear()
         Try
             ' A failing search is reported as an aborted load with zero files processed.
             FileSearch.StartSearch(fol, filetofind, Nothing, treeload)
@@ -192,14 +192,14 @@ Public NotInheritable Class FileScanner2
                                         ' stops once it is reached. AndAlso consults the license
                                         ' only when _appState is Nothing. Exit For skips the count
                                         ' below, so the file that met the limit is not counted.
-                                        If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.fpi() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvFiles.baw() >= AppGlobals._paths.ecy(1) Then
+                                        If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._autoLookupListView.baw() >= AppGlobals._paths.FileLoadLimits(1) Then
                                             Exit For
                                         Else
                                             AddListItem(n)
                                         End If
                                     Else
                                         If n.HasNoTags() = False Then
-                                            If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.fpi() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvFiles.baw() >= AppGlobals._paths.ecy(1) Then
+                                            If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._autoLookupListView.baw() >= AppGlobals._paths.FileLoadLimits(1) Then
                                                 Exit For
                                             Else
                                                 AddListItem(n)
@@ -209,10 +209,10 @@ Public NotInheritable Class FileScanner2
                                 Else
                                     ' A file whose TagEditor reports an error is passed to dbr
                                     ' with its path and is not added, but is still counted.
-                                    AppGlobals._sharedState.dbr(strf, n.GetErrorMessage())
+                                    AppGlobals._sharedState.RecordFailure(strf, n.GetErrorMessage())
                                 End If
                             Catch ex As Exception
-                                AppGlobals._sharedState.dbr(strf, ex.Message)
+                                AppGlobals._sharedState.RecordFailure(strf, ex.Message)
                             Finally
                                 n = Nothing
                             End Try
@@ -230,14 +230,14 @@ Public NotInheritable Class FileScanner2
                                 n.LoadCover()
                                 If n.GetErrorMessage().Length = 0 Then
                                     If noanalyzeall = False Then
-                                        If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.fpi() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvFiles.baw() >= AppGlobals._paths.ecy(1) Then
+                                        If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._autoLookupListView.baw() >= AppGlobals._paths.FileLoadLimits(1) Then
                                             Exit For
                                         Else
                                             AddListItem(n)
                                         End If
                                     Else
                                         If n.HasNoTags() = False Then
-                                            If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.fpi() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvFiles.baw() >= AppGlobals._paths.ecy(1) Then
+                                            If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._autoLookupListView.baw() >= AppGlobals._paths.FileLoadLimits(1) Then
                                                 Exit For
                                             Else
                                                 AddListItem(n)
@@ -245,10 +245,10 @@ Public NotInheritable Class FileScanner2
                                         End If
                                     End If
                                 Else
-                                    AppGlobals._sharedState.dbr(strf, n.GetErrorMessage())
+                                    AppGlobals._sharedState.RecordFailure(strf, n.GetErrorMessage())
                                 End If
                             Catch ex As Exception
-                                AppGlobals._sharedState.dbr(strf, ex.Message)
+                                AppGlobals._sharedState.RecordFailure(strf, ex.Message)
                             Finally
                                 n = Nothing
                             End Try
@@ -267,7 +267,7 @@ Public NotInheritable Class FileScanner2
 
             ' The third argument repeats the trial check, so it is True whenever the limit is
             ' reached at the end, whether or not the loop stopped early.
-            RaiseEvent ItemsLoaded(stopthread, a, (AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.fpi() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvFiles.baw() >= AppGlobals._paths.ecy(1)))
+            RaiseEvent ItemsLoaded(stopthread, a, (AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._autoLookupListView.baw() >= AppGlobals._paths.FileLoadLimits(1)))
         End If
 
     End Sub
@@ -283,13 +283,13 @@ Public NotInheritable Class FileScanner2
     End Sub
 
     Private Sub SetFilesFromList(ByVal Files() As String) 'Params
-        AppGlobals._sharedState.dbs()
+        AppGlobals._sharedState.Clear()
         Dim a As Integer = 0
 
 
         For Each it As String In Files
             ' Same trial check as in Start, tested before each file.
-            If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.fpi() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.lvFiles.baw() >= AppGlobals._paths.ecy(1) Then
+            If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._autoLookupListView.baw() >= AppGlobals._paths.FileLoadLimits(1) Then
                 Exit For
             Else
                 Dim n As TagEditor = Nothing
@@ -329,50 +329,50 @@ Public NotInheritable Class FileScanner2
 
         ' One slot per column; every slot is preset to an empty string so columns not set here
         ' show empty text rather than Nothing.
-        Dim temp(AppGlobals.MainForm.lvFiles.Columns.Count - 1) As Object
+        Dim temp(AppGlobals.MainForm._autoLookupListView.Columns.Count - 1) As Object
         Dim a, e As Integer
         Dim bytes As UInt32
 
         'Clear The Array Temp
-        For a = 0 To AppGlobals.MainForm.lvFiles.Columns.Count - 1
+        For a = 0 To AppGlobals.MainForm._autoLookupListView.Columns.Count - 1
             temp(a) = String.Empty
         Next
 
         ' Slot 0 becomes the item text and slots 1 onward become sub items in order, so each
         ' ch*.Index must match its column's position.
         temp(0) = Item.GetFilePath()
-        temp(AppGlobals.MainForm.chStatus.Index) = StringDecryptor.DecryptString(493757798)
-        temp(AppGlobals.MainForm.chFileName.Index) = Item.GetFilePath()
-        temp(AppGlobals.MainForm.chArtist.Index) = Item.GetArtist()
-        temp(AppGlobals.MainForm.chAlbum.Index) = Item.GetAlbum()
+        temp(AppGlobals.MainForm._autoLookupStatusColumn.Index) = StringDecryptor.DecryptString(493757798)
+        temp(AppGlobals.MainForm._autoLookupFileNameColumn.Index) = Item.GetFilePath()
+        temp(AppGlobals.MainForm._autoLookupArtistColumn.Index) = Item.GetArtist()
+        temp(AppGlobals.MainForm._autoLookupAlbumColumn.Index) = Item.GetAlbum()
         bytes = Item.GetTrack()
-        temp(AppGlobals.MainForm.chTrack.Index) = bytes.ToString
-        temp(AppGlobals.MainForm.chTitle.Index) = Item.GetTitle()
+        temp(AppGlobals.MainForm._autoLookupTrackNumberColumn.Index) = bytes.ToString
+        temp(AppGlobals.MainForm._autoLookupTrackTitleColumn.Index) = Item.GetTitle()
         bytes = Item.GetYear()
-        temp(AppGlobals.MainForm.chYear.Index) = bytes.ToString
-        temp(AppGlobals.MainForm.chGenre.Index) = Item.GetId3v1Genre()
+        temp(AppGlobals.MainForm._autoLookupYearColumn.Index) = bytes.ToString
+        temp(AppGlobals.MainForm._autoLookupGenreColumn.Index) = Item.GetId3v1Genre()
 
         ' Cover and lyrics columns hold the same fixed marker when present and are empty
         ' otherwise.
         If Item.GetCover() IsNot Nothing Then
-            temp(AppGlobals.MainForm.chCover.Index) = StringDecryptor.DecryptString(493759120)
+            temp(AppGlobals.MainForm._autoLookupHasArtworkColumn.Index) = StringDecryptor.DecryptString(493759120)
         Else
-            temp(AppGlobals.MainForm.chCover.Index) = String.Empty
+            temp(AppGlobals.MainForm._autoLookupHasArtworkColumn.Index) = String.Empty
         End If
 
         If Item.GetLyrics().Length > 0 Then
-            temp(AppGlobals.MainForm.chHasLyrics.Index) = StringDecryptor.DecryptString(493759120)
+            temp(AppGlobals.MainForm._autoLookupHasLyricsColumn.Index) = StringDecryptor.DecryptString(493759120)
         Else
-            temp(AppGlobals.MainForm.chHasLyrics.Index) = String.Empty
+            temp(AppGlobals.MainForm._autoLookupHasLyricsColumn.Index) = String.Empty
         End If
 
-        temp(AppGlobals.MainForm.chComposer.Index) = Item.GetComposer()
+        temp(AppGlobals.MainForm._autoLookupComposersColumn.Index) = Item.GetComposer()
 
-        temp(AppGlobals.MainForm.chRenamed.Index) = String.Empty
-        temp(AppGlobals.MainForm.chComment.Index) = String.Empty
+        temp(AppGlobals.MainForm._autoLookupTrackPuidColumn.Index) = String.Empty
+        temp(AppGlobals.MainForm._autoLookupReleasePuidColumn.Index) = String.Empty
 
 
-        temp(AppGlobals.MainForm.chLyrics.Index) = Item.GetLyrics()
+        temp(AppGlobals.MainForm._autoLookupLyricsContentColumn.Index) = Item.GetLyrics()
 
         'Create The Item
         Dim litem As New ListViewItem
@@ -386,7 +386,7 @@ Public NotInheritable Class FileScanner2
         Try
             ' The cover object goes in Tag only when the marker was set above; a failure here
             ' leaves the row without a Tag but still adds it.
-            If temp(AppGlobals.MainForm.chCover.Index) = StringDecryptor.DecryptString(493759120) Then
+            If temp(AppGlobals.MainForm._autoLookupHasArtworkColumn.Index) = StringDecryptor.DecryptString(493759120) Then
                 litem.Tag = Item.GetCover()
             End If
         Catch ex As Exception
@@ -395,7 +395,7 @@ Public NotInheritable Class FileScanner2
 
         ' Each added row calls bax with baw() + 1, and baw() is the value the trial checks compare
         ' against the limit, so every row counts toward it.
-        AppGlobals.MainForm.lvFiles.bax(AppGlobals.MainForm.lvFiles.baw() + 1)
+        AppGlobals.MainForm._autoLookupListView.bax(AppGlobals.MainForm._autoLookupListView.baw() + 1)
         temp = Nothing
     End Sub
 #End Region

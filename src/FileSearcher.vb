@@ -96,9 +96,9 @@ Public NotInheritable Class FileSearcher
         End If
 
 
-        If IsNothing(excludeString) OrElse excludeString.Length > 0 Then
+        If IsNothing(excludeString) OrElse excludeString.Length = 0 Then
             myExclusions = New Specialized.StringCollection
-            myExclusions.Add("\Windows")
+            myExclusions.Add("*")
         Else
             myExclusions = ConvertStringToCollection(excludeString)
         End If

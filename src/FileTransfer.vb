@@ -84,7 +84,7 @@ Public NotInheritable Class FileTransfer
 
         FormProgressUI = New Mp3TagExpress.frmProgress
 
-        FormProgressUI.GetProgressBar().SetMaxValue(_TagLibItems.Count)
+        FormProgressUI.GetProgressBar().SetMaximum(_TagLibItems.Count)
         FormProgressUI.GetProgressBar().SetValue(0)
         FormProgressUI.StartPosition = FormStartPosition.CenterScreen
         FormProgressUI.Show()
@@ -220,7 +220,7 @@ Public NotInheritable Class FileTransfer
 
         FormProgressUI = New Mp3TagExpress.frmProgress
 
-        FormProgressUI.GetProgressBar().SetMaxValue(_TagLibItems.Count)
+        FormProgressUI.GetProgressBar().SetMaximum(_TagLibItems.Count)
         FormProgressUI.GetProgressBar().SetValue(0)
         FormProgressUI.StartPosition = FormStartPosition.CenterScreen
         FormProgressUI.Show()
@@ -375,6 +375,51 @@ Public NotInheritable Class FileTransfer
 
         RaiseEvent MoveCompleted(MovedCount)
 
+    End Sub
+
+    ''' <summary>
+    ''' Writes each item's artist (_displayName), album (_comment), ID3v1 genre (_tag) and genre
+    ''' (_reference) into its source file through TagEditor, in place; the files are not moved.
+    ''' Empty genres are left as the file holds them. FileCopied reports each item written.
+    ''' </summary>
+    Public Sub ApplyTags()
+        Dim TaggedCount As Integer = 0
+        Dim TrackCount As Integer = 0
+
+        FormProgressUI = New Mp3TagExpress.frmProgress
+        FormProgressUI.GetProgressBar().SetMaximum(_TagLibItems.Count)
+        FormProgressUI.GetProgressBar().SetValue(0)
+        FormProgressUI.StartPosition = FormStartPosition.CenterScreen
+        FormProgressUI.Show()
+        System.Windows.Forms.Application.DoEvents()
+
+        For Each NextTaglibTrack As TransferItem In _TagLibItems
+            Me.FormProgressUI.GetCurrentActionLabel().Text = "Tagging " & Path.GetFileName(NextTaglibTrack._sourcePath) & "..."
+            System.Windows.Forms.Application.DoEvents()
+            Dim editor As New TagEditor(NextTaglibTrack._sourcePath)
+            Try
+                editor.ReadTags()
+                If editor.GetErrorMessage().Length = 0 Then
+                    editor.SetArtist(NextTaglibTrack._displayName)
+                    editor.SetAlbum(NextTaglibTrack._comment)
+                    If Not String.IsNullOrEmpty(NextTaglibTrack._tag) Then editor.SetId3v1Genre(NextTaglibTrack._tag)
+                    If Not String.IsNullOrEmpty(NextTaglibTrack._reference) Then editor.SetGenre(NextTaglibTrack._reference)
+                    editor.WriteTags()
+                    TaggedCount += 1
+                End If
+            Catch ex As Exception
+            Finally
+                editor.Dispose()
+            End Try
+            TrackCount += 1
+            Me.FormProgressUI.GetProgressBar().SetValue(TrackCount)
+            RaiseEvent FileCopied(NextTaglibTrack, TrackCount)
+            If Me.FormProgressUI.IsCancelled Then Exit For
+        Next
+
+        Me.FormProgressUI.Close()
+
+        RaiseEvent CopyCompleted(TaggedCount)
     End Sub
 
     ''' <summary>

@@ -92,45 +92,42 @@ Partial Class FocalPointDialog
         pnarr(0) = 0.0!
         pnarr(1) = 1.0!
         bgs.SetGradientOffsets(pnarr)
-        Me.TheShape.BackGradientSettings = bgs
-        Me.TheShape.BorderColor = System.Drawing.Color.Blue
-        Me.TheShape.BorderHighlightColor = System.Drawing.Color.White
-        Me.TheShape.BorderType = GradientProgressBar.FillExtent.Full
-        Me.TheShape.BorderWidth = 25
+        Me.TheShape.SetGradient(bgs)
+        Me.TheShape.SetStartColor(System.Drawing.Color.Blue)
+        Me.TheShape.SetEndColor(System.Drawing.Color.White)
+        Me.TheShape.SetFillExtent(GradientProgressBar.FillExtent.Full)
+        Me.TheShape.SetBarPadding(25)
         Me.TheShape.Padding = New System.Windows.Forms.Padding(0)
-        Me.TheShape.RepresentationType = GradientProgressBar.FillKind.Solid
-        Me.TheShape.BackGradientHatchStyle = System.Drawing.Drawing2D.HatchStyle.SmallCheckerBoard
-        Me.TheShape.BackGradientMode = System.Drawing.Drawing2D.LinearGradientMode.Horizontal
+        Me.TheShape.SetFillKind(GradientProgressBar.FillKind.Solid)
+        Me.TheShape.SetHatchStyle(System.Drawing.Drawing2D.HatchStyle.SmallCheckerBoard)
+        Me.TheShape.SetGradientMode(System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
         Me.TheShape.BackgroundImage = Nothing
-        Me.TheShape.BackgroundImageWrapMode = System.Drawing.Drawing2D.WrapMode.Clamp
-        Me.TheShape.BarType = GradientProgressBar.ColorBarKind.Bar
-        Me.TheShape.BarWidth = 5.0!
-        Me.TheShape.BorderBoxStyle = System.Windows.Forms.BorderStyle.None
-        Me.TheShape.BorderPenWidth = 1
-        Me.TheShape.BorderSides.BorderBottom = 0
-        Me.TheShape.BorderSides.BorderLeft = 0
-        Me.TheShape.BorderSides.BorderRight = 0
-        Me.TheShape.BorderSides.BorderTop = 0
-        Me.TheShape.BorderSides.BorderVertical = 0
-        Me.TheShape.CompositionQuality = GradientProgressBar.AxisSelection.Both
-        Me.TheShape.Corners = GradientProgressBar.GradientDirection.Up_Right
+        Me.TheShape.SetWrapMode(System.Drawing.Drawing2D.WrapMode.Clamp)
+        Me.TheShape.SetColorBarKind(GradientProgressBar.ColorBarKind.Bar)
+        Me.TheShape.SetCornerRadius(5.0!)
+        Me.TheShape.SetBorderWidth(1)
+        Me.TheShape.GetBorderPadding().SetBottom(0)
+        Me.TheShape.GetBorderPadding().SetLeft(0)
+        Me.TheShape.GetBorderPadding().SetRight(0)
+        Me.TheShape.GetBorderPadding().SetTop(0)
+        Me.TheShape.SetAxisSelection(GradientProgressBar.AxisSelection.Both)
+        Me.TheShape.SetGradientDirection(GradientProgressBar.GradientDirection.Up_Right)
         fpp.SetStartPoint(CType(resources.GetObject("TheShape.CenterPoint"), System.Drawing.PointF))
         fpp.SetEndPoint(CType(resources.GetObject("TheShape.FirstFocalPoint"), System.Drawing.PointF))
-        Me.TheShape.BackGradientCoefficients = fpp
-        Me.TheShape.BackGradientStyle = 1
+        Me.TheShape.SetGradientPoints(fpp)
         Me.TheShape.Location = New System.Drawing.Point(0, 0)
         Me.TheShape.Name = "TheShape"
-        Me.TheShape.Orientation = GradientProgressBar.LayoutOrientation.Horizontal
-        Me.TheShape.PathStyle = GradientProgressBar.ShapeKind.Rectangle
-        Me.TheShape.TextFont = New System.Drawing.Font("", 30.0!)
-        Me.TheShape.Shape = GradientProgressBar.EdgeKind.None
+        Me.TheShape.SetLayoutOrientation(GradientProgressBar.LayoutOrientation.Horizontal)
+        Me.TheShape.SetShapeKind(GradientProgressBar.ShapeKind.Rectangle)
+        Me.TheShape.SetPatternFont(New System.Drawing.Font("", 30.0!))
+        Me.TheShape.SetEdgeKind(GradientProgressBar.EdgeKind.None)
         Me.TheShape.Size = New System.Drawing.Size(200, 200)
         Me.TheShape.TabIndex = 0
-        Me.TheShape.TextAlignment = System.Drawing.StringAlignment.Center
-        Me.TheShape.TextVerticalAlignment = System.Drawing.StringAlignment.Center
-        Me.TheShape.TransformType = GradientProgressBar.TextPlacement.OverBar
-        Me.TheShape.TransparentOutlineMode = GradientProgressBar.EdgeKind.None
-        Me.TheShape.MarkerType = GradientProgressBar.MarkerKind.None
+        Me.TheShape.SetTextAlignment(System.Drawing.StringAlignment.Center)
+        Me.TheShape.SetLineAlignment(System.Drawing.StringAlignment.Center)
+        Me.TheShape.SetTextPlacement(GradientProgressBar.TextPlacement.OverBar)
+        Me.TheShape.SetTitleEdgeKind(GradientProgressBar.EdgeKind.None)
+        Me.TheShape.SetMarkerKind(GradientProgressBar.MarkerKind.None)
         Me.TheShape.Value = 100
         '
         'FyLabel

@@ -41,13 +41,13 @@ Friend NotInheritable Class FocalPointDialog
     End Sub
 
     Public Sub UpdateFocalFromTrackBars()
-        Dim pts As NormalizedPointPair = TheShape.BackGradientCoefficients
+        Dim pts As NormalizedPointPair = TheShape.GetGradientPoints()
         ' Integer division here yields a Double, so 750 becomes 0.75, not 0.
         Dim pt As PointF = New PointF(FocalXTrackBar.Value / 1000, FocalYTrackBar.Value / 1000)
         pts.SetEndPoint(pt)
         TheShape.Invalidate()
-        FxLabel.Text = TheShape.BackGradientCoefficients.GetEndPoint().X.ToString
-        FyLabel.Text = TheShape.BackGradientCoefficients.GetEndPoint().Y.ToString
+        FxLabel.Text = TheShape.GetGradientPoints().GetEndPoint().X.ToString
+        FyLabel.Text = TheShape.GetGradientPoints().GetEndPoint().Y.ToString
     End Sub
 
     Private Sub MouseDown_MoveFocalPoint(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TheShape.MouseMove, TheShape.MouseDown
@@ -55,7 +55,7 @@ Friend NotInheritable Class FocalPointDialog
 
         'Move First Focal Point
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
-            Dim fcs As NormalizedPointPair = TheShape.BackGradientCoefficients
+            Dim fcs As NormalizedPointPair = TheShape.GetGradientPoints()
             ' Pixels become 0 to 1 fractions, e.g. 50 on a 200-wide shape gives 0.25. Dragging
             ' past the edge gives values outside that range.
             pt = New PointF(e.X / TheShape.Width, e.Y / TheShape.Height)
@@ -64,7 +64,7 @@ Friend NotInheritable Class FocalPointDialog
 
         'Center First Focal Point
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
-            Dim fcs As NormalizedPointPair = TheShape.BackGradientCoefficients
+            Dim fcs As NormalizedPointPair = TheShape.GetGradientPoints()
             pt = New PointF(0.5, 0.5)
             fcs.SetStartPoint(pt)
         End If
@@ -72,7 +72,7 @@ Friend NotInheritable Class FocalPointDialog
         ' Plain mouse moves also repaint and refresh the labels.
         TheShape.Invalidate()
 
-        ShowFocalCoordinates(TheShape.BackGradientCoefficients.GetStartPoint().X, TheShape.BackGradientCoefficients.GetStartPoint().Y)
+        ShowFocalCoordinates(TheShape.GetGradientPoints().GetStartPoint().X, TheShape.GetGradientPoints().GetStartPoint().Y)
 
     End Sub
 
@@ -90,8 +90,8 @@ Friend NotInheritable Class FocalPointDialog
     Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         'First of all we have to copy the properties of the shape, reflecting in the shapegradient.
-        myShapeGradient = New NormalizedPointPair(TheShape.BackGradientCoefficients.GetStartPoint().X, TheShape.BackGradientCoefficients.GetStartPoint().Y, _
-                               TheShape.BackGradientCoefficients.GetEndPoint().X, TheShape.BackGradientCoefficients.GetEndPoint().Y)
+        myShapeGradient = New NormalizedPointPair(TheShape.GetGradientPoints().GetStartPoint().X, TheShape.GetGradientPoints().GetStartPoint().Y, _
+                               TheShape.GetGradientPoints().GetEndPoint().X, TheShape.GetGradientPoints().GetEndPoint().Y)
 
         ' The slider spans 0 to 1000, so a normalized 0.5 becomes 500; a point outside 0 to 1
         ' gives a value the slider rejects.
@@ -107,7 +107,7 @@ Friend NotInheritable Class FocalPointDialog
     ''' </summary>
     Private Sub butCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         'On cancel the shape as well as the trackbar values and other fields are reset to the original value:
-        TheShape.BackGradientCoefficients = New NormalizedPointPair(myShapeGradient.GetStartPoint().X, myShapeGradient.GetStartPoint().Y, myShapeGradient.GetEndPoint().X, myShapeGradient.GetEndPoint().Y)
+        TheShape.SetGradientPoints(New NormalizedPointPair(myShapeGradient.GetStartPoint().X, myShapeGradient.GetStartPoint().Y, myShapeGradient.GetEndPoint().X, myShapeGradient.GetEndPoint().Y))
     End Sub
 
 End Class

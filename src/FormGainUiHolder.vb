@@ -3,4 +3,12 @@
 ''' </summary>
 Module FormGainUiHolder
     Public WithEvents FormGainUI As GainUiForm
+
+    Public Function GetFormGainUI() As GainUiForm
+        Return FormGainUI
+    End Function
+
+    Public Sub SetFormGainUI(ByVal value As GainUiForm)
+        FormGainUI = value
+    End Sub
 End Module

@@ -125,52 +125,52 @@ Friend NotInheritable Class FreedbClient
             Return
         End Try
 
-        If code = "" OrElse code = "" Then
+        If code = "211" OrElse code = "210" Then
             Dim resultsForm As New QueryResultsForm(_queryResults)
             Dim dialogAnswer As DialogResult = resultsForm.ShowDialog()
             If dialogAnswer = DialogResult.Cancel Then
                 handler = _errorOccurred
                 If handler IsNot Nothing Then
-                    handler.Invoke("")
+                    handler.Invoke("No CD database entry was chosen.")
                 End If
                 Return
             End If
             result = resultsForm.GetSelectedResult()
-        ElseIf code <> "" Then
-            If code = "" Then
+        ElseIf code <> "200" Then
+            If code = "202" Then
                 handler = _errorOccurred
                 If handler IsNot Nothing Then
-                    handler.Invoke("")
+                    handler.Invoke("No match was found in the CD database.")
                 End If
-            ElseIf code = "" Then
+            ElseIf code = "402" Then
                 handler = _errorOccurred
                 If handler IsNot Nothing Then
-                    handler.Invoke("")
+                    handler.Invoke("The CD database server reported an error.")
                 End If
-            ElseIf code = "" Then
+            ElseIf code = "403" Then
                 handler = _errorOccurred
                 If handler IsNot Nothing Then
-                    handler.Invoke("")
+                    handler.Invoke("The CD database entry is corrupt.")
                 End If
-            ElseIf code = "" Then
+            ElseIf code = "409" Then
                 handler = _errorOccurred
                 If handler IsNot Nothing Then
-                    handler.Invoke("")
+                    handler.Invoke("The CD database refused the query (no handshake).")
                 End If
-            ElseIf code = "" Then
+            ElseIf code = "500" Then
                 handler = _errorOccurred
                 If handler IsNot Nothing Then
-                    handler.Invoke("")
+                    handler.Invoke("The CD database query was not understood.")
                 End If
-            ElseIf code = "" Then
+            ElseIf code = "530" Then
                 handler = _errorOccurred
                 If handler IsNot Nothing Then
-                    handler.Invoke("")
+                    handler.Invoke("The CD database server is not available.")
                 End If
             Else
                 handler = _errorOccurred
                 If handler IsNot Nothing Then
-                    handler.Invoke("" & code)
+                    handler.Invoke("The CD database query failed with response code " & code)
                 End If
             End If
             Return
@@ -181,15 +181,15 @@ Friend NotInheritable Class FreedbClient
         Catch ex As Exception
             handler = _errorOccurred
             If handler IsNot Nothing Then
-                handler.Invoke("" & ex.InnerException.Message)
+                handler.Invoke("The CD database entry could not be read: " & ex.InnerException.Message)
             End If
             Return
         End Try
 
-        If code <> "" Then
+        If code <> "210" Then
             handler = _errorOccurred
             If handler IsNot Nothing Then
-                handler.Invoke("" & code)
+                handler.Invoke("The CD database entry could not be read, response code " & code)
             End If
         Else
             _artist = GetCdEntry().Artist

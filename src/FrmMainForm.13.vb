@@ -195,7 +195,7 @@ Partial Public Class frmMainForm
             vFRMMessageCheck.ShowDialog()
 
             ' Any answer other than Yes leaves vProceed False, and no tags are removed.
-            If vFRMMessageCheck.GetResult() = ConfirmDialog.ConfirmChoice.Yes Then
+            If vFRMMessageCheck.GetResult() = ConfirmChoice.Yes Then
                 vProceed = True
             End If
 
@@ -235,7 +235,7 @@ Partial Public Class frmMainForm
             vFRMMessageCheck.SetDesignHeight(160)
             vFRMMessageCheck.ShowDialog()
 
-            If vFRMMessageCheck.GetResult() = ConfirmDialog.ConfirmChoice.Yes Then
+            If vFRMMessageCheck.GetResult() = ConfirmChoice.Yes Then
                 vProceed = True
             End If
 
@@ -271,7 +271,7 @@ Partial Public Class frmMainForm
             vFRMMessageCheck.SetDesignHeight(160)
             vFRMMessageCheck.ShowDialog()
 
-            If vFRMMessageCheck.GetResult() = ConfirmDialog.ConfirmChoice.Yes Then
+            If vFRMMessageCheck.GetResult() = ConfirmChoice.Yes Then
                 vProceed = True
             End If
 
@@ -318,7 +318,7 @@ Partial Public Class frmMainForm
 
         Dim lvEditor As New TrackListEditor(GetPlayListView().SelectedItems)
 
-        lvEditor.ApplyCaseRule(TrackListEditor.CaseMode.Artist)
+        lvEditor.ApplyCaseRule(TrackListEditor.CaseMode.FileName)
         lvEditor = Nothing
     End Sub
 
@@ -329,7 +329,7 @@ Partial Public Class frmMainForm
 
         Dim lvEditor As New TrackListEditor(GetPlayListView().SelectedItems)
 
-        lvEditor.ApplyCaseRule(TrackListEditor.CaseMode.Album)
+        lvEditor.ApplyCaseRule(TrackListEditor.CaseMode.All)
         lvEditor = Nothing
     End Sub
 
@@ -492,7 +492,7 @@ Partial Public Class frmMainForm
 
         ' The preset commands differ only in the TextCaseField value passed to
         ' ApplyTextCaseToFields.
-        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.AllCharsToUpper)
+        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.Artist)
         lvEditor = Nothing
     End Sub
 
@@ -503,7 +503,7 @@ Partial Public Class frmMainForm
 
         Dim lvEditor As New TrackListEditor(GetPlayListView().SelectedItems)
 
-        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.AllCharsToLower)
+        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.Title)
         lvEditor = Nothing
     End Sub
 
@@ -514,7 +514,7 @@ Partial Public Class frmMainForm
 
         Dim lvEditor As New TrackListEditor(GetPlayListView().SelectedItems)
 
-        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.FirstCharOfEachWordToUpper)
+        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.Genre)
         lvEditor = Nothing
     End Sub
 
@@ -525,7 +525,7 @@ Partial Public Class frmMainForm
 
         Dim lvEditor As New TrackListEditor(GetPlayListView().SelectedItems)
 
-        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.ReduceNumberOfCapitals)
+        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.Comment)
         lvEditor = Nothing
     End Sub
 
@@ -536,7 +536,7 @@ Partial Public Class frmMainForm
 
         Dim lvEditor As New TrackListEditor(GetPlayListView().SelectedItems)
 
-        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.FirstCharOfEachWordToUpperAfterSpaces)
+        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.AlbumArtist)
         lvEditor = Nothing
     End Sub
 
@@ -547,7 +547,7 @@ Partial Public Class frmMainForm
 
         Dim lvEditor As New TrackListEditor(GetPlayListView().SelectedItems)
 
-        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.FirstWordToUpper)
+        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.FileName)
         lvEditor = Nothing
     End Sub
 
@@ -558,7 +558,7 @@ Partial Public Class frmMainForm
 
         Dim lvEditor As New TrackListEditor(GetPlayListView().SelectedItems)
 
-        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.FirstCharOfFirstWordToUpper)
+        lvEditor.ApplyTextCaseToFields(TrackListEditor.TextCaseField.All)
         lvEditor = Nothing
     End Sub
 

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmNavRenameFile
+Partial Class frmRenameFile
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -38,10 +38,10 @@ Partial Class frmNavRenameFile
         'grdPnlBackground
         '
         Me.grdPnlBackground.BackColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.Caption = ""
-        Me.grdPnlBackground.CaptionColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.CaptionFont = New System.Drawing.Font("Walkway UltraBold", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.grdPnlBackground.CaptionHeight = 0
+        Me.grdPnlBackground.SetDisplayText("")
+        Me.grdPnlBackground.SetTextColor(System.Drawing.Color.Silver)
+        Me.grdPnlBackground.SetTextFont(New System.Drawing.Font("Walkway UltraBold", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.grdPnlBackground.SetTextOffsetY(0)
         Me.grdPnlBackground.Controls.Add(Me.btnPaste)
         Me.grdPnlBackground.Controls.Add(Me.btnNext)
         Me.grdPnlBackground.Controls.Add(Me.btnLast)
@@ -51,8 +51,7 @@ Partial Class frmNavRenameFile
         Me.grdPnlBackground.Controls.Add(Me.btnApply)
         Me.grdPnlBackground.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grdPnlBackground.ForeColor = System.Drawing.Color.DarkGray
-        Me.grdPnlBackground.GradientPercentage = 90.0!
-        Me.grdPnlBackground.GradientVertical = False
+        Me.grdPnlBackground.SetGradientAngle(90.0!)
         Me.grdPnlBackground.Location = New System.Drawing.Point(0, 0)
         Me.grdPnlBackground.Name = "grdPnlBackground"
         Me.grdPnlBackground.Size = New System.Drawing.Size(514, 86)

@@ -1,4 +1,4 @@
-Public Class frmNavRenameFile
+Public Class frmRenameFile
     ''' <summary>
     ''' True until Load has filled the text box, so the TextChanged that the initial fill raises is
     ''' not taken as a user edit.
@@ -47,7 +47,7 @@ Public Class frmNavRenameFile
 
     Private Sub frmNavRenameFile_FormClosing(sender As Object, e As EventArgs) Handles MyBase.FormClosing
         'check to see if there is a file rename action that is pending
-        Dim li As Integer = AppInfo.MainForm.FileListView.SelectedIndices(0)
+        Dim li As Integer = AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0)
         If m_blnFileRenameActionPending = True Then
             ' Yes commits the pending name to the selected row; No closes without committing it.
             If MsgBox("In order to commit the change please press the [Apply] button." & vbCrLf & vbCrLf & "OK to exit the form and lose your change?", MsgBoxStyle.YesNo, "File Rename") = MsgBoxResult.Yes Then
@@ -82,13 +82,13 @@ Public Class frmNavRenameFile
             MsgBox(prompt:="You cannot enter a filename that has length zero")
         Else
             m_strFileName = txtFileName.Text
-            RaiseEvent CommitFileRenameToListViewItem(AppInfo.MainForm.FileListView.SelectedIndices(0))
+            RaiseEvent CommitFileRenameToListViewItem(AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0))
             ' Cleared before MoveNextRow so that the move does not ask about a change that was
             ' just committed.
             m_blnFileRenameActionPending = False
-            Dim li As Integer = AppInfo.MainForm.FileListView.SelectedIndices(0)
+            Dim li As Integer = AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0)
             'This is to catch a final use case, the literal "last item" in the listview.
-            If li < AppInfo.MainForm.FileListView.Items.Count - 1 Then
+            If li < AppGlobals.MainForm._fileTaggingListView.Items.Count - 1 Then
                 'move on to the next row, the next item
                 Call MoveNextRow()
             End If
@@ -139,11 +139,11 @@ Public Class frmNavRenameFile
 
     Private Sub MoveNextRow()
 
-        If AppInfo.MainForm.FileListView.SelectedIndices.Count = 0 Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedIndices.Count = 0 Then
             Exit Sub
         End If
 
-        Dim li As Integer = AppInfo.MainForm.FileListView.SelectedIndices(0)
+        Dim li As Integer = AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0)
         'apply whatever changes to the listview object
         If m_blnFileRenameActionPending = True Then
             ' Commits to the row being left, before the selection moves.
@@ -158,7 +158,7 @@ Public Class frmNavRenameFile
         Try
             'the idea here is to loop ahead (in the listview) until the next item (if there is one)
             'is the file row
-            While li < AppInfo.MainForm.FileListView.Items.Count And AppInfo.MainForm.IsRowHeader(li + 1)
+            While li < AppGlobals.MainForm._fileTaggingListView.Items.Count And AppGlobals.MainForm.IsRowHeader(AppGlobals.MainForm._fileTaggingListView.Items(li + 1))
                 ' Afterwards li + 1 is the first non-header row, e.g. row 3 selected and row 4 a
                 ' header gives li = 4 and target row 5.
                 li += 1
@@ -169,11 +169,11 @@ Public Class frmNavRenameFile
         End Try
 
         'unselect the current row
-        AppInfo.MainForm.FileListView.FocusedItem.Selected = False
+        AppGlobals.MainForm._fileTaggingListView.FocusedItem.Selected = False
         'put the focus on the next item that is *NOT* a row header
-        AppInfo.MainForm.FileListView.Items(li + 1).Focused = True
+        AppGlobals.MainForm._fileTaggingListView.Items(li + 1).Focused = True
         'select the focused item
-        AppInfo.MainForm.FileListView.Items(li + 1).Selected = True
+        AppGlobals.MainForm._fileTaggingListView.Items(li + 1).Selected = True
         Try
             ' Setting the text raises TextChanged, which marks a rename pending, so the flag is
             ' cleared after this call.
@@ -185,11 +185,11 @@ Public Class frmNavRenameFile
         End Try
 
         'bring the selected row into view
-        AppInfo.MainForm.FileListView.EnsureVisible(li + 1)
+        AppGlobals.MainForm._fileTaggingListView.EnsureVisible(li + 1)
 
         'if we are on the last item, then disable the [next item] button
         'so that the user cannot click past the end of the listview
-        If li + 1 = AppInfo.MainForm.FileListView.Items.Count - 1 Then
+        If li + 1 = AppGlobals.MainForm._fileTaggingListView.Items.Count - 1 Then
             btnNext.Enabled = False
             Call grdPnlBackground.Focus()
         End If
@@ -201,11 +201,11 @@ Public Class frmNavRenameFile
 
     Private Sub MovePriorRow()
 
-        If AppInfo.MainForm.FileListView.SelectedIndices.Count = 0 Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedIndices.Count = 0 Then
             Exit Sub
         End If
 
-        Dim li As Integer = AppInfo.MainForm.FileListView.SelectedIndices(0)
+        Dim li As Integer = AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0)
         'apply whatever changes to the listview object
         If m_blnFileRenameActionPending = True Then
             If MsgBox("In order to commit the change please press the [Apply] button." & vbCrLf & vbCrLf & "OK to exit the form and lose your change?", MsgBoxStyle.YesNo, "File Rename") = MsgBoxResult.Yes Then
@@ -214,16 +214,16 @@ Public Class frmNavRenameFile
         End If
 
         ' E.g. row 5 selected and row 4 a header gives li = 4 and target row 3.
-        While li > 0 And AppInfo.MainForm.IsRowHeader(li - 1)
+        While li > 0 And AppGlobals.MainForm.IsRowHeader(AppGlobals.MainForm._fileTaggingListView.Items(li - 1))
             li -= 1
         End While
 
         'unselect the current row
-        AppInfo.MainForm.FileListView.FocusedItem.Selected = False
+        AppGlobals.MainForm._fileTaggingListView.FocusedItem.Selected = False
         'put the focus on the prior item that is *NOT* a row header
-        AppInfo.MainForm.FileListView.Items(li - 1).Focused = True
+        AppGlobals.MainForm._fileTaggingListView.Items(li - 1).Focused = True
         'select the focused item
-        AppInfo.MainForm.FileListView.Items(li - 1).Selected = True
+        AppGlobals.MainForm._fileTaggingListView.Items(li - 1).Selected = True
         Try
             Call MoveFileNameToTextBox(li - 1)
             'commit the changes
@@ -233,12 +233,12 @@ Public Class frmNavRenameFile
         End Try
 
         'bring the selected row into view
-        AppInfo.MainForm.FileListView.EnsureVisible(li - 1)
+        AppGlobals.MainForm._fileTaggingListView.EnsureVisible(li - 1)
 
         'if we are on the first item, then disable the [last item] button
         'so that the user cannot click past the start of the listview
 
-        If li - 1 = 0 Or li = 2 And AppInfo.MainForm.IsRowHeader(0) Then
+        If li - 1 = 0 Or li = 2 And AppGlobals.MainForm.IsRowHeader(AppGlobals.MainForm._fileTaggingListView.Items(0)) Then
             btnLast.Enabled = False
             Call grdPnlBackground.Focus()
         End If
@@ -255,7 +255,7 @@ Public Class frmNavRenameFile
     Private Sub MoveFileNameToTextBox(ByVal itemIndex As Integer)
 
         'get the file name from the newly selected listview row
-        m_strFileName = AppInfo.MainForm.FileListView.Items(itemIndex).SubItems(AppInfo.MainForm.colFileName.Index).Text
+        m_strFileName = AppGlobals.MainForm._fileTaggingListView.Items(itemIndex).SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text
 
         txtFileName.Text = m_strFileName
     End Sub

@@ -65,7 +65,7 @@ Public NotInheritable Class GenreLookup
         Dim fetcher As New LyricsFetcher()
         Dim lyrics As String = String.Empty
 
-        If fetcher.CheckSongExists(_artist, _songtitle) = LyricsFetcher.LyricsStatus.Found Then
+        If fetcher.CheckSongExists(_artist, _songtitle) = LyricsFetcher.LyricsStatus.SearchOK Then
             fetcher.GetLyrics(_artist, _songtitle, lyrics)
             If lyrics.Length > 0 Then
                 _result = lyrics
@@ -86,8 +86,8 @@ Public NotInheritable Class GenreLookup
 
         ' Try and find the lyrics on the web
 
-        ' Build up the url for the search engine
-        Dim searchURL As String = String.Format("http://www.google.com/search?source=ig&hl=en&q=lyrics+of+{0}+by+{1}", _artist, _songtitle)
+        ' Build up the url for the search engine (the LyricsSearchUrl setting, on this machine)
+        Dim searchURL As String = String.Format(My.Settings.LyricsSearchUrl & "?source=ig&hl=en&q=lyrics+of+{0}+by+{1}", _artist, _songtitle)
 
         ' Set up a web client to download the webpage
         Dim client As New System.Net.WebClient()
@@ -127,7 +127,7 @@ Public NotInheritable Class GenreLookup
             Dim trimmedLine As String = topResultLine.Split("\"c)(0)
 
             ' Build the uri with only the top results portion
-            Dim resultURL As New Uri("http://www.google.com" & trimmedLine)
+            Dim resultURL As New Uri(New Uri(My.Settings.LyricsSearchUrl), trimmedLine)
 
             ' Get the page contents
             Dim dataStr As String = client.DownloadString(resultURL)

@@ -12,6 +12,18 @@ Friend NotInheritable Class GradientSettings
 
     ' **************************************************************************************
 
+    Public Sub New()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the colours and positions of the stops chosen in the GradientPicker; the path centre
+    ''' point stays with the bar that owns it.
+    ''' </summary>
+    Public Sub New(ByVal stops As GradientSettings, ByVal centerPoint As NormalizedPointPair)
+        m_Colors = stops.GetGradientColors()
+        m_Positions = stops.GetGradientOffsets()
+    End Sub
+
     Public Function GetGradientColors() As Color()
 
         Return m_Colors

@@ -328,9 +328,10 @@ Partial Public NotInheritable Class ItemLookupClient
             End While
 
             Dim result As LookupResult = New LookupResult
-            result.Key = item.Code : result.Value = item.Label
 
             result = ProcessItem(item.Code)
+            ' Set after ProcessItem, which returns a new result, so the handlers can find the row.
+            result.Key = item.Code : result.Value = item.Label
 
             'add this result to the datastore collection
             results.Add(result)

@@ -1,4 +1,47 @@
 Public NotInheritable Class ListViewClipboard
+    ' Field keys: the same keys the main form passes to CopyCell and PasteValues for each column.
+    Private ReadOnly TAG_ARTIST As String = StringDecryptor.DecryptString(493759477)
+    Private ReadOnly TAG_ALBUMARTIST As String = StringDecryptor.DecryptString(493759456)
+    Private ReadOnly TAG_ALBUM As String = StringDecryptor.DecryptString(493759254)
+    Private ReadOnly TAG_TITLE As String = StringDecryptor.DecryptString(493759280)
+    Private ReadOnly TAG_ISRC As String = StringDecryptor.DecryptString(493759280)
+    Private ReadOnly TAG_GENRE As String = StringDecryptor.DecryptString(493759277)
+    Private ReadOnly TAG_YEAR As String = StringDecryptor.DecryptString(493759348)
+    Private ReadOnly TAG_COMMENT As String = StringDecryptor.DecryptString(493758526)
+    Private ReadOnly TAG_GROUPING As String = StringDecryptor.DecryptString(493759307)
+    ''' <summary>
+    ''' The composers key; composers are copied and pasted as a list split by TAG_SPLIT.
+    ''' </summary>
+    Private ReadOnly CHANGED_METHOD_COPY As String = StringDecryptor.DecryptString(493763061)
+    Private Const TAG_ARTISTTITLE As String = "ArtistTitle"
+    ''' <summary>
+    ''' The separator TagEditor joins several composers with.
+    ''' </summary>
+    Private Const TAG_SPLIT As String = " ; "
+    Private Const ERR_TAG_NOTFOUND As String = "<not found>"
+    Private Const TAG_TITLE_NOTFOUND As String = ERR_TAG_NOTFOUND
+    Private Const TAG_CLIPBOARD_NOT_FOUND As String = ERR_TAG_NOTFOUND
+    ' Artwork column texts: empty means no picture, and a pasted picture shows the has-picture mark.
+    Private Const TAG_NOT_FOUND As String = ""
+    Private ReadOnly TAG_NOT_FOUND_DESC As String = StringDecryptor.DecryptString(493759120)
+    Private ReadOnly TAG_FOUND_DESC As String = StringDecryptor.DecryptString(493759120)
+    ''' <summary>
+    ''' The status text TrackListEditor gives an edited row, so a save writes it.
+    ''' </summary>
+    Private ReadOnly MSG_BARMODIFIED As String = StringDecryptor.DecryptString(493761692)
+    Private Const MSG_NOT_OK As String = "Error:"
+    Private Const MSG_RowNotSelected As String = "Please select a row first."
+    Private Const MSG_PasteNotSelected As String = "Please select the rows to paste into first."
+    Private Const MSG_RowNoClipboardData As String = "The clipboard holds no text to paste."
+    Private Const MSG_ColumNoClipboardData As String = "The clipboard holds no column values to paste."
+    Private Const MSG_ListNoClipboardData As String = "The clipboard holds no list to paste."
+    Private Const MSG_ClipboardImage As String = "The clipboard holds no image."
+    Private Const INF_ClipboardPasteStart As String = "Pasting "
+    Private Const INF_ClipboardPasteEnd As String = " ..."
+    Private Const INF_ClipboardPasteList As String = "Pasting list ..."
+    Private Const INF_ClipboardPasteRows As String = "Pasting rows ..."
+    Private Const INF_ClipboardPasteRow As String = "Pasting row values ..."
+    Private Const INF_ClipboardImage As String = "Pasting image ..."
     ''' <summary>
     ''' Mode text compared with CHANGED_METHOD_COPY in PasteValues to decide whether only the first
     ''' TAG_SPLIT part is pasted.
@@ -20,72 +63,76 @@ Public NotInheritable Class ListViewClipboard
     End Function
     Public Sub CopyCell(ByVal value As String)
 
-        If AppGlobals.MainForm.lvwFiles.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
             MsgBox(MSG_RowNotSelected, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
         End If
         ' Only the first selected row is copied, and a row header copies nothing.
-        If AppGlobals.MainForm.IsRowHeader(AppGlobals.MainForm.lvwFiles.SelectedItems(0)) Then
+        If AppGlobals.MainForm.IsRowHeader(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0)) Then
             Exit Sub
         Else
             Dim mcopy As String = value
             Select Case mcopy
                 Case TAG_ARTIST
-                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm.lvwFiles.SelectedItems(0).SubItems(AppGlobals.MainForm.columTAG_ARTIST.Index).Text))
+                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text))
                 Case TAG_ALBUMARTIST
-                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm.lvwFiles.SelectedItems(0).SubItems(AppGlobals.MainForm.columTAG_ALBUMARTIST.Index).Text))
+                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text))
                 Case TAG_TITLE
-                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm.lvwFiles.SelectedItems(0).SubItems(AppGlobals.MainForm.columTAG_TITLE.Index).Text))
+                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text))
                 Case TAG_ALBUM
-                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm.lvwFiles.SelectedItems(0).SubItems(AppGlobals.MainForm.columTAG_ALBUM.Index).Text))
+                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text))
                 Case TAG_ARTISTTITLE
                     ' Copies only the artist when the title column holds TAG_TITLE_NOTFOUND,
                     ' otherwise artist and title on two lines.
-                    If (AppGlobals.MainForm.lvwFiles.SelectedItems(0).SubItems(AppGlobals.MainForm.columTAG_TITLE_REPLACEMENTS.Index).Text = TAG_TITLE_NOTFOUND) Then
-                        Clipboard.SetDataObject(Trim(AppGlobals.MainForm.lvwFiles.SelectedItems(0).SubItems(AppGlobals.MainForm.columTAG_ARTIST_REPLACEMENTS.Index).Text))
+                    If (AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = TAG_TITLE_NOTFOUND) Then
+                        Clipboard.SetDataObject(Trim(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text))
                     Else
-                        Clipboard.SetDataObject(Trim(AppGlobals.MainForm.lvwFiles.SelectedItems(0).SubItems(AppGlobals.MainForm.columTAG_ARTIST_REPLACEMENTS.Index).Text) & vbCrLf & Trim(AppGlobals.MainForm.lvwFiles.SelectedItems(0).SubItems(AppGlobals.MainForm.columTAG_TITLE_REPLACEMENTS.Index).Text))
+                        Clipboard.SetDataObject(Trim(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text) & vbCrLf & Trim(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text))
                     End If
                 Case TAG_GENRE
-                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm.lvwFiles.SelectedItems(0).SubItems(AppGlobals.MainForm.columTAG_GENRE.Index).Text))
+                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text))
                 Case TAG_YEAR
-                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm.lvwFiles.SelectedItems(0).SubItems(AppGlobals.MainForm.columTAG_YEAR.Index).Text))
+                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingYearColumn.Index).Text))
+                Case TAG_COMMENT
+                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingCommentsColumn.Index).Text))
+                Case TAG_GROUPING
+                    Clipboard.SetDataObject(Trim(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).SubItems(AppGlobals.MainForm._taggingGroupingColumn.Index).Text))
             End Select
         End If
     End Sub
     Public Sub CopyColumnValues()
-        If AppGlobals.MainForm.lvwFiles.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
             MsgBox(MSG_RowNotSelected, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
         End If
         Dim myTmp As String = String.Empty
-        For Each objitem As ListViewItem In AppGlobals.MainForm.lvwFiles.SelectedItems
+        For Each objitem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
             Dim objItem2 As ListViewItem = objitem
             If AppGlobals.MainForm.IsRowHeader(objItem2) Then
                 Continue For
             Else
-                ' One ISRC value per non-header row, in selection order, each followed by vbCrLf.
-                myTmp = myTmp & objItem2.SubItems(AppGlobals.MainForm.columTAG_ISRC.Index).Text & vbCrLf
+                ' One title per non-header row, in selection order, each followed by vbCrLf.
+                myTmp = myTmp & objItem2.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text & vbCrLf
             End If
         Next
         myTmp = Left(myTmp, Len(myTmp) - 1)
         Clipboard.SetDataObject(Trim(myTmp))
     End Sub
     Public Sub CopySplitValues()
-        If AppGlobals.MainForm.lvwFiles.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
             MsgBox(MSG_RowNotSelected, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
         End If
         Dim myTmp As String = String.Empty
         Dim myTmpRow As String = String.Empty
-        For Each objitem As ListViewItem In AppGlobals.MainForm.lvwFiles.SelectedItems
+        For Each objitem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
             Dim objItem2 As ListViewItem = objitem
             If AppGlobals.MainForm.IsRowHeader(objItem2) Then
                 Continue For
             Else
                 myTmpRow = String.Empty
-                If Len(String.Empty & objItem2.SubItems(AppGlobals.MainForm.columTAG_REPLACEMENTS.Index).Text) > 0 Then
-                    myTmpRow = objItem2.SubItems(AppGlobals.MainForm.columTAG_REPLACEMENTS.Index).Text
+                If Len(String.Empty & objItem2.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text) > 0 Then
+                    myTmpRow = objItem2.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text
                     ' Parts are trimmed and joined with TAG_SPLIT: "a; b" becomes "a" & TAG_SPLIT
                     ' & "b".
                     Dim myArr As String() = Split(myTmpRow, ";")
@@ -113,24 +160,24 @@ Public NotInheritable Class ListViewClipboard
         Clipboard.SetDataObject(myTmp)
     End Sub
     Public Sub CopyItemText()
-        If AppGlobals.MainForm.lvwFiles.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
             MsgBox(MSG_RowNotSelected, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
         End If
         Dim myTmp As String = String.Empty
-        For Each objitem As ListViewItem In AppGlobals.MainForm.lvwFiles.SelectedItems
+        For Each objitem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
             Dim objItem2 As ListViewItem = objitem
             If AppGlobals.MainForm.IsRowHeader(objItem2) Then
                 Continue For
             Else
                 ' A single selection copies one file name without its extension. Several selected
                 ' rows build a list instead.
-                If AppGlobals.MainForm.lvwFiles.SelectedItems.Count = 1 Then
-                    myTmp = objItem2.SubItems(AppGlobals.MainForm.columTAG_FILE.Index).Text
+                If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count = 1 Then
+                    myTmp = objItem2.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text
                     myTmp = Utilities.GetNameWithoutExtension(myTmp)
                 Else
-                    If AppGlobals.MainForm.lvwFiles.SelectedItems.Count > 1 Then
-                        myTmp = myTmp & objItem2.SubItems(AppGlobals.MainForm.columTAG_FILE.Index).Text
+                    If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count > 1 Then
+                        myTmp = myTmp & objItem2.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text
                         myTmp = Utilities.GetNameWithoutExtension(myTmp)
                         myTmp = myTmp & vbCrLf
 
@@ -138,30 +185,30 @@ Public NotInheritable Class ListViewClipboard
                 End If
             End If
         Next
-        If AppGlobals.MainForm.lvwFiles.SelectedItems.Count > 1 Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count > 1 Then
             myTmp = Left(myTmp, Len(myTmp) - 1)
         End If
         Clipboard.SetDataObject(myTmp)
     End Sub
     Public Sub CaptureFocusedItem()
-        If AppGlobals.MainForm.lvwFiles.FocusedItem Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.FocusedItem Is Nothing Then
             MsgBox(MSG_RowNotSelected, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
         End If
         ' A clone is stored, so edits made to the focused row after capture do not change what
         ' ApplyAnchorToSelection writes.
-        mRowClipboard = CType(AppGlobals.MainForm.lvwFiles.FocusedItem.Clone, ListViewItem)
+        mRowClipboard = CType(AppGlobals.MainForm._fileTaggingListView.FocusedItem.Clone, ListViewItem)
     End Sub
     Public Sub CopyPrimaryColumn()
         Dim myTmp As String = String.Empty
-        For Each objitem As ListViewItem In AppGlobals.MainForm.lvwFiles.SelectedItems
+        For Each objitem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
             Dim objItem2 As ListViewItem = objitem
             If AppGlobals.MainForm.IsRowHeader(objItem2) Then
                 Continue For
             Else
                 ' Copies the artist column of each non-header row, one per line. This method has
                 ' no selection check.
-                myTmp = myTmp & objItem2.SubItems(AppGlobals.MainForm.columTAG_ARTIST.Index).Text & vbCrLf
+                myTmp = myTmp & objItem2.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text & vbCrLf
             End If
         Next
         myTmp = Left(myTmp, Len(myTmp) - 1)
@@ -171,9 +218,9 @@ Public NotInheritable Class ListViewClipboard
     ''' Returns the number of non-header rows processed, or 0 when the paste is refused.
     ''' </summary>
     Public Function PasteValues(ByVal Value As String) As Integer
-        If AppGlobals.MainForm.lvwFiles.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
             MsgBox(MSG_PasteNotSelected, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
             Return 0
         End If
 
@@ -190,7 +237,7 @@ Public NotInheritable Class ListViewClipboard
 
         If myClipboard.Length = 0 Then
             MsgBox(MSG_RowNoClipboardData, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
             Return 0
         End If
 
@@ -203,11 +250,11 @@ Public NotInheritable Class ListViewClipboard
         ' changed.
         If myClipboard = String.Empty Or myClipboard = TAG_CLIPBOARD_NOT_FOUND Then
             MsgBox(MSG_RowNoClipboardData, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
             Return 0
         End If
-        AppGlobals.MainForm.Loading(INF_ClipboardPasteStart & Value & INF_ClipboardPasteEnd, True)
-        For Each objitem As ListViewItem In AppGlobals.MainForm.lvwFiles.SelectedItems
+        AppGlobals.MainForm.SetStatus(INF_ClipboardPasteStart & Value & INF_ClipboardPasteEnd, True)
+        For Each objitem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
             Dim objItem2 As ListViewItem = objitem
             If Not AppGlobals.MainForm.IsRowHeader(objItem2) Then
 
@@ -240,57 +287,61 @@ Public NotInheritable Class ListViewClipboard
 
                 Select Case Value
                     Case TAG_ARTIST
-                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm.columTAG_ARTIST.Index).Text = Trim(myClipboard)
+                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = Trim(myClipboard)
                     Case TAG_ALBUMARTIST
-                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm.columTAG_ALBUMARTIST.Index).Text = Trim(myClipboard)
+                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text = Trim(myClipboard)
                     Case CHANGED_METHOD_COPY
                         If Not myClipboard = ERR_TAG_NOTFOUND Then
                             ' In copy mode the first "|" element is written. Otherwise myClipboard
                             ' still holds the whole clipboard text, including any "|".
                             If GetStoredText() = CHANGED_METHOD_COPY Then
-                                objItem2.SubItems(AppGlobals.MainForm.columTAG_REPLACEMENTS.Index).Text = Trim(arrElements(0))
+                                objItem2.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text = Trim(arrElements(0))
                             Else
-                                objItem2.SubItems(AppGlobals.MainForm.columTAG_REPLACEMENTS.Index).Text = Trim(myClipboard)
+                                objItem2.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text = Trim(myClipboard)
                             End If
                         End If
                     Case TAG_TITLE
-                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm.columTAG_TITLE.Index).Text = Trim(myClipboard)
+                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(myClipboard)
                     Case TAG_GENRE
-                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm.columTAG_GENRE.Index).Text = Trim(myClipboard)
+                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text = Trim(myClipboard)
                     Case TAG_ALBUM
                         ' This case has no ERR_TAG_NOTFOUND check, so the placeholder is written
                         ' into the album column as text.
-                        objItem2.SubItems(AppGlobals.MainForm.columTAG_ALBUM.Index).Text = Trim(myClipboard)
+                        objItem2.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = Trim(myClipboard)
                     Case TAG_ARTISTTITLE
                         ' Every row gets the same pair. "Artist|Title" sets both columns, while a
                         ' text without "|" sets only the title column.
                         If arrElements.Length > 1 Then
-                            objItem2.SubItems(AppGlobals.MainForm.columTAG_ARTIST_REPLACEMENTS.Index).Text = Trim(arrElements(0))
-                            objItem2.SubItems(AppGlobals.MainForm.columTAG_TITLE_REPLACEMENTS.Index).Text = Trim(arrElements(1))
+                            objItem2.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = Trim(arrElements(0))
+                            objItem2.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(arrElements(1))
                         Else
-                            If arrElements.Length = 1 Then objItem2.SubItems(AppGlobals.MainForm.columTAG_TITLE_REPLACEMENTS.Index).Text = Trim(arrElements(0))
+                            If arrElements.Length = 1 Then objItem2.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(arrElements(0))
                         End If
                     Case TAG_YEAR
-                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm.columTAG_YEAR.Index).Text = Trim(myClipboard)
+                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm._taggingYearColumn.Index).Text = Trim(myClipboard)
+                    Case TAG_COMMENT
+                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm._taggingCommentsColumn.Index).Text = Trim(myClipboard)
+                    Case TAG_GROUPING
+                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm._taggingGroupingColumn.Index).Text = Trim(myClipboard)
                     Case TAG_ISRC
-                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm.columTAG_ISRC.Index).Text = Trim(myClipboard)
+                        If Not myClipboard = ERR_TAG_NOTFOUND Then objItem2.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(myClipboard)
                 End Select
                 ' The row is marked modified even when the value was skipped as ERR_TAG_NOTFOUND
                 ' or Value matched no case, and cntlines counts it too.
-                objItem2.SubItems(AppGlobals.MainForm.columTAG_SAVED.Index).Text = MSG_BARMODIFIED
+                objItem2.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = MSG_BARMODIFIED
                 cntlines = cntlines + 1
             End If
 
             ' Lets the Loading indicator repaint and the form respond while many rows are updated.
             Application.DoEvents()
         Next
-        AppGlobals.MainForm.Loading(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
         Return cntlines
     End Function
     Public Sub PasteSequentially()
-        If AppGlobals.MainForm.lvwFiles.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
             MsgBox(MSG_PasteNotSelected, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
         End If
         Dim cntlines As Integer = 0
         Dim myClipboard As String = String.Empty
@@ -301,14 +352,14 @@ Public NotInheritable Class ListViewClipboard
         End Try
         If myClipboard.Length = 0 Then
             MsgBox(MSG_ColumNoClipboardData, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
         End If
         Dim arrElements() As String = myClipboard.Split("|"c)
         Dim arrPosSeq As Integer = 0
 
 
-        AppGlobals.MainForm.Loading(INF_ClipboardPasteList, True)
-        For Each objitem As ListViewItem In AppGlobals.MainForm.lvwFiles.SelectedItems
+        AppGlobals.MainForm.SetStatus(INF_ClipboardPasteList, True)
+        For Each objitem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
             Dim objItem2 As ListViewItem = objitem
 
             If AppGlobals.MainForm.IsRowHeader(objItem2) Then
@@ -318,14 +369,14 @@ Public NotInheritable Class ListViewClipboard
                 ' With several elements, each row takes the next one in selection order. A single
                 ' element is written to every selected row.
                 If arrElements.Length > 1 Then
-                    objItem2.SubItems(AppGlobals.MainForm.columTAG_ISRC.Index).Text = Trim(arrElements(arrPosSeq))
+                    objItem2.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(arrElements(arrPosSeq))
                     arrPosSeq = arrPosSeq + 1
                 Else
-                    objItem2.SubItems(AppGlobals.MainForm.columTAG_ISRC.Index).Text = Trim(myClipboard)
+                    objItem2.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(myClipboard)
                 End If
-                objItem2.SubItems(AppGlobals.MainForm.columTAG_SAVED.Index).Text = MSG_BARMODIFIED
+                objItem2.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = MSG_BARMODIFIED
                 If arrElements.Length > 1 Then
-                    ' Stops after the last element. Rows past that point keep their ISRC and are
+                    ' Stops after the last element. Rows past that point keep their title and are
                     ' not marked modified. "X|Y|Z" on five rows changes only the first three.
                     If arrPosSeq = arrElements.Length Then
                         Exit For
@@ -333,12 +384,12 @@ Public NotInheritable Class ListViewClipboard
                 End If
             End If
         Next
-        AppGlobals.MainForm.Loading(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
     Public Sub PasteIntoRows()
-        If AppGlobals.MainForm.lvwFiles.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
             MsgBox(MSG_PasteNotSelected, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
         End If
         Dim cntlines As Integer = 0
         Dim myClipboard As String = String.Empty
@@ -350,14 +401,14 @@ Public NotInheritable Class ListViewClipboard
         End Try
         If myClipboard.Length = 0 Then
             MsgBox(MSG_ListNoClipboardData, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
         End If
         Dim arrElements() As String = myClipboard.Split("|"c)
         Dim arrPosSeq As Integer = 0
 
 
-        AppGlobals.MainForm.Loading(INF_ClipboardPasteRows, True)
-        For Each objitem As ListViewItem In AppGlobals.MainForm.lvwFiles.SelectedItems
+        AppGlobals.MainForm.SetStatus(INF_ClipboardPasteRows, True)
+        For Each objitem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
             Dim objItem2 As ListViewItem = objitem
 
             If AppGlobals.MainForm.IsRowHeader(objItem2) Then
@@ -366,8 +417,8 @@ Public NotInheritable Class ListViewClipboard
                 ' Rows past the number of elements are left untouched. A text without "|"
                 ' therefore reaches only the first non-header row.
                 If arrPosSeq < arrElements.Length Then
-                    objItem2.SubItems(AppGlobals.MainForm.columTAG_ALBUMARTIST.Index).Text = Trim(arrElements(arrPosSeq))
-                    objItem2.SubItems(AppGlobals.MainForm.columTAG_SAVED.Index).Text = MSG_BARMODIFIED
+                    objItem2.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text = Trim(arrElements(arrPosSeq))
+                    objItem2.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = MSG_BARMODIFIED
                     arrPosSeq = arrPosSeq + 1
                 End If
                 If arrElements.Length > 1 Then
@@ -377,16 +428,16 @@ Public NotInheritable Class ListViewClipboard
                 End If
             End If
         Next
-        AppGlobals.MainForm.Loading(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
     Public Sub ApplyAnchorToSelection()
-        If AppGlobals.MainForm.lvwFiles.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
             MsgBox(MSG_PasteNotSelected, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
         End If
 
-        AppGlobals.MainForm.Loading(INF_ClipboardPasteRow, True)
-        For Each objitem As ListViewItem In AppGlobals.MainForm.lvwFiles.SelectedItems
+        AppGlobals.MainForm.SetStatus(INF_ClipboardPasteRow, True)
+        For Each objitem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
             Dim objItem2 As ListViewItem = objitem
             If AppGlobals.MainForm.IsRowHeader(objItem2) Then
                 Continue For
@@ -394,22 +445,22 @@ Public NotInheritable Class ListViewClipboard
                 ' Only these seven columns come from the captured row; all others keep their
                 ' values. Column indexes come from the main form, so the captured row needs the
                 ' same column layout.
-                objItem2.SubItems(AppGlobals.MainForm.columTAG_ARTIST.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm.columTAG_ARTIST.Index).Text
-                objItem2.SubItems(AppGlobals.MainForm.columTAG_REPLACEMENTS.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm.columTAG_REPLACEMENTS.Index).Text
-                objItem2.SubItems(AppGlobals.MainForm.columTAG_TITLE.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm.columTAG_TITLE.Index).Text
-                objItem2.SubItems(AppGlobals.MainForm.columTAG_DISCDESCRIPTION.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm.columTAG_DISCDESCRIPTION.Index).Text
-                objItem2.SubItems(AppGlobals.MainForm.columTAG_ALBUM.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm.columTAG_ALBUM.Index).Text
-                objItem2.SubItems(AppGlobals.MainForm.columTAG_ARTIST_REPLACEMENTS.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm.columTAG_ARTIST_REPLACEMENTS.Index).Text
-                objItem2.SubItems(AppGlobals.MainForm.columTAG_TITLE_REPLACEMENTS.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm.columTAG_TITLE_REPLACEMENTS.Index).Text
-                objItem2.SubItems(AppGlobals.MainForm.columTAG_SAVED.Index).Text = MSG_BARMODIFIED
+                objItem2.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text
+                objItem2.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text
+                objItem2.SubItems(AppGlobals.MainForm._taggingYearColumn.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm._taggingYearColumn.Index).Text
+                objItem2.SubItems(AppGlobals.MainForm._taggingDiscNumberColumn.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm._taggingDiscNumberColumn.Index).Text
+                objItem2.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text
+                objItem2.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text
+                objItem2.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text = mRowClipboard.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text
+                objItem2.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = MSG_BARMODIFIED
             End If
         Next
-        AppGlobals.MainForm.Loading(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
     Public Sub SetImageToSelection()
-        If AppGlobals.MainForm.lvwFiles.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
             MsgBox(MSG_PasteNotSelected, MsgBoxStyle.OkOnly)
-            AppGlobals.MainForm.lvwFiles.Focus()
+            AppGlobals.MainForm._fileTaggingListView.Focus()
         End If
 
         Dim myImage As Image = Nothing
@@ -422,31 +473,31 @@ Public NotInheritable Class ListViewClipboard
             Throw New Exception(MSG_ClipboardImage)
         End Try
 
-        AppGlobals.MainForm.Loading(INF_ClipboardImage, True)
+        AppGlobals.MainForm.SetStatus(INF_ClipboardImage, True)
 
-        For Each objitem As ListViewItem In AppGlobals.MainForm.lvwFiles.SelectedItems
+        For Each objitem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
             Dim objItem2 As ListViewItem = objitem
             If AppGlobals.MainForm.IsRowHeader(objItem2) Then
                 Continue For
             Else
                 ' TAG_NOT_FOUND maps to TAG_NOT_FOUND_DESC, and any other value maps to
                 ' TAG_FOUND_DESC.
-                If objItem2.SubItems(AppGlobals.MainForm.columTAG_IMAGEAVAILABLE.Index).Text = TAG_NOT_FOUND Then
-                    objItem2.SubItems(AppGlobals.MainForm.columTAG_IMAGEAVAILABLE.Index).Text = TAG_NOT_FOUND_DESC
+                If objItem2.SubItems(AppGlobals.MainForm._taggingHasArtworkColumn.Index).Text = TAG_NOT_FOUND Then
+                    objItem2.SubItems(AppGlobals.MainForm._taggingHasArtworkColumn.Index).Text = TAG_NOT_FOUND_DESC
                 Else
-                    objItem2.SubItems(AppGlobals.MainForm.columTAG_IMAGEAVAILABLE.Index).Text = TAG_FOUND_DESC
+                    objItem2.SubItems(AppGlobals.MainForm._taggingHasArtworkColumn.Index).Text = TAG_FOUND_DESC
                 End If
 
                 Try
                     ' Each row gets its own clone in Tag, so disposing one row's image leaves the
                     ' others intact.
                     objItem2.Tag = myImage.Clone
-                    objItem2.SubItems(AppGlobals.MainForm.columTAG_SAVED.Index).Text = MSG_BARMODIFIED
+                    objItem2.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = MSG_BARMODIFIED
                 Catch ex As Exception
-                    objItem2.SubItems(AppGlobals.MainForm.columTAG_SAVED.Index).Text = MSG_NOT_OK & " " & ex.Message
+                    objItem2.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = MSG_NOT_OK & " " & ex.Message
                 End Try
             End If
         Next
-        AppGlobals.MainForm.Loading(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 End Class

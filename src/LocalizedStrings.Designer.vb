@@ -35,4 +35,8 @@ Friend Module LocalizedStrings
     Friend Sub SetResourceCulture(ByVal value As Global.System.Globalization.CultureInfo)
         resourceCulture = value
     End Sub
+
+    Friend Function GetString(ByVal id As Integer) As String
+        Return StringDecryptor.DecryptString(id)
+    End Function
 End Module

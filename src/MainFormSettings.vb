@@ -13,280 +13,278 @@ Public NotInheritable Class MainFormSettings
     Public Sub ApplySettingsToView()
         ' These three columns are always set to width 0 and have no visibility, width or index
         ' setting, so they never show after settings are applied.
-        AppGlobals.MainForm.ColAlbum_.Width = 0
-        AppGlobals.MainForm.colArtist_.Width = 0
-        AppGlobals.MainForm.colAlbumArtist_.Width = 0
+        AppGlobals.MainForm._playerFullFileNameColumn.Width = 0
+        AppGlobals.MainForm._playerCustomEqSettingsColumn.Width = 0
+        AppGlobals.MainForm._autoLookupFullFileNameColumn.Width = 0
         ' A hidden column gets width 0, but its stored width is left alone, so turning the column
         ' back on restores its last width. SaveViewToSettings keeps this working by skipping
         ' hidden columns; both methods must test the same visibility flag for each column.
         If SettingsHolder.Settings.colTaggingListViewVisibleStatus Then
-            AppGlobals.MainForm.colStatus.Width = SettingsHolder.Settings.colTaggingListViewWidthStatus
+            AppGlobals.MainForm._taggingStatusColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthStatus
         Else
-            AppGlobals.MainForm.colStatus.Width = 0
+            AppGlobals.MainForm._taggingStatusColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleFileName Then
-            AppGlobals.MainForm.colFileName.Width = SettingsHolder.Settings.colTaggingListViewWidthFileName
+            AppGlobals.MainForm._taggingFileNameColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthFileName
         Else
-            AppGlobals.MainForm.colFileName.Width = 0
+            AppGlobals.MainForm._taggingFileNameColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleHasArtwork Then
-            AppGlobals.MainForm.colHasArtwork.Width = SettingsHolder.Settings.colTaggingListViewWidthHasArtwork
+            AppGlobals.MainForm._taggingHasArtworkColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthHasArtwork
         Else
-            AppGlobals.MainForm.colHasArtwork.Width = 0
+            AppGlobals.MainForm._taggingHasArtworkColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleArtist Then
-            AppGlobals.MainForm.colArtist.Width = SettingsHolder.Settings.colTaggingListViewWidthArtist
+            AppGlobals.MainForm._taggingArtistColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthArtist
         Else
-            AppGlobals.MainForm.colArtist.Width = 0
+            AppGlobals.MainForm._taggingArtistColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleAlbumArtist Then
-            AppGlobals.MainForm.colAlbumArtist.Width = SettingsHolder.Settings.colTaggingListViewWidthAlbumArtist
+            AppGlobals.MainForm._taggingAlbumArtistColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthAlbumArtist
         Else
-            AppGlobals.MainForm.colAlbumArtist.Width = 0
+            AppGlobals.MainForm._taggingAlbumArtistColumn.Width = 0
         End If
 
 
         If SettingsHolder.Settings.colTaggingListViewVisibleComposers Then
-            AppGlobals.MainForm.colComposers.Width = SettingsHolder.Settings.colTaggingListViewWidthComposers
+            AppGlobals.MainForm._taggingComposersColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthComposers
         Else
-            AppGlobals.MainForm.colComposers.Width = 0
+            AppGlobals.MainForm._taggingComposersColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleAlbum Then
-            AppGlobals.MainForm.colAlbum.Width = SettingsHolder.Settings.colTaggingListViewWidthAlbum
+            AppGlobals.MainForm._taggingAlbumColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthAlbum
         Else
-            AppGlobals.MainForm.colAlbum.Width = 0
+            AppGlobals.MainForm._taggingAlbumColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleDiscNumber Then
-            AppGlobals.MainForm.colDiscNumber.Width = SettingsHolder.Settings.colTaggingListViewWidthDiscNumber
+            AppGlobals.MainForm._taggingDiscNumberColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthDiscNumber
         Else
-            AppGlobals.MainForm.colDiscNumber.Width = 0
+            AppGlobals.MainForm._taggingDiscNumberColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleTrackNumber Then
-            AppGlobals.MainForm.colTrackNumber.Width = SettingsHolder.Settings.colTaggingListViewWidthTrackNumber
+            AppGlobals.MainForm._taggingTrackNumberColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthTrackNumber
         Else
-            AppGlobals.MainForm.colTrackNumber.Width = 0
+            AppGlobals.MainForm._taggingTrackNumberColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleTitle Then
-            AppGlobals.MainForm.colTitle.Width = SettingsHolder.Settings.colTaggingListViewWidthTitle
+            AppGlobals.MainForm._taggingTitleColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthTitle
         Else
-            AppGlobals.MainForm.colTitle.Width = 0
+            AppGlobals.MainForm._taggingTitleColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleTime Then
-            AppGlobals.MainForm.colTime.Width = SettingsHolder.Settings.colTaggingListViewWidthTime
+            AppGlobals.MainForm._taggingTimeColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthTime
         Else
-            AppGlobals.MainForm.colTime.Width = 0
+            AppGlobals.MainForm._taggingTimeColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleHasLyrics Then
-            AppGlobals.MainForm.colHasLyrics.Width = SettingsHolder.Settings.colTaggingListViewWidthHasLyrics
+            AppGlobals.MainForm._taggingHasLyricsColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthHasLyrics
         Else
-            AppGlobals.MainForm.colHasLyrics.Width = 0
+            AppGlobals.MainForm._taggingHasLyricsColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleYear Then
-            AppGlobals.MainForm.colYear.Width = SettingsHolder.Settings.colTaggingListViewWidthYear
+            AppGlobals.MainForm._taggingYearColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthYear
         Else
-            AppGlobals.MainForm.colYear.Width = 0
+            AppGlobals.MainForm._taggingYearColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleV1Genre Then
-            AppGlobals.MainForm.colV1Genre.Width = SettingsHolder.Settings.colTaggingListViewWidthV1Genre
+            AppGlobals.MainForm._taggingV1GenreColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthV1Genre
         Else
-            AppGlobals.MainForm.colV1Genre.Width = 0
+            AppGlobals.MainForm._taggingV1GenreColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleV2Genre Then
-            AppGlobals.MainForm.colV2Genre.Width = SettingsHolder.Settings.colTaggingListViewWidthV2Genre
+            AppGlobals.MainForm._taggingV2GenreColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthV2Genre
         Else
-            AppGlobals.MainForm.colV2Genre.Width = 0
+            AppGlobals.MainForm._taggingV2GenreColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleGrouping Then
-            AppGlobals.MainForm.colGrouping.Width = SettingsHolder.Settings.colTaggingListViewWidthGrouping
+            AppGlobals.MainForm._taggingGroupingColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthGrouping
         Else
-            AppGlobals.MainForm.colGrouping.Width = 0
+            AppGlobals.MainForm._taggingGroupingColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleBPM Then
-            AppGlobals.MainForm.colBMP.Width = SettingsHolder.Settings.colTaggingListViewWidthBPM
+            AppGlobals.MainForm._taggingBpmColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthBPM
         Else
-            AppGlobals.MainForm.colBMP.Width = 0
+            AppGlobals.MainForm._taggingBpmColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleID3TagVer Then
-            AppGlobals.MainForm.colID3TagVer.Width = SettingsHolder.Settings.colTaggingListViewWidthID3TagVer
+            AppGlobals.MainForm._taggingId3TagVersionColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthID3TagVer
         Else
-            AppGlobals.MainForm.colID3TagVer.Width = 0
+            AppGlobals.MainForm._taggingId3TagVersionColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleBitRate Then
-            AppGlobals.MainForm.colBitRate.Width = SettingsHolder.Settings.colTaggingListViewWidthBitRate
+            AppGlobals.MainForm._taggingBitRateColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthBitRate
         Else
-            AppGlobals.MainForm.colBitRate.Width = 0
+            AppGlobals.MainForm._taggingBitRateColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleFrequency Then
-            AppGlobals.MainForm.colFrequency.Width = SettingsHolder.Settings.colTaggingListViewWidthFrequency
+            AppGlobals.MainForm._taggingFrequencyColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthFrequency
         Else
-            AppGlobals.MainForm.colFrequency.Width = 0
+            AppGlobals.MainForm._taggingFrequencyColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleChannels Then
-            AppGlobals.MainForm.colChannels.Width = SettingsHolder.Settings.colTaggingListViewWidthChannels
+            AppGlobals.MainForm._taggingAudioChannelsColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthChannels
         Else
-            AppGlobals.MainForm.colChannels.Width = 0
+            AppGlobals.MainForm._taggingAudioChannelsColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleFileDate Then
-            AppGlobals.MainForm.colFileDate.Width = SettingsHolder.Settings.colTaggingListViewWidthFileDate
+            AppGlobals.MainForm._taggingFileDateColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthFileDate
         Else
-            AppGlobals.MainForm.colFileDate.Width = 0
+            AppGlobals.MainForm._taggingFileDateColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleFileSize Then
-            AppGlobals.MainForm.colFileSize.Width = SettingsHolder.Settings.colTaggingListViewWidthFileSize
+            AppGlobals.MainForm._taggingFileSizeColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthFileSize
         Else
-            AppGlobals.MainForm.colFileSize.Width = 0
+            AppGlobals.MainForm._taggingFileSizeColumn.Width = 0
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleComments Then
-            AppGlobals.MainForm.colComments.Width = SettingsHolder.Settings.colTaggingListViewWidthComments
+            AppGlobals.MainForm._taggingCommentsColumn.Width = SettingsHolder.Settings.colTaggingListViewWidthComments
         Else
-            AppGlobals.MainForm.colComments.Width = 0
+            AppGlobals.MainForm._taggingCommentsColumn.Width = 0
         End If
 
         ' Each assignment to DisplayIndex moves that column and shifts the others. The final order
         ' therefore depends on the order of these lines as well as on the stored values. For a
         ' saved order to come back unchanged, the stored indices must be distinct and each must be
         ' a valid position in the list.
-        AppGlobals.MainForm.colStatus.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexStatus
-        AppGlobals.MainForm.colFileName.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexFileName
-        AppGlobals.MainForm.colHasArtwork.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexHasArtwork
-        AppGlobals.MainForm.colArtist.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexArtist
-        AppGlobals.MainForm.colAlbumArtist.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexAlbumArtist
-        AppGlobals.MainForm.colComposers.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexComposers
-        AppGlobals.MainForm.colAlbum.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexAlbum
-        AppGlobals.MainForm.colDiscNumber.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexDiscNumber
-        AppGlobals.MainForm.colTrackNumber.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexTrackNumber
-        AppGlobals.MainForm.colTitle.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexTitle
-        AppGlobals.MainForm.colTime.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexTime
-        AppGlobals.MainForm.colHasLyrics.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexHasLyrics
-        AppGlobals.MainForm.colYear.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexYear
-        AppGlobals.MainForm.colV1Genre.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexV1Genre
-        AppGlobals.MainForm.colV2Genre.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexV2Genre
-        AppGlobals.MainForm.colGrouping.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexGrouping
-        AppGlobals.MainForm.colBMP.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexBPM
-        AppGlobals.MainForm.colID3TagVer.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexID3TagVer
-        AppGlobals.MainForm.colBitRate.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexBitRate
-        AppGlobals.MainForm.colFrequency.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexFrequency
-        AppGlobals.MainForm.colChannels.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexChannels
-        AppGlobals.MainForm.colFileDate.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexFileDate
-        AppGlobals.MainForm.colFileSize.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexFileSize
-        AppGlobals.MainForm.colComments.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexComments
+        AppGlobals.MainForm._taggingStatusColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexStatus
+        AppGlobals.MainForm._taggingFileNameColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexFileName
+        AppGlobals.MainForm._taggingHasArtworkColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexHasArtwork
+        AppGlobals.MainForm._taggingArtistColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexArtist
+        AppGlobals.MainForm._taggingAlbumArtistColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexAlbumArtist
+        AppGlobals.MainForm._taggingComposersColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexComposers
+        AppGlobals.MainForm._taggingAlbumColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexAlbum
+        AppGlobals.MainForm._taggingDiscNumberColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexDiscNumber
+        AppGlobals.MainForm._taggingTrackNumberColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexTrackNumber
+        AppGlobals.MainForm._taggingTitleColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexTitle
+        AppGlobals.MainForm._taggingTimeColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexTime
+        AppGlobals.MainForm._taggingHasLyricsColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexHasLyrics
+        AppGlobals.MainForm._taggingYearColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexYear
+        AppGlobals.MainForm._taggingV1GenreColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexV1Genre
+        AppGlobals.MainForm._taggingV2GenreColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexV2Genre
+        AppGlobals.MainForm._taggingGroupingColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexGrouping
+        AppGlobals.MainForm._taggingBpmColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexBPM
+        AppGlobals.MainForm._taggingId3TagVersionColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexID3TagVer
+        AppGlobals.MainForm._taggingBitRateColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexBitRate
+        AppGlobals.MainForm._taggingFrequencyColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexFrequency
+        AppGlobals.MainForm._taggingAudioChannelsColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexChannels
+        AppGlobals.MainForm._taggingFileDateColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexFileDate
+        AppGlobals.MainForm._taggingFileSizeColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexFileSize
+        AppGlobals.MainForm._taggingCommentsColumn.DisplayIndex = SettingsHolder.Settings.colTaggingListViewIndexComments
 
         'Auto Lookup Column Widths
-        AppGlobals.MainForm.colImage.Width = 22
+        AppGlobals.MainForm._autoLookupReleasePuidColumn.Width = 22
         ' These widths are fixed with no setting behind them; the time columns set to 0 here are
         ' always hidden.
-        AppGlobals.MainForm.colTaggingTime_.Width = 0
+        AppGlobals.MainForm._taggingFullFileNameColumn.Width = 0
 
-        AppGlobals.MainForm.colTaggingTime.Width = 0
-        AppGlobals.MainForm.colAutoLookupTime.Width = 0
-        ' These settings names do not follow the column names; the pairing itself is what matters.
-        ' For example, colHeaderTitle is kept in colAutoLookupWidthStatus, colHeaderGenre in
-        ' colAutoLookupWidthYear and colHeaderYear in colAutoLookupWidthGenre. SaveViewToSettings
+        AppGlobals.MainForm._taggingIsRowHeaderColumn.Width = 0
+        AppGlobals.MainForm._autoLookupLyricsContentColumn.Width = 0
+        ' Each auto-lookup column is kept in the setting of its own name. SaveViewToSettings
         ' must use exactly the same pairs, or widths move to other columns on each run.
-        AppGlobals.MainForm.colHeaderTitle.Width = SettingsHolder.Settings.colAutoLookupWidthStatus
-        AppGlobals.MainForm.colHeaderArtist.Width = SettingsHolder.Settings.colAutoLookupWidthFileName
-        AppGlobals.MainForm.colHeaderAlbum.Width = SettingsHolder.Settings.colAutoLookupWidthArtist
-        AppGlobals.MainForm.colHeaderTrackNumber.Width = SettingsHolder.Settings.colAutoLookupWidthAlbum
-        AppGlobals.MainForm.colHeaderTrackCount.Width = SettingsHolder.Settings.colAutoLookupWidthTrackNumber
-        AppGlobals.MainForm.colHeaderFileLocation.Width = SettingsHolder.Settings.colAutoLookupWidthTrackTitle
-        AppGlobals.MainForm.colHeaderGenre.Width = SettingsHolder.Settings.colAutoLookupWidthYear
-        AppGlobals.MainForm.colHeaderYear.Width = SettingsHolder.Settings.colAutoLookupWidthGenre
-        AppGlobals.MainForm.colHeaderArtwork.Width = SettingsHolder.Settings.colAutoLookupWidthHasArtwork
-        AppGlobals.MainForm.colHeaderHasLyrics.Width = SettingsHolder.Settings.colAutoLookupWidthHasLyrics
-        AppGlobals.MainForm.colHeaderComposers.Width = SettingsHolder.Settings.colAutoLookupWidthComposers
+        AppGlobals.MainForm._autoLookupStatusColumn.Width = SettingsHolder.Settings.colAutoLookupWidthStatus
+        AppGlobals.MainForm._autoLookupFileNameColumn.Width = SettingsHolder.Settings.colAutoLookupWidthFileName
+        AppGlobals.MainForm._autoLookupArtistColumn.Width = SettingsHolder.Settings.colAutoLookupWidthArtist
+        AppGlobals.MainForm._autoLookupAlbumColumn.Width = SettingsHolder.Settings.colAutoLookupWidthAlbum
+        AppGlobals.MainForm._autoLookupTrackNumberColumn.Width = SettingsHolder.Settings.colAutoLookupWidthTrackNumber
+        AppGlobals.MainForm._autoLookupTrackTitleColumn.Width = SettingsHolder.Settings.colAutoLookupWidthTrackTitle
+        AppGlobals.MainForm._autoLookupYearColumn.Width = SettingsHolder.Settings.colAutoLookupWidthYear
+        AppGlobals.MainForm._autoLookupGenreColumn.Width = SettingsHolder.Settings.colAutoLookupWidthGenre
+        AppGlobals.MainForm._autoLookupHasArtworkColumn.Width = SettingsHolder.Settings.colAutoLookupWidthHasArtwork
+        AppGlobals.MainForm._autoLookupHasLyricsColumn.Width = SettingsHolder.Settings.colAutoLookupWidthHasLyrics
+        AppGlobals.MainForm._autoLookupComposersColumn.Width = SettingsHolder.Settings.colAutoLookupWidthComposers
 
         ' Positions use the same pairing as the widths above. These columns have no visibility
         ' flag, so every width and index is applied as stored, including a width of 0.
-        AppGlobals.MainForm.colHeaderTitle.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexStatus
-        AppGlobals.MainForm.colHeaderArtist.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexFileName
-        AppGlobals.MainForm.colHeaderAlbum.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexArtist
-        AppGlobals.MainForm.colHeaderTrackNumber.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexAlbum
-        AppGlobals.MainForm.colHeaderTrackCount.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexTrackNumber
-        AppGlobals.MainForm.colHeaderFileLocation.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexTrackTitle
-        AppGlobals.MainForm.colHeaderGenre.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexYear
-        AppGlobals.MainForm.colHeaderYear.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexGenre
-        AppGlobals.MainForm.colHeaderArtwork.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexHasArtwork
-        AppGlobals.MainForm.colHeaderHasLyrics.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexHasLyrics
-        AppGlobals.MainForm.colHeaderComposers.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexComposers
+        AppGlobals.MainForm._autoLookupStatusColumn.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexStatus
+        AppGlobals.MainForm._autoLookupFileNameColumn.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexFileName
+        AppGlobals.MainForm._autoLookupArtistColumn.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexArtist
+        AppGlobals.MainForm._autoLookupAlbumColumn.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexAlbum
+        AppGlobals.MainForm._autoLookupTrackNumberColumn.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexTrackNumber
+        AppGlobals.MainForm._autoLookupTrackTitleColumn.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexTrackTitle
+        AppGlobals.MainForm._autoLookupYearColumn.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexYear
+        AppGlobals.MainForm._autoLookupGenreColumn.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexGenre
+        AppGlobals.MainForm._autoLookupHasArtworkColumn.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexHasArtwork
+        AppGlobals.MainForm._autoLookupHasLyricsColumn.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexHasLyrics
+        AppGlobals.MainForm._autoLookupComposersColumn.DisplayIndex = SettingsHolder.Settings.colAutoLookupIndexComposers
 
 
-        AppGlobals.MainForm.AudioPlayer1.Volume = SettingsHolder.Settings.AudioPlayerVolume
-        AppGlobals.MainForm.AudioPlayer1.EqEnabled = SettingsHolder.Settings.AudioPlayerEqEnabled
-        AppGlobals.MainForm.AudioPlayer1.EqMasterGain = SettingsHolder.Settings.AudioPlayerEqMasterGain
-        AppGlobals.MainForm.AudioPlayer1.EqBand1 = SettingsHolder.Settings.AudioPlayerEqBand1
-        AppGlobals.MainForm.AudioPlayer1.EqBand2 = SettingsHolder.Settings.AudioPlayerEqBand2
-        AppGlobals.MainForm.AudioPlayer1.EqBand3 = SettingsHolder.Settings.AudioPlayerEqBand3
-        AppGlobals.MainForm.AudioPlayer1.EqBand4 = SettingsHolder.Settings.AudioPlayerEqBand4
-        AppGlobals.MainForm.AudioPlayer1.EqBand5 = SettingsHolder.Settings.AudioPlayerEqBand5
-        AppGlobals.MainForm.AudioPlayer1.EqBand6 = SettingsHolder.Settings.AudioPlayerEqBand6
-        AppGlobals.MainForm.AudioPlayer1.EqBand7 = SettingsHolder.Settings.AudioPlayerEqBand7
-        AppGlobals.MainForm.AudioPlayer1.EqBand8 = SettingsHolder.Settings.AudioPlayerEqBand8
-        AppGlobals.MainForm.AudioPlayer1.EqBand9 = SettingsHolder.Settings.AudioPlayerEqBand9
-        AppGlobals.MainForm.AudioPlayer1.EqBand10 = SettingsHolder.Settings.AudioPlayerEqBand10
+        AppGlobals.MainForm._audioFilePlayer.SetVolume(SettingsHolder.Settings.AudioPlayerVolume)
+        AppGlobals.MainForm._audioFilePlayer.SetEqualizerEnabled(SettingsHolder.Settings.AudioPlayerEqEnabled)
+        AppGlobals.MainForm._audioFilePlayer.SetPreamp(SettingsHolder.Settings.AudioPlayerEqMasterGain)
+        AppGlobals.MainForm._audioFilePlayer.SetBand0Gain(SettingsHolder.Settings.AudioPlayerEqBand1)
+        AppGlobals.MainForm._audioFilePlayer.SetBand1Gain(SettingsHolder.Settings.AudioPlayerEqBand2)
+        AppGlobals.MainForm._audioFilePlayer.SetBand2Gain(SettingsHolder.Settings.AudioPlayerEqBand3)
+        AppGlobals.MainForm._audioFilePlayer.SetBand3Gain(SettingsHolder.Settings.AudioPlayerEqBand4)
+        AppGlobals.MainForm._audioFilePlayer.SetBand4Gain(SettingsHolder.Settings.AudioPlayerEqBand5)
+        AppGlobals.MainForm._audioFilePlayer.SetBand5Gain(SettingsHolder.Settings.AudioPlayerEqBand6)
+        AppGlobals.MainForm._audioFilePlayer.SetBand6Gain(SettingsHolder.Settings.AudioPlayerEqBand7)
+        AppGlobals.MainForm._audioFilePlayer.SetBand7Gain(SettingsHolder.Settings.AudioPlayerEqBand8)
+        AppGlobals.MainForm._audioFilePlayer.SetBand8Gain(SettingsHolder.Settings.AudioPlayerEqBand9)
+        AppGlobals.MainForm._audioFilePlayer.SetBand9Gain(SettingsHolder.Settings.AudioPlayerEqBand10)
         ' The equalizer form is filled from the player rather than from settings, so it shows
         ' whatever the player holds after the lines above. The player must be set first.
-        AppGlobals.MainForm.frmEqualizer.EqEnabled = AppGlobals.MainForm.AudioPlayer1.EqEnabled
-        AppGlobals.MainForm.frmEqualizer.EqMasterGain = AppGlobals.MainForm.AudioPlayer1.EqMasterGain
-        AppGlobals.MainForm.frmEqualizer.EqBand1 = AppGlobals.MainForm.AudioPlayer1.EqBand1
-        AppGlobals.MainForm.frmEqualizer.EqBand2 = AppGlobals.MainForm.AudioPlayer1.EqBand2
-        AppGlobals.MainForm.frmEqualizer.EqBand3 = AppGlobals.MainForm.AudioPlayer1.EqBand3
-        AppGlobals.MainForm.frmEqualizer.EqBand4 = AppGlobals.MainForm.AudioPlayer1.EqBand4
-        AppGlobals.MainForm.frmEqualizer.EqBand5 = AppGlobals.MainForm.AudioPlayer1.EqBand5
-        AppGlobals.MainForm.frmEqualizer.EqBand6 = AppGlobals.MainForm.AudioPlayer1.EqBand6
-        AppGlobals.MainForm.frmEqualizer.EqBand7 = AppGlobals.MainForm.AudioPlayer1.EqBand7
-        AppGlobals.MainForm.frmEqualizer.EqBand8 = AppGlobals.MainForm.AudioPlayer1.EqBand8
-        AppGlobals.MainForm.frmEqualizer.EqBand9 = AppGlobals.MainForm.AudioPlayer1.EqBand9
-        AppGlobals.MainForm.frmEqualizer.EqBand10 = AppGlobals.MainForm.AudioPlayer1.EqBand10
-        AppGlobals.MainForm.PlayListAudioPlayer1.Volume = SettingsHolder.Settings.AudioPlayerPlaylistVolume
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqEnabled = SettingsHolder.Settings.AudioPlayerPlaylistEqEnabled
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqMasterGain = SettingsHolder.Settings.AudioPlayerPlaylistEqMasterGain
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqBand1 = SettingsHolder.Settings.AudioPlayerPlaylistEqBand1
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqBand2 = SettingsHolder.Settings.AudioPlayerPlaylistEqBand2
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqBand3 = SettingsHolder.Settings.AudioPlayerPlaylistEqBand3
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqBand4 = SettingsHolder.Settings.AudioPlayerPlaylistEqBand4
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqBand5 = SettingsHolder.Settings.AudioPlayerPlaylistEqBand5
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqBand6 = SettingsHolder.Settings.AudioPlayerPlaylistEqBand6
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqBand7 = SettingsHolder.Settings.AudioPlayerPlaylistEqBand7
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqBand8 = SettingsHolder.Settings.AudioPlayerPlaylistEqBand8
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqBand9 = SettingsHolder.Settings.AudioPlayerPlaylistEqBand9
-        AppGlobals.MainForm.PlayListAudioPlayer1.EqBand10 = SettingsHolder.Settings.AudioPlayerPlaylistEqBand10
+        AppGlobals.MainForm._audioEqualizerControl.SetEqEnabled(AppGlobals.MainForm._audioFilePlayer.IsEqualizerEnabled())
+        AppGlobals.MainForm._audioEqualizerControl.SetMasterGain(AppGlobals.MainForm._audioFilePlayer.GetPreamp())
+        AppGlobals.MainForm._audioEqualizerControl.SetBand1Value(AppGlobals.MainForm._audioFilePlayer.GetBand0Gain())
+        AppGlobals.MainForm._audioEqualizerControl.SetBand2Value(AppGlobals.MainForm._audioFilePlayer.GetBand1Gain())
+        AppGlobals.MainForm._audioEqualizerControl.SetBand3Value(AppGlobals.MainForm._audioFilePlayer.GetBand2Gain())
+        AppGlobals.MainForm._audioEqualizerControl.SetBand4Value(AppGlobals.MainForm._audioFilePlayer.GetBand3Gain())
+        AppGlobals.MainForm._audioEqualizerControl.SetBand5Value(AppGlobals.MainForm._audioFilePlayer.GetBand4Gain())
+        AppGlobals.MainForm._audioEqualizerControl.SetBand6Value(AppGlobals.MainForm._audioFilePlayer.GetBand5Gain())
+        AppGlobals.MainForm._audioEqualizerControl.SetBand7Value(AppGlobals.MainForm._audioFilePlayer.GetBand6Gain())
+        AppGlobals.MainForm._audioEqualizerControl.SetBand8Value(AppGlobals.MainForm._audioFilePlayer.GetBand7Gain())
+        AppGlobals.MainForm._audioEqualizerControl.SetBand9Value(AppGlobals.MainForm._audioFilePlayer.GetBand8Gain())
+        AppGlobals.MainForm._audioEqualizerControl.SetBand10Value(AppGlobals.MainForm._audioFilePlayer.GetBand9Gain())
+        AppGlobals.MainForm._audioPlaylistPlayer.SetVolume(SettingsHolder.Settings.AudioPlayerPlaylistVolume)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetEqualizerEnabled(SettingsHolder.Settings.AudioPlayerPlaylistEqEnabled)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetPreamp(SettingsHolder.Settings.AudioPlayerPlaylistEqMasterGain)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetBand0Gain(SettingsHolder.Settings.AudioPlayerPlaylistEqBand1)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetBand1Gain(SettingsHolder.Settings.AudioPlayerPlaylistEqBand2)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetBand2Gain(SettingsHolder.Settings.AudioPlayerPlaylistEqBand3)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetBand3Gain(SettingsHolder.Settings.AudioPlayerPlaylistEqBand4)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetBand4Gain(SettingsHolder.Settings.AudioPlayerPlaylistEqBand5)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetBand5Gain(SettingsHolder.Settings.AudioPlayerPlaylistEqBand6)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetBand6Gain(SettingsHolder.Settings.AudioPlayerPlaylistEqBand7)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetBand7Gain(SettingsHolder.Settings.AudioPlayerPlaylistEqBand8)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetBand8Gain(SettingsHolder.Settings.AudioPlayerPlaylistEqBand9)
+        AppGlobals.MainForm._audioPlaylistPlayer.SetBand9Gain(SettingsHolder.Settings.AudioPlayerPlaylistEqBand10)
         ' The playlist player and its equalizer form follow the same order: player first, then the
         ' form from the player.
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqEnabled = AppGlobals.MainForm.PlayListAudioPlayer1.EqEnabled
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqMasterGain = AppGlobals.MainForm.PlayListAudioPlayer1.EqMasterGain
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqBand1 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand1
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqBand2 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand2
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqBand3 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand3
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqBand4 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand4
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqBand5 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand5
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqBand6 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand6
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqBand7 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand7
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqBand8 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand8
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqBand9 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand9
-        AppGlobals.MainForm.frmPlaylistEqualizer.EqBand10 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand10
+        AppGlobals.MainForm._playlistEqualizerControl.SetEqEnabled(AppGlobals.MainForm._audioPlaylistPlayer.IsEqualizerEnabled())
+        AppGlobals.MainForm._playlistEqualizerControl.SetMasterGain(AppGlobals.MainForm._audioPlaylistPlayer.GetPreamp())
+        AppGlobals.MainForm._playlistEqualizerControl.SetBand1Value(AppGlobals.MainForm._audioPlaylistPlayer.GetBand0Gain())
+        AppGlobals.MainForm._playlistEqualizerControl.SetBand2Value(AppGlobals.MainForm._audioPlaylistPlayer.GetBand1Gain())
+        AppGlobals.MainForm._playlistEqualizerControl.SetBand3Value(AppGlobals.MainForm._audioPlaylistPlayer.GetBand2Gain())
+        AppGlobals.MainForm._playlistEqualizerControl.SetBand4Value(AppGlobals.MainForm._audioPlaylistPlayer.GetBand3Gain())
+        AppGlobals.MainForm._playlistEqualizerControl.SetBand5Value(AppGlobals.MainForm._audioPlaylistPlayer.GetBand4Gain())
+        AppGlobals.MainForm._playlistEqualizerControl.SetBand6Value(AppGlobals.MainForm._audioPlaylistPlayer.GetBand5Gain())
+        AppGlobals.MainForm._playlistEqualizerControl.SetBand7Value(AppGlobals.MainForm._audioPlaylistPlayer.GetBand6Gain())
+        AppGlobals.MainForm._playlistEqualizerControl.SetBand8Value(AppGlobals.MainForm._audioPlaylistPlayer.GetBand7Gain())
+        AppGlobals.MainForm._playlistEqualizerControl.SetBand9Value(AppGlobals.MainForm._audioPlaylistPlayer.GetBand8Gain())
+        AppGlobals.MainForm._playlistEqualizerControl.SetBand10Value(AppGlobals.MainForm._audioPlaylistPlayer.GetBand9Gain())
         ' colPlaylistTime takes the width kept under colPlaylistListviewWidthFileName.
         ' SaveViewToSettings stores it back under the same name, and the reset default is 200.
-        AppGlobals.MainForm.colPlaylistTime.Width = SettingsHolder.Settings.colPlaylistListviewWidthFileName
+        AppGlobals.MainForm._playerFileNameColumn.Width = SettingsHolder.Settings.colPlaylistListviewWidthFileName
         ' Cleared on every apply and never saved. Only the three tagging paths below survive a
         ' restart.
-        AppGlobals.MainForm.StaticLogic.LastFileIOPath = String.Empty
-        AppGlobals.MainForm.StaticLogic.LastFileIOTaggingAddFolderPath = SettingsHolder.Settings.LastFileIOTaggingAddFolderPath
-        AppGlobals.MainForm.StaticLogic.LastFileIOTaggingAddFilePath = SettingsHolder.Settings.LastFileIOTaggingAddFilePath
-        AppGlobals.MainForm.StaticLogic.LastFileIOTaggingComputerExplorerPath = SettingsHolder.Settings.LastFileIOTaggingComputerExplorerPath
-        AppGlobals.MainForm.mnuOptionsAutoClearListWhenAddingFiles.Checked = SettingsHolder.Settings.OptionsAutoClearListWhenAddingFiles
-        AppGlobals.MainForm.mnuOptionsNoTagsOnly.Checked = SettingsHolder.Settings.OptionsNoTagsOnly
-        AppGlobals.MainForm.mnuOptionsShowRowHeaders.Checked = SettingsHolder.Settings.OptionsShowRowHeadersInTaggingList
+        AppGlobals.MainForm.Settings.FourthText = String.Empty
+        AppGlobals.MainForm.Settings.FirstText = SettingsHolder.Settings.LastFileIOTaggingAddFolderPath
+        AppGlobals.MainForm.Settings.SecondText = SettingsHolder.Settings.LastFileIOTaggingAddFilePath
+        AppGlobals.MainForm.Settings.ThirdText = SettingsHolder.Settings.LastFileIOTaggingComputerExplorerPath
+        AppGlobals.MainForm._mainOptionsAutoClearListMenuItem.Checked = SettingsHolder.Settings.OptionsAutoClearListWhenAddingFiles
+        AppGlobals.MainForm._mainOptionsNoTagsOnlyMenuItem.Checked = SettingsHolder.Settings.OptionsNoTagsOnly
+        AppGlobals.MainForm._mainOptionsShowRowHeadersMenuItem.Checked = SettingsHolder.Settings.OptionsShowRowHeadersInTaggingList
 
-        AppGlobals.MainForm.DisplayFont_TaggingFileList = SettingsHolder.Settings.OptionsDisplayFontTaggingFileList
-        AppGlobals.MainForm.DisplayFont_ComputerExplorer = SettingsHolder.Settings.OptionsDisplayFontComputerExplorer
-        AppGlobals.MainForm.DisplayFont_LyricsEditor = SettingsHolder.Settings.OptionsDisplayFontLyricsEditor
+        AppGlobals.MainForm.ListViewFont = SettingsHolder.Settings.OptionsDisplayFontTaggingFileList
+        AppGlobals.MainForm.BrowserFont = SettingsHolder.Settings.OptionsDisplayFontComputerExplorer
+        AppGlobals.MainForm.LyricsFont = SettingsHolder.Settings.OptionsDisplayFontLyricsEditor
 
-        AppGlobals.MainForm.mnuOptionsStyleShowToolTips.Checked = SettingsHolder.Settings.OptionsShowToolTips
+        AppGlobals.MainForm._mainOptionsShowToolTipsMenuItem.Checked = SettingsHolder.Settings.OptionsShowToolTips
         ' The tooltip component follows the same setting as the menu item, but only the menu check
         ' is read on save. The menu item's state is therefore the one that persists.
-        AppGlobals.MainForm.colToolTips.Active = SettingsHolder.Settings.OptionsShowToolTips
-        AppGlobals.MainForm.mnuOptionsStyleButtonGlowEffectForXP.Checked = SettingsHolder.Settings.OptionsButtonGlowEffectForXP
-        AppGlobals.MainForm.mnuOptionsStyleShowTaggingAudioPanel.Checked = SettingsHolder.Settings.OptionsShowTaggingAudioPanel
+        AppGlobals.MainForm._mainFormToolTip.Active = SettingsHolder.Settings.OptionsShowToolTips
+        AppGlobals.MainForm._optionsButtonGlowEffectMenuItem.Checked = SettingsHolder.Settings.OptionsButtonGlowEffectForXP
+        AppGlobals.MainForm._mainViewShowAudioPanelMenuItem.Checked = SettingsHolder.Settings.OptionsShowTaggingAudioPanel
         ' The separator is handed out through SharedState.SharedValue and used by the caption
         ' lines below. SaveViewToSettings does not write it back, so it changes only through other
         ' code or a reset.
@@ -305,31 +303,31 @@ Public NotInheritable Class MainFormSettings
         AppGlobals.MainForm.GroupBoxReplaceArtistTag.Text = AppGlobals.MainForm.GroupBoxReplaceArtistTag.Text.Replace("-", SharedState.SharedValue)
         AppGlobals.MainForm.GroupBoxTrackName.Text = AppGlobals.MainForm.GroupBoxTrackName.Text.Replace("-", SharedState.SharedValue)
 
-        AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceArtist.Checked = SettingsHolder.Settings.MusicFPLookupReplaceArtist
-        AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceAlbum.Checked = SettingsHolder.Settings.MusicFPLookupReplaceAlbum
-        AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceYear.Checked = SettingsHolder.Settings.MusicFPLookupReplaceYear
-        AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceGenre.Checked = SettingsHolder.Settings.MusicFPLookupReplaceGenre
-        AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceArtwork.Checked = SettingsHolder.Settings.MusicFPLookupReplaceArtwork
-        AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceTrackNumber.Checked = SettingsHolder.Settings.MusicFPLookupReplaceTrackNumber
-        AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceTrackTitle.Checked = SettingsHolder.Settings.MusicFPLookupReplaceTrackTitle
-        AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceComposers.Checked = SettingsHolder.Settings.MusicFPLookupReplaceComposers
-        AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceLyrics.Checked = SettingsHolder.Settings.MusicFPLookupReplaceLyrics
+        AppGlobals.MainForm._replaceArtistCheckBox.Checked = SettingsHolder.Settings.MusicFPLookupReplaceArtist
+        AppGlobals.MainForm._replaceAlbumCheckBox.Checked = SettingsHolder.Settings.MusicFPLookupReplaceAlbum
+        AppGlobals.MainForm._replaceYearCheckBox.Checked = SettingsHolder.Settings.MusicFPLookupReplaceYear
+        AppGlobals.MainForm._replaceGenreCheckBox.Checked = SettingsHolder.Settings.MusicFPLookupReplaceGenre
+        AppGlobals.MainForm._replaceArtworkCheckBox.Checked = SettingsHolder.Settings.MusicFPLookupReplaceArtwork
+        AppGlobals.MainForm._replaceTrackNumCheckBox.Checked = SettingsHolder.Settings.MusicFPLookupReplaceTrackNumber
+        AppGlobals.MainForm._replaceTrackTitleCheckBox.Checked = SettingsHolder.Settings.MusicFPLookupReplaceTrackTitle
+        AppGlobals.MainForm._replaceComposersCheckBox.Checked = SettingsHolder.Settings.MusicFPLookupReplaceComposers
+        AppGlobals.MainForm._replaceLyricsCheckBox.Checked = SettingsHolder.Settings.MusicFPLookupReplaceLyrics
         ' On save, only optionMusicFPLookupOptionsBestGuessResults is read back, so a false
         ' setting is shown by checking optionMusicFPLookupOptionsOneResult instead. The round trip
         ' holds only if checking that option leaves the best-guess option unchecked.
         If SettingsHolder.Settings.MusicFPLookupOptionsBestGuessResults Then
-            AppGlobals.MainForm.optionMusicFPLookupOptionsBestGuessResults.Checked = SettingsHolder.Settings.MusicFPLookupOptionsBestGuessResults
+            AppGlobals.MainForm._autoLookupBestGuessRadioButton.Checked = SettingsHolder.Settings.MusicFPLookupOptionsBestGuessResults
         Else
-            AppGlobals.MainForm.optionMusicFPLookupOptionsOneResult.Checked = True
+            AppGlobals.MainForm._autoLookupDeepScanRadioButton.Checked = True
         End If
         ' Same scheme: only optionMusicFPLookupOptionsAverageArtwork is saved, and checking
         ' optionMusicFPLookupOptionsPickLargest stands for false.
         If SettingsHolder.Settings.MusicFPLookupOptionsAverageArtwork Then
-            AppGlobals.MainForm.optionMusicFPLookupOptionsAverageArtwork.Checked = SettingsHolder.Settings.MusicFPLookupOptionsAverageArtwork
+            AppGlobals.MainForm._autoLookupArtworkAverageRadioButton.Checked = SettingsHolder.Settings.MusicFPLookupOptionsAverageArtwork
         Else
-            AppGlobals.MainForm.optionMusicFPLookupOptionsPickLargest.Checked = True
+            AppGlobals.MainForm._autoLookupArtworkHqRadioButton.Checked = True
         End If
-        AppGlobals.MainForm.mnuOptionMusicFPLookupAutoSaveChanges.Checked = SettingsHolder.Settings.MusicFPLookupOptionsAutoSaveChanges
+        AppGlobals.MainForm._autoSaveCheckBox.Checked = SettingsHolder.Settings.MusicFPLookupOptionsAutoSaveChanges
     End Sub
 
 
@@ -342,199 +340,199 @@ Public NotInheritable Class MainFormSettings
         ' ApplySettingsToView, and storing that 0 would lose the width it should get back when
         ' shown again.
         If SettingsHolder.Settings.colTaggingListViewVisibleStatus Then
-            SettingsHolder.Settings.colTaggingListViewWidthStatus = AppGlobals.MainForm.colStatus.Width
+            SettingsHolder.Settings.colTaggingListViewWidthStatus = AppGlobals.MainForm._taggingStatusColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleFileName Then
-            SettingsHolder.Settings.colTaggingListViewWidthFileName = AppGlobals.MainForm.colFileName.Width
+            SettingsHolder.Settings.colTaggingListViewWidthFileName = AppGlobals.MainForm._taggingFileNameColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleHasArtwork Then
-            SettingsHolder.Settings.colTaggingListViewWidthHasArtwork = AppGlobals.MainForm.colHasArtwork.Width
+            SettingsHolder.Settings.colTaggingListViewWidthHasArtwork = AppGlobals.MainForm._taggingHasArtworkColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleArtist Then
-            SettingsHolder.Settings.colTaggingListViewWidthArtist = AppGlobals.MainForm.colArtist.Width
+            SettingsHolder.Settings.colTaggingListViewWidthArtist = AppGlobals.MainForm._taggingArtistColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleAlbumArtist Then
-            SettingsHolder.Settings.colTaggingListViewWidthAlbumArtist = AppGlobals.MainForm.colAlbumArtist.Width
+            SettingsHolder.Settings.colTaggingListViewWidthAlbumArtist = AppGlobals.MainForm._taggingAlbumArtistColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleComposers Then
-            SettingsHolder.Settings.colTaggingListViewWidthComposers = AppGlobals.MainForm.colComposers.Width
+            SettingsHolder.Settings.colTaggingListViewWidthComposers = AppGlobals.MainForm._taggingComposersColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleAlbum Then
-            SettingsHolder.Settings.colTaggingListViewWidthAlbum = AppGlobals.MainForm.colAlbum.Width
+            SettingsHolder.Settings.colTaggingListViewWidthAlbum = AppGlobals.MainForm._taggingAlbumColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleDiscNumber Then
-            SettingsHolder.Settings.colTaggingListViewWidthDiscNumber = AppGlobals.MainForm.colDiscNumber.Width
+            SettingsHolder.Settings.colTaggingListViewWidthDiscNumber = AppGlobals.MainForm._taggingDiscNumberColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleTrackNumber Then
-            SettingsHolder.Settings.colTaggingListViewWidthTrackNumber = AppGlobals.MainForm.colTrackNumber.Width
+            SettingsHolder.Settings.colTaggingListViewWidthTrackNumber = AppGlobals.MainForm._taggingTrackNumberColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleTitle Then
-            SettingsHolder.Settings.colTaggingListViewWidthTitle = AppGlobals.MainForm.colTitle.Width
+            SettingsHolder.Settings.colTaggingListViewWidthTitle = AppGlobals.MainForm._taggingTitleColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleTime Then
-            SettingsHolder.Settings.colTaggingListViewWidthTime = AppGlobals.MainForm.colTime.Width
+            SettingsHolder.Settings.colTaggingListViewWidthTime = AppGlobals.MainForm._taggingTimeColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleHasLyrics Then
-            SettingsHolder.Settings.colTaggingListViewWidthHasLyrics = AppGlobals.MainForm.colHasLyrics.Width
+            SettingsHolder.Settings.colTaggingListViewWidthHasLyrics = AppGlobals.MainForm._taggingHasLyricsColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleYear Then
-            SettingsHolder.Settings.colTaggingListViewWidthYear = AppGlobals.MainForm.colYear.Width
+            SettingsHolder.Settings.colTaggingListViewWidthYear = AppGlobals.MainForm._taggingYearColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleV1Genre Then
-            SettingsHolder.Settings.colTaggingListViewWidthV1Genre = AppGlobals.MainForm.colV1Genre.Width
+            SettingsHolder.Settings.colTaggingListViewWidthV1Genre = AppGlobals.MainForm._taggingV1GenreColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleV2Genre Then
-            SettingsHolder.Settings.colTaggingListViewWidthV2Genre = AppGlobals.MainForm.colV2Genre.Width
+            SettingsHolder.Settings.colTaggingListViewWidthV2Genre = AppGlobals.MainForm._taggingV2GenreColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleGrouping Then
-            SettingsHolder.Settings.colTaggingListViewWidthGrouping = AppGlobals.MainForm.colGrouping.Width
+            SettingsHolder.Settings.colTaggingListViewWidthGrouping = AppGlobals.MainForm._taggingGroupingColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleBPM Then
-            SettingsHolder.Settings.colTaggingListViewWidthBPM = AppGlobals.MainForm.colBMP.Width
+            SettingsHolder.Settings.colTaggingListViewWidthBPM = AppGlobals.MainForm._taggingBpmColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleID3TagVer Then
-            SettingsHolder.Settings.colTaggingListViewWidthID3TagVer = AppGlobals.MainForm.colID3TagVer.Width
+            SettingsHolder.Settings.colTaggingListViewWidthID3TagVer = AppGlobals.MainForm._taggingId3TagVersionColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleBitRate Then
-            SettingsHolder.Settings.colTaggingListViewWidthBitRate = AppGlobals.MainForm.colBitRate.Width
+            SettingsHolder.Settings.colTaggingListViewWidthBitRate = AppGlobals.MainForm._taggingBitRateColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleFrequency Then
-            SettingsHolder.Settings.colTaggingListViewWidthFrequency = AppGlobals.MainForm.colFrequency.Width
+            SettingsHolder.Settings.colTaggingListViewWidthFrequency = AppGlobals.MainForm._taggingFrequencyColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleChannels Then
-            SettingsHolder.Settings.colTaggingListViewWidthChannels = AppGlobals.MainForm.colChannels.Width
+            SettingsHolder.Settings.colTaggingListViewWidthChannels = AppGlobals.MainForm._taggingAudioChannelsColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleFileDate Then
-            SettingsHolder.Settings.colTaggingListViewWidthFileDate = AppGlobals.MainForm.colFileDate.Width
+            SettingsHolder.Settings.colTaggingListViewWidthFileDate = AppGlobals.MainForm._taggingFileDateColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleFileSize Then
-            SettingsHolder.Settings.colTaggingListViewWidthFileSize = AppGlobals.MainForm.colFileSize.Width
+            SettingsHolder.Settings.colTaggingListViewWidthFileSize = AppGlobals.MainForm._taggingFileSizeColumn.Width
         End If
         If SettingsHolder.Settings.colTaggingListViewVisibleComments Then
-            SettingsHolder.Settings.colTaggingListViewWidthComments = AppGlobals.MainForm.colComments.Width
+            SettingsHolder.Settings.colTaggingListViewWidthComments = AppGlobals.MainForm._taggingCommentsColumn.Width
         End If
 
 
         ' Positions are saved for hidden columns too, so a hidden column keeps its place when
         ' shown again.
-        SettingsHolder.Settings.colTaggingListViewIndexStatus = AppGlobals.MainForm.colStatus.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexFileName = AppGlobals.MainForm.colFileName.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexHasArtwork = AppGlobals.MainForm.colHasArtwork.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexArtist = AppGlobals.MainForm.colArtist.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexAlbumArtist = AppGlobals.MainForm.colAlbumArtist.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexComposers = AppGlobals.MainForm.colComposers.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexAlbum = AppGlobals.MainForm.colAlbum.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexDiscNumber = AppGlobals.MainForm.colDiscNumber.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexTrackNumber = AppGlobals.MainForm.colTrackNumber.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexTitle = AppGlobals.MainForm.colTitle.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexTime = AppGlobals.MainForm.colTime.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexHasLyrics = AppGlobals.MainForm.colHasLyrics.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexYear = AppGlobals.MainForm.colYear.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexV1Genre = AppGlobals.MainForm.colV1Genre.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexV2Genre = AppGlobals.MainForm.colV2Genre.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexGrouping = AppGlobals.MainForm.colGrouping.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexBPM = AppGlobals.MainForm.colBMP.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexID3TagVer = AppGlobals.MainForm.colID3TagVer.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexBitRate = AppGlobals.MainForm.colBitRate.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexFrequency = AppGlobals.MainForm.colFrequency.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexChannels = AppGlobals.MainForm.colChannels.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexFileDate = AppGlobals.MainForm.colFileDate.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexFileSize = AppGlobals.MainForm.colFileSize.DisplayIndex
-        SettingsHolder.Settings.colTaggingListViewIndexComments = AppGlobals.MainForm.colComments.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexStatus = AppGlobals.MainForm._taggingStatusColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexFileName = AppGlobals.MainForm._taggingFileNameColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexHasArtwork = AppGlobals.MainForm._taggingHasArtworkColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexArtist = AppGlobals.MainForm._taggingArtistColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexAlbumArtist = AppGlobals.MainForm._taggingAlbumArtistColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexComposers = AppGlobals.MainForm._taggingComposersColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexAlbum = AppGlobals.MainForm._taggingAlbumColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexDiscNumber = AppGlobals.MainForm._taggingDiscNumberColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexTrackNumber = AppGlobals.MainForm._taggingTrackNumberColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexTitle = AppGlobals.MainForm._taggingTitleColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexTime = AppGlobals.MainForm._taggingTimeColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexHasLyrics = AppGlobals.MainForm._taggingHasLyricsColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexYear = AppGlobals.MainForm._taggingYearColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexV1Genre = AppGlobals.MainForm._taggingV1GenreColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexV2Genre = AppGlobals.MainForm._taggingV2GenreColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexGrouping = AppGlobals.MainForm._taggingGroupingColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexBPM = AppGlobals.MainForm._taggingBpmColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexID3TagVer = AppGlobals.MainForm._taggingId3TagVersionColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexBitRate = AppGlobals.MainForm._taggingBitRateColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexFrequency = AppGlobals.MainForm._taggingFrequencyColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexChannels = AppGlobals.MainForm._taggingAudioChannelsColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexFileDate = AppGlobals.MainForm._taggingFileDateColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexFileSize = AppGlobals.MainForm._taggingFileSizeColumn.DisplayIndex
+        SettingsHolder.Settings.colTaggingListViewIndexComments = AppGlobals.MainForm._taggingCommentsColumn.DisplayIndex
 
         'Save Column widths and display index for auto lookup screen
-        SettingsHolder.Settings.colAutoLookupWidthStatus = AppGlobals.MainForm.colHeaderTitle.Width
+        SettingsHolder.Settings.colAutoLookupWidthStatus = AppGlobals.MainForm._autoLookupStatusColumn.Width
         ' Uses the same column-to-setting pairs as ApplySettingsToView. A change on one side must
         ' be made on the other.
-        SettingsHolder.Settings.colAutoLookupWidthFileName = AppGlobals.MainForm.colHeaderArtist.Width
-        SettingsHolder.Settings.colAutoLookupWidthArtist = AppGlobals.MainForm.colHeaderAlbum.Width
-        SettingsHolder.Settings.colAutoLookupWidthAlbum = AppGlobals.MainForm.colHeaderTrackNumber.Width
-        SettingsHolder.Settings.colAutoLookupWidthTrackNumber = AppGlobals.MainForm.colHeaderTrackCount.Width
-        SettingsHolder.Settings.colAutoLookupWidthTrackTitle = AppGlobals.MainForm.colHeaderFileLocation.Width
-        SettingsHolder.Settings.colAutoLookupWidthYear = AppGlobals.MainForm.colHeaderGenre.Width
-        SettingsHolder.Settings.colAutoLookupWidthGenre = AppGlobals.MainForm.colHeaderYear.Width
-        SettingsHolder.Settings.colAutoLookupWidthHasArtwork = AppGlobals.MainForm.colHeaderArtwork.Width
-        SettingsHolder.Settings.colAutoLookupWidthHasLyrics = AppGlobals.MainForm.colHeaderHasLyrics.Width
-        SettingsHolder.Settings.colAutoLookupWidthComposers = AppGlobals.MainForm.colHeaderComposers.Width
+        SettingsHolder.Settings.colAutoLookupWidthFileName = AppGlobals.MainForm._autoLookupFileNameColumn.Width
+        SettingsHolder.Settings.colAutoLookupWidthArtist = AppGlobals.MainForm._autoLookupArtistColumn.Width
+        SettingsHolder.Settings.colAutoLookupWidthAlbum = AppGlobals.MainForm._autoLookupAlbumColumn.Width
+        SettingsHolder.Settings.colAutoLookupWidthTrackNumber = AppGlobals.MainForm._autoLookupTrackNumberColumn.Width
+        SettingsHolder.Settings.colAutoLookupWidthTrackTitle = AppGlobals.MainForm._autoLookupTrackTitleColumn.Width
+        SettingsHolder.Settings.colAutoLookupWidthYear = AppGlobals.MainForm._autoLookupYearColumn.Width
+        SettingsHolder.Settings.colAutoLookupWidthGenre = AppGlobals.MainForm._autoLookupGenreColumn.Width
+        SettingsHolder.Settings.colAutoLookupWidthHasArtwork = AppGlobals.MainForm._autoLookupHasArtworkColumn.Width
+        SettingsHolder.Settings.colAutoLookupWidthHasLyrics = AppGlobals.MainForm._autoLookupHasLyricsColumn.Width
+        SettingsHolder.Settings.colAutoLookupWidthComposers = AppGlobals.MainForm._autoLookupComposersColumn.Width
 
         ' Display positions use the same pairs as in ApplySettingsToView.
-        SettingsHolder.Settings.colAutoLookupIndexStatus = AppGlobals.MainForm.colHeaderTitle.DisplayIndex
-        SettingsHolder.Settings.colAutoLookupIndexFileName = AppGlobals.MainForm.colHeaderArtist.DisplayIndex
-        SettingsHolder.Settings.colAutoLookupIndexArtist = AppGlobals.MainForm.colHeaderAlbum.DisplayIndex
-        SettingsHolder.Settings.colAutoLookupIndexAlbum = AppGlobals.MainForm.colHeaderTrackNumber.DisplayIndex
-        SettingsHolder.Settings.colAutoLookupIndexTrackNumber = AppGlobals.MainForm.colHeaderTrackCount.DisplayIndex
-        SettingsHolder.Settings.colAutoLookupIndexTrackTitle = AppGlobals.MainForm.colHeaderFileLocation.DisplayIndex
-        SettingsHolder.Settings.colAutoLookupIndexYear = AppGlobals.MainForm.colHeaderGenre.DisplayIndex
-        SettingsHolder.Settings.colAutoLookupIndexGenre = AppGlobals.MainForm.colHeaderYear.DisplayIndex
-        SettingsHolder.Settings.colAutoLookupIndexHasArtwork = AppGlobals.MainForm.colHeaderArtwork.DisplayIndex
-        SettingsHolder.Settings.colAutoLookupIndexHasLyrics = AppGlobals.MainForm.colHeaderHasLyrics.DisplayIndex
-        SettingsHolder.Settings.colAutoLookupIndexComposers = AppGlobals.MainForm.colHeaderComposers.DisplayIndex
+        SettingsHolder.Settings.colAutoLookupIndexStatus = AppGlobals.MainForm._autoLookupStatusColumn.DisplayIndex
+        SettingsHolder.Settings.colAutoLookupIndexFileName = AppGlobals.MainForm._autoLookupFileNameColumn.DisplayIndex
+        SettingsHolder.Settings.colAutoLookupIndexArtist = AppGlobals.MainForm._autoLookupArtistColumn.DisplayIndex
+        SettingsHolder.Settings.colAutoLookupIndexAlbum = AppGlobals.MainForm._autoLookupAlbumColumn.DisplayIndex
+        SettingsHolder.Settings.colAutoLookupIndexTrackNumber = AppGlobals.MainForm._autoLookupTrackNumberColumn.DisplayIndex
+        SettingsHolder.Settings.colAutoLookupIndexTrackTitle = AppGlobals.MainForm._autoLookupTrackTitleColumn.DisplayIndex
+        SettingsHolder.Settings.colAutoLookupIndexYear = AppGlobals.MainForm._autoLookupYearColumn.DisplayIndex
+        SettingsHolder.Settings.colAutoLookupIndexGenre = AppGlobals.MainForm._autoLookupGenreColumn.DisplayIndex
+        SettingsHolder.Settings.colAutoLookupIndexHasArtwork = AppGlobals.MainForm._autoLookupHasArtworkColumn.DisplayIndex
+        SettingsHolder.Settings.colAutoLookupIndexHasLyrics = AppGlobals.MainForm._autoLookupHasLyricsColumn.DisplayIndex
+        SettingsHolder.Settings.colAutoLookupIndexComposers = AppGlobals.MainForm._autoLookupComposersColumn.DisplayIndex
 
 
         ' Volume and equalizer values are read from the players, not from the equalizer forms. A
         ' value shown in a form but not passed on to its player is not saved.
-        SettingsHolder.Settings.AudioPlayerVolume = AppGlobals.MainForm.AudioPlayer1.Volume
-        SettingsHolder.Settings.AudioPlayerEqEnabled = AppGlobals.MainForm.AudioPlayer1.EqEnabled
-        SettingsHolder.Settings.AudioPlayerEqMasterGain = AppGlobals.MainForm.AudioPlayer1.EqMasterGain
-        SettingsHolder.Settings.AudioPlayerEqBand1 = AppGlobals.MainForm.AudioPlayer1.EqBand1
-        SettingsHolder.Settings.AudioPlayerEqBand2 = AppGlobals.MainForm.AudioPlayer1.EqBand2
-        SettingsHolder.Settings.AudioPlayerEqBand3 = AppGlobals.MainForm.AudioPlayer1.EqBand3
-        SettingsHolder.Settings.AudioPlayerEqBand4 = AppGlobals.MainForm.AudioPlayer1.EqBand4
-        SettingsHolder.Settings.AudioPlayerEqBand5 = AppGlobals.MainForm.AudioPlayer1.EqBand5
-        SettingsHolder.Settings.AudioPlayerEqBand6 = AppGlobals.MainForm.AudioPlayer1.EqBand6
-        SettingsHolder.Settings.AudioPlayerEqBand7 = AppGlobals.MainForm.AudioPlayer1.EqBand7
-        SettingsHolder.Settings.AudioPlayerEqBand8 = AppGlobals.MainForm.AudioPlayer1.EqBand8
-        SettingsHolder.Settings.AudioPlayerEqBand9 = AppGlobals.MainForm.AudioPlayer1.EqBand9
-        SettingsHolder.Settings.AudioPlayerEqBand10 = AppGlobals.MainForm.AudioPlayer1.EqBand10
-        SettingsHolder.Settings.AudioPlayerPlaylistVolume = AppGlobals.MainForm.PlayListAudioPlayer1.Volume
-        SettingsHolder.Settings.AudioPlayerPlaylistEqEnabled = AppGlobals.MainForm.PlayListAudioPlayer1.EqEnabled
-        SettingsHolder.Settings.AudioPlayerPlaylistEqMasterGain = AppGlobals.MainForm.PlayListAudioPlayer1.EqMasterGain
-        SettingsHolder.Settings.AudioPlayerPlaylistEqBand1 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand1
-        SettingsHolder.Settings.AudioPlayerPlaylistEqBand2 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand2
-        SettingsHolder.Settings.AudioPlayerPlaylistEqBand3 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand3
-        SettingsHolder.Settings.AudioPlayerPlaylistEqBand4 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand4
-        SettingsHolder.Settings.AudioPlayerPlaylistEqBand5 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand5
-        SettingsHolder.Settings.AudioPlayerPlaylistEqBand6 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand6
-        SettingsHolder.Settings.AudioPlayerPlaylistEqBand7 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand7
-        SettingsHolder.Settings.AudioPlayerPlaylistEqBand8 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand8
-        SettingsHolder.Settings.AudioPlayerPlaylistEqBand9 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand9
-        SettingsHolder.Settings.AudioPlayerPlaylistEqBand10 = AppGlobals.MainForm.PlayListAudioPlayer1.EqBand10
-        SettingsHolder.Settings.colPlaylistListviewWidthFileName = AppGlobals.MainForm.colPlaylistTime.Width
+        SettingsHolder.Settings.AudioPlayerVolume = AppGlobals.MainForm._audioFilePlayer.GetVolume()
+        SettingsHolder.Settings.AudioPlayerEqEnabled = AppGlobals.MainForm._audioFilePlayer.IsEqualizerEnabled()
+        SettingsHolder.Settings.AudioPlayerEqMasterGain = AppGlobals.MainForm._audioFilePlayer.GetPreamp()
+        SettingsHolder.Settings.AudioPlayerEqBand1 = AppGlobals.MainForm._audioFilePlayer.GetBand0Gain()
+        SettingsHolder.Settings.AudioPlayerEqBand2 = AppGlobals.MainForm._audioFilePlayer.GetBand1Gain()
+        SettingsHolder.Settings.AudioPlayerEqBand3 = AppGlobals.MainForm._audioFilePlayer.GetBand2Gain()
+        SettingsHolder.Settings.AudioPlayerEqBand4 = AppGlobals.MainForm._audioFilePlayer.GetBand3Gain()
+        SettingsHolder.Settings.AudioPlayerEqBand5 = AppGlobals.MainForm._audioFilePlayer.GetBand4Gain()
+        SettingsHolder.Settings.AudioPlayerEqBand6 = AppGlobals.MainForm._audioFilePlayer.GetBand5Gain()
+        SettingsHolder.Settings.AudioPlayerEqBand7 = AppGlobals.MainForm._audioFilePlayer.GetBand6Gain()
+        SettingsHolder.Settings.AudioPlayerEqBand8 = AppGlobals.MainForm._audioFilePlayer.GetBand7Gain()
+        SettingsHolder.Settings.AudioPlayerEqBand9 = AppGlobals.MainForm._audioFilePlayer.GetBand8Gain()
+        SettingsHolder.Settings.AudioPlayerEqBand10 = AppGlobals.MainForm._audioFilePlayer.GetBand9Gain()
+        SettingsHolder.Settings.AudioPlayerPlaylistVolume = AppGlobals.MainForm._audioPlaylistPlayer.GetVolume()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqEnabled = AppGlobals.MainForm._audioPlaylistPlayer.IsEqualizerEnabled()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqMasterGain = AppGlobals.MainForm._audioPlaylistPlayer.GetPreamp()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqBand1 = AppGlobals.MainForm._audioPlaylistPlayer.GetBand0Gain()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqBand2 = AppGlobals.MainForm._audioPlaylistPlayer.GetBand1Gain()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqBand3 = AppGlobals.MainForm._audioPlaylistPlayer.GetBand2Gain()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqBand4 = AppGlobals.MainForm._audioPlaylistPlayer.GetBand3Gain()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqBand5 = AppGlobals.MainForm._audioPlaylistPlayer.GetBand4Gain()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqBand6 = AppGlobals.MainForm._audioPlaylistPlayer.GetBand5Gain()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqBand7 = AppGlobals.MainForm._audioPlaylistPlayer.GetBand6Gain()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqBand8 = AppGlobals.MainForm._audioPlaylistPlayer.GetBand7Gain()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqBand9 = AppGlobals.MainForm._audioPlaylistPlayer.GetBand8Gain()
+        SettingsHolder.Settings.AudioPlayerPlaylistEqBand10 = AppGlobals.MainForm._audioPlaylistPlayer.GetBand9Gain()
+        SettingsHolder.Settings.colPlaylistListviewWidthFileName = AppGlobals.MainForm._playerFileNameColumn.Width
         ' LastFileIOPath has no setting and is not saved; ApplySettingsToView resets it to empty
         ' instead.
-        SettingsHolder.Settings.LastFileIOTaggingAddFolderPath = AppGlobals.MainForm.StaticLogic.LastFileIOTaggingAddFolderPath
-        SettingsHolder.Settings.LastFileIOTaggingAddFilePath = AppGlobals.MainForm.StaticLogic.LastFileIOTaggingAddFilePath
-        SettingsHolder.Settings.LastFileIOTaggingComputerExplorerPath = AppGlobals.MainForm.StaticLogic.LastFileIOTaggingComputerExplorerPath
-        SettingsHolder.Settings.OptionsAutoClearListWhenAddingFiles = AppGlobals.MainForm.mnuOptionsAutoClearListWhenAddingFiles.Checked
-        SettingsHolder.Settings.OptionsNoTagsOnly = AppGlobals.MainForm.mnuOptionsNoTagsOnly.Checked
-        SettingsHolder.Settings.OptionsShowRowHeadersInTaggingList = AppGlobals.MainForm.mnuOptionsShowRowHeaders.Checked
+        SettingsHolder.Settings.LastFileIOTaggingAddFolderPath = AppGlobals.MainForm.Settings.FirstText
+        SettingsHolder.Settings.LastFileIOTaggingAddFilePath = AppGlobals.MainForm.Settings.SecondText
+        SettingsHolder.Settings.LastFileIOTaggingComputerExplorerPath = AppGlobals.MainForm.Settings.ThirdText
+        SettingsHolder.Settings.OptionsAutoClearListWhenAddingFiles = AppGlobals.MainForm._mainOptionsAutoClearListMenuItem.Checked
+        SettingsHolder.Settings.OptionsNoTagsOnly = AppGlobals.MainForm._mainOptionsNoTagsOnlyMenuItem.Checked
+        SettingsHolder.Settings.OptionsShowRowHeadersInTaggingList = AppGlobals.MainForm._mainOptionsShowRowHeadersMenuItem.Checked
 
-        SettingsHolder.Settings.OptionsDisplayFontTaggingFileList = AppGlobals.MainForm.DisplayFont_TaggingFileList
-        SettingsHolder.Settings.OptionsDisplayFontComputerExplorer = AppGlobals.MainForm.DisplayFont_ComputerExplorer
-        SettingsHolder.Settings.OptionsDisplayFontLyricsEditor = AppGlobals.MainForm.DisplayFont_LyricsEditor
+        SettingsHolder.Settings.OptionsDisplayFontTaggingFileList = AppGlobals.MainForm.ListViewFont
+        SettingsHolder.Settings.OptionsDisplayFontComputerExplorer = AppGlobals.MainForm.BrowserFont
+        SettingsHolder.Settings.OptionsDisplayFontLyricsEditor = AppGlobals.MainForm.LyricsFont
 
-        SettingsHolder.Settings.OptionsShowToolTips = AppGlobals.MainForm.mnuOptionsStyleShowToolTips.Checked
+        SettingsHolder.Settings.OptionsShowToolTips = AppGlobals.MainForm._mainOptionsShowToolTipsMenuItem.Checked
 
-        SettingsHolder.Settings.OptionsButtonGlowEffectForXP = AppGlobals.MainForm.mnuOptionsStyleButtonGlowEffectForXP.Checked
-        SettingsHolder.Settings.OptionsShowTaggingAudioPanel = AppGlobals.MainForm.mnuOptionsStyleShowTaggingAudioPanel.Checked
+        SettingsHolder.Settings.OptionsButtonGlowEffectForXP = AppGlobals.MainForm._optionsButtonGlowEffectMenuItem.Checked
+        SettingsHolder.Settings.OptionsShowTaggingAudioPanel = AppGlobals.MainForm._mainViewShowAudioPanelMenuItem.Checked
         '
         '
         'Save Music Fingerprint FORM SETTINGS
-        SettingsHolder.Settings.MusicFPLookupReplaceArtist = AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceArtist.Checked
-        SettingsHolder.Settings.MusicFPLookupReplaceAlbum = AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceAlbum.Checked
-        SettingsHolder.Settings.MusicFPLookupReplaceYear = AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceYear.Checked
-        SettingsHolder.Settings.MusicFPLookupReplaceGenre = AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceGenre.Checked
-        SettingsHolder.Settings.MusicFPLookupReplaceArtwork = AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceArtwork.Checked
-        SettingsHolder.Settings.MusicFPLookupReplaceTrackNumber = AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceTrackNumber.Checked
-        SettingsHolder.Settings.MusicFPLookupReplaceTrackTitle = AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceTrackTitle.Checked
-        SettingsHolder.Settings.MusicFPLookupReplaceComposers = AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceComposers.Checked
-        SettingsHolder.Settings.MusicFPLookupReplaceLyrics = AppGlobals.MainForm.mnuOptionMusicFPLookupReplaceLyrics.Checked
-        SettingsHolder.Settings.MusicFPLookupOptionsBestGuessResults = AppGlobals.MainForm.optionMusicFPLookupOptionsBestGuessResults.Checked
-        SettingsHolder.Settings.MusicFPLookupOptionsAverageArtwork = AppGlobals.MainForm.optionMusicFPLookupOptionsAverageArtwork.Checked
-        SettingsHolder.Settings.MusicFPLookupOptionsAutoSaveChanges = AppGlobals.MainForm.mnuOptionMusicFPLookupAutoSaveChanges.Checked
+        SettingsHolder.Settings.MusicFPLookupReplaceArtist = AppGlobals.MainForm._replaceArtistCheckBox.Checked
+        SettingsHolder.Settings.MusicFPLookupReplaceAlbum = AppGlobals.MainForm._replaceAlbumCheckBox.Checked
+        SettingsHolder.Settings.MusicFPLookupReplaceYear = AppGlobals.MainForm._replaceYearCheckBox.Checked
+        SettingsHolder.Settings.MusicFPLookupReplaceGenre = AppGlobals.MainForm._replaceGenreCheckBox.Checked
+        SettingsHolder.Settings.MusicFPLookupReplaceArtwork = AppGlobals.MainForm._replaceArtworkCheckBox.Checked
+        SettingsHolder.Settings.MusicFPLookupReplaceTrackNumber = AppGlobals.MainForm._replaceTrackNumCheckBox.Checked
+        SettingsHolder.Settings.MusicFPLookupReplaceTrackTitle = AppGlobals.MainForm._replaceTrackTitleCheckBox.Checked
+        SettingsHolder.Settings.MusicFPLookupReplaceComposers = AppGlobals.MainForm._replaceComposersCheckBox.Checked
+        SettingsHolder.Settings.MusicFPLookupReplaceLyrics = AppGlobals.MainForm._replaceLyricsCheckBox.Checked
+        SettingsHolder.Settings.MusicFPLookupOptionsBestGuessResults = AppGlobals.MainForm._autoLookupBestGuessRadioButton.Checked
+        SettingsHolder.Settings.MusicFPLookupOptionsAverageArtwork = AppGlobals.MainForm._autoLookupArtworkAverageRadioButton.Checked
+        SettingsHolder.Settings.MusicFPLookupOptionsAutoSaveChanges = AppGlobals.MainForm._autoSaveCheckBox.Checked
         '
         'Save Style menu settings
-        SettingsHolder.Settings.OptionsShowToolTips = AppGlobals.MainForm.mnuOptionsStyleShowToolTips.Checked
+        SettingsHolder.Settings.OptionsShowToolTips = AppGlobals.MainForm._mainOptionsShowToolTipsMenuItem.Checked
         '
     End Sub
 

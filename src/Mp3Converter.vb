@@ -98,8 +98,8 @@ Friend NotInheritable Class Mp3Converter
             ' items.
             If cancel Then Exit For
             Dim filepath As String = item.Title
-            Dim output As String = PathHelper.GetPathNoExt(filepath) & StringDecryptor.DecryptString(493839016)
-            If LCase(PathHelper.GetFileNameExt(filepath)) = StringDecryptor.DecryptString(493760254) Then
+            Dim output As String = Utilities.GetNameWithoutExtension(filepath) & StringDecryptor.DecryptString(493839016)
+            If LCase(Utilities.GetExtension(filepath)) = StringDecryptor.DecryptString(493760254) Then
                 ' Errors are swallowed per file so that one bad file does not end the batch.
                 Try
                     ConvertFile(filepath, output, _volume, item.DiscId)
@@ -121,7 +121,7 @@ Friend NotInheritable Class Mp3Converter
 
 #Region "Convert Audio File"
     Public Function ConvertFile(ByVal filepath As String, ByVal outpath As String, ByVal vol As Single, ByVal bitrate As UInteger) As Boolean
-        Using reader As New Mp3FileReader(filepath)
+        Using reader As New Mp3FileReader(filepath, AddressOf Mp3FrameDecoder.Create)
             Using waveStream As WaveStream = WaveFormatConversionStream.CreatePcmStream(reader)
                 Dim channel As New WaveChannel32(waveStream)
                 ' A volume of 1.0 keeps the original level.
@@ -140,7 +140,7 @@ Friend NotInheritable Class Mp3Converter
 
         Dim newL As String = String.Empty
 
-        newL = PathHelper.GetFileNameNoExt(filepath) & StringDecryptor.DecryptString(493813771) & PathHelper.GetFileName(filepath)
+        newL = Utilities.GetDirectoryPath(filepath) & StringDecryptor.DecryptString(493813771) & Utilities.GetFileNameFromPath(filepath)
 
         Try
             ' outpath is the intermediate WAV here. CreateFile reads from its last argument, and
@@ -323,8 +323,8 @@ Friend NotInheritable Class Mp3Converter
         Dim dSong As AudioTagEditor = Nothing
         Try
 
-            oSong = New AudioTagEditor(sPath, PathHelper.GetFileNameExt(sPath))
-            dSong = New AudioTagEditor(dPath, PathHelper.GetFileNameExt(dPath))
+            oSong = New AudioTagEditor(sPath, System.IO.Path.GetExtension(sPath))
+            dSong = New AudioTagEditor(dPath, System.IO.Path.GetExtension(dPath))
             oSong.ReadTags()
             dSong.ReadTags()
 

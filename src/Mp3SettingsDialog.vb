@@ -105,7 +105,7 @@ Partial Friend NotInheritable Class Mp3SettingsDialog
 
     End Sub
 
-    Private Sub ApplyStoredSettings(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ApplyStoredSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Controls are looked up by name inside the editor. A renamed or missing control yields
         ' Nothing and the next line throws. Each field is paired with the control named beside it
         ' here, and StoreSettings must keep the same pairs.

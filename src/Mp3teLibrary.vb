@@ -56,7 +56,7 @@ Public NotInheritable Class ListViewHistory
         End If
         _changeCounts.Push(lvSteps)
         Me._canUndo = True
-        AppGlobals.MainForm.UndoButton.Enabled = True
+        AppGlobals.MainForm._mainEditUndoMenuItem.Enabled = True
 
 
     End Sub
@@ -65,7 +65,7 @@ Public NotInheritable Class ListViewHistory
         If _changeCounts.Count = 0 Then Return
         Dim numSteps As Integer = _changeCounts.Pop
         If numSteps > 10 Then 'when it is a large block of items to be displayed
-            AppGlobals.MainForm.UpdateProgress(String.Concat("Undo has ", numSteps, " steps...Please Wait"), True)
+            AppGlobals.MainForm.SetStatus(String.Concat("Undo has ", numSteps, " steps...Please Wait"), True)
         End If
 
         lv.BeginUpdate()
@@ -85,14 +85,14 @@ Public NotInheritable Class ListViewHistory
                             For M As Integer = 0 To lv.Columns.Count - 1
                                 itemToBeInserted.SubItems(M).Text = lvTemp.SubItems(M).Text
                             Next
-                            itemToBeInserted.SubItems(AppGlobals.MainForm.ErrorsColumn.Index).Text = "Undone"
+                            itemToBeInserted.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = "Undone"
                             If oldFilePath <> newFilePath Then
                                 Try
-                                    If AppGlobals.MainForm.AudioPlayer.GetPlayingFile() = oldFilePath Then AppGlobals.MainForm.AudioPlayer.StopPlayback()
+                                    If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = oldFilePath Then AppGlobals.MainForm._audioFilePlayer.Stop()
                                     Dim fi As New FileInfo(oldFilePath)
                                     fi.MoveTo(newFilePath) 'change File location
                                 Catch ex As Exception
-                                    itemToBeInserted.SubItems(AppGlobals.MainForm.ErrorsColumn.Index).Text = String.Concat("Error Undoing command/renaming folder - ", ex.Message)
+                                    itemToBeInserted.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = String.Concat("Error Undoing command/renaming folder - ", ex.Message)
                                 End Try
                             End If
                     End Select
@@ -101,11 +101,11 @@ Public NotInheritable Class ListViewHistory
         Next
         lv.EndUpdate()
 
-        If (numSteps > 10) Then AppGlobals.MainForm.UpdateProgress(String.Empty, False)
+        If (numSteps > 10) Then AppGlobals.MainForm.SetStatus(String.Empty, False)
         If _changeCounts.Count = 0 Then
             Me._canUndo = False
-            AppGlobals.MainForm.UndoButton.Enabled = False
-            AppGlobals.MainForm.ProgressStatus.SetVisible(False)
+            AppGlobals.MainForm._mainEditUndoMenuItem.Enabled = False
+            AppGlobals.MainForm._mainProgressBar.Visible = False
         End If
     End Sub
 
@@ -113,7 +113,7 @@ Public NotInheritable Class ListViewHistory
         _historyItems.Clear()
         _changeCounts.Clear()
         Me._canUndo = False
-        AppGlobals.MainForm.UndoButton.Enabled = False
+        AppGlobals.MainForm._mainEditUndoMenuItem.Enabled = False
     End Sub
 
 End Class

@@ -11,6 +11,18 @@ Friend NotInheritable Class NormalizedPointPair
 
     ' **************************************************************************************
 
+    Public Sub New()
+    End Sub
+
+    Public Sub New(ByVal startPoint As PointF, ByVal endPoint As PointF)
+        SetStartPoint(startPoint)
+        SetEndPoint(endPoint)
+    End Sub
+
+    Public Sub New(ByVal startX As Single, ByVal startY As Single, ByVal endX As Single, ByVal endY As Single)
+        Me.New(New PointF(startX, startY), New PointF(endX, endY))
+    End Sub
+
     Public Function GetStartPoint() As PointF
 
         Return m_StartColor

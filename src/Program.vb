@@ -3,7 +3,7 @@ Friend Module Program
     ''' Windows Forms and the clipboard need a single-threaded apartment.
     ''' </summary>
     <STAThread()> _
-    Private Sub Main()
+    Sub Main()
         AppGlobals.Startup.Main()
     End Sub
 End Module

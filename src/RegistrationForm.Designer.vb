@@ -36,10 +36,10 @@ Partial Class RegistrationForm
         '
         'grdPnlRegistration
         '
-        Me.grdPnlRegistration.Caption = String.Empty
-        Me.grdPnlRegistration.CaptionColor = System.Drawing.SystemColors.ControlDarkDark
-        Me.grdPnlRegistration.CaptionFont = New System.Drawing.Font("Verdana", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.grdPnlRegistration.CaptionHeight = -60
+        Me.grdPnlRegistration.SetDisplayText(String.Empty)
+        Me.grdPnlRegistration.SetTextColor(System.Drawing.SystemColors.ControlDarkDark)
+        Me.grdPnlRegistration.SetTextFont(New System.Drawing.Font("Verdana", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.grdPnlRegistration.SetTextOffsetY(-60)
         Me.grdPnlRegistration.Controls.Add(Me.lblGAOTDPurchasing)
         Me.grdPnlRegistration.Controls.Add(Me.btnRegister)
         Me.grdPnlRegistration.Controls.Add(Me.btnRegistrationLearnMore)
@@ -49,8 +49,7 @@ Partial Class RegistrationForm
         Me.grdPnlRegistration.Controls.Add(Me.lblMainCaption)
         Me.grdPnlRegistration.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grdPnlRegistration.ForeColor = System.Drawing.Color.LightSteelBlue
-        Me.grdPnlRegistration.OffsetY = 270.0!
-        Me.grdPnlRegistration.ShowCloseButton = False
+        Me.grdPnlRegistration.SetGradientAngle(270.0!)
         Me.grdPnlRegistration.Location = New System.Drawing.Point(0, 0)
         Me.grdPnlRegistration.Margin = New System.Windows.Forms.Padding(4)
         Me.grdPnlRegistration.Name = "grdPnlRegistration"

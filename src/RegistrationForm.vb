@@ -1,16 +1,16 @@
 Public Class RegistrationForm
 
 #Region " Private Values "
-    Private _trialMode As TrialManager.TrialModes
+    Private _trialMode As TrialLicense.TrialModes
     Private _creditBalance As Integer = 0
 #End Region
 
 #Region " Public Properties "
-    Public Property TrialMode() As TrialManager.TrialModes
+    Public Property TrialMode() As TrialLicense.TrialModes
         Get
             Return _trialMode
         End Get
-        Set(ByVal value As TrialManager.TrialModes)
+        Set(ByVal value As TrialLicense.TrialModes)
             _trialMode = value
         End Set
     End Property
@@ -46,7 +46,7 @@ Public Class RegistrationForm
     ''' </summary>
     Private Sub PromoCodeLearnMore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegistrationLearnMore.Click
         Try
-            System.Diagnostics.Process.Start(AppInfo.Connection.GetWebsiteUrl() & LocalizedStrings.GetString(1479183945))
+            System.Diagnostics.Process.Start(AppGlobals._paths.GetWebSiteURL() & LocalizedStrings.GetString(1479183945))
         Catch ex As Exception
             MsgBox(LocalizedStrings.GetString(1479183998), MsgBoxStyle.OkOnly)
         End Try
@@ -89,7 +89,7 @@ Public Class RegistrationForm
 
                 ' On success the message is shown and End stops the whole application, not just
                 ' this dialog.
-                MsgBox(LocalizedStrings.GetString(1479183689) & AppInfo.Connection.GetProductName() & LocalizedStrings.GetString(1479153074), MsgBoxStyle.OkOnly)
+                MsgBox(LocalizedStrings.GetString(1479183689) & AppGlobals._paths.GetProductName() & LocalizedStrings.GetString(1479153074), MsgBoxStyle.OkOnly)
                 End
 
             ElseIf RegCodeStatus = LicenseValidator.ValidationResult.InvalidCodeLength Then
@@ -105,7 +105,7 @@ Public Class RegistrationForm
             ElseIf RegCodeStatus = LicenseValidator.ValidationResult.WrongVersionCode Then
                 MsgBox(LocalizedStrings.GetString(1479182968), MsgBoxStyle.OkOnly)
             ElseIf RegCodeStatus = LicenseValidator.ValidationResult.RegistrationOnFake Then
-                MsgBox(LocalizedStrings.GetString(1479182758) & AppInfo.Connection.GetProductName() & LocalizedStrings.GetString(1479182799), MsgBoxStyle.OkOnly)
+                MsgBox(LocalizedStrings.GetString(1479182758) & AppGlobals._paths.GetProductName() & LocalizedStrings.GetString(1479182799), MsgBoxStyle.OkOnly)
             End If
         Catch ex As Exception
             MsgBox(LocalizedStrings.GetString(1479182711) & ex.Message, MsgBoxStyle.OkOnly)
@@ -113,7 +113,7 @@ Public Class RegistrationForm
             ' Runs after every result and after exceptions, so the labels hidden above always
             ' reappear and the cursor is reset.
             Me.Cursor = Cursors.Arrow
-            Me.lblMainCaption.Text = AppInfo.Connection.GetProductName() & " is Running"
+            Me.lblMainCaption.Text = AppGlobals._paths.GetProductName() & " is Running"
             Me.lblZENVOZOAdvisory.Visible = True
             Me.lblGAOTDPromotionTerms.Visible = True
             Me.lblGAOTDPurchasing.Visible = True

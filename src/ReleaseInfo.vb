@@ -11,6 +11,7 @@ Public NotInheritable Class ReleaseInfo
     Private _copyright As String = String.Empty
     Private _releaseDate As DateTime = DateTime.MinValue
     Private _formattedDate As String = String.Empty
+    Private _version As Version = GetType(ReleaseInfo).Assembly.GetName().Version
 
     Public Sub New()
 
@@ -46,6 +47,26 @@ Public NotInheritable Class ReleaseInfo
 
     Public Function GetReleaseDate() As DateTime
         Return _releaseDate
+    End Function
+
+    Public Function GetBuildDate() As DateTime
+        Return _releaseDate
+    End Function
+
+    Public Function GetMajorVersion() As String
+        Return _version.Major.ToString
+    End Function
+
+    Public Function GetMinorVersion() As String
+        Return _version.Minor.ToString
+    End Function
+
+    Public Function GetBuildNumber() As String
+        Return _version.ToString(2)
+    End Function
+
+    Public Function GetVersionText() As String
+        Return _version.ToString(3)
     End Function
 
     Public Function GetReleaseDateText() As String

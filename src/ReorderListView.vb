@@ -89,6 +89,30 @@ Friend Class ReorderListView
   End Sub
 
   ''' <summary>
+  ''' Whether the owner's ItemCheck handling is on; the owner turns it off during bulk check changes.
+  ''' </summary>
+  Private m_InvokeCheck As Boolean = True
+
+  Public Function GetInvokeCheck() As Boolean
+    Return m_InvokeCheck
+  End Function
+
+  Public Sub SetInvokeCheck(ByVal value As Boolean)
+    m_InvokeCheck = value
+  End Sub
+
+  ''' <summary>
+  ''' Suspends (False) or resumes (True) painting while rows are added.
+  ''' </summary>
+  Public Sub SetRedraw(ByVal value As Boolean)
+    If value Then
+      Me.EndUpdate()
+    Else
+      Me.BeginUpdate()
+    End If
+  End Sub
+
+  ''' <summary>
   ''' File drops only raise DragDropFiles; the list itself is not changed for them.
   ''' </summary>
   Protected Overrides Sub OnDragDrop(ByVal drgevent As DragEventArgs)

@@ -12,6 +12,67 @@ Public NotInheritable Class SqliteDatabase
         Catch ex As Exception
             Throw ex
         End Try
+        CreateIfMissing(dbFileConnString)
+    End Sub
+
+    ''' <summary>
+    ''' The library's tables, named as the program writes and reads them: the track table
+    ''' (FileScanner.AddTrack/AddOtherFile and the grid's edits, keyed by the typed dataset's
+    ''' AudioLibraryID) and the library locations table.
+    ''' </summary>
+    Public Const LibrarySchema As String = "
+CREATE TABLE IF NOT EXISTS [s493758586] (
+    [AudioLibraryID] INTEGER PRIMARY KEY AUTOINCREMENT,
+    [s493759368] DATETIME,
+    [s493759421] TEXT,
+    [s493759442] TEXT,
+    [s493759477] TEXT,
+    [s493759456] TEXT,
+    [s493759254] TEXT,
+    [s493759234] INTEGER,
+    [s493759280] TEXT,
+    [s493759292] TEXT,
+    [s493759277] TEXT,
+    [s493759321] TEXT,
+    [s493759307] TEXT,
+    [s493759348] INTEGER,
+    [s493759329] INTEGER,
+    [s493758608] TEXT,
+    [s493758592] BOOLEAN,
+    [s493758647] BOOLEAN,
+    [s493758631] INTEGER,
+    [s493758673] INTEGER,
+    [s493758657] DATETIME,
+    [s493758706] INTEGER,
+    [s493758712] TEXT,
+    [s493758474] INTEGER,
+    [s493758526] TEXT,
+    [s493758511] TEXT,
+    [s493758559] TEXT,
+    [s493758536] BOOLEAN,
+    [s493813074] BOOLEAN
+);
+CREATE TABLE IF NOT EXISTS [s493783027] (
+    [ID] INTEGER PRIMARY KEY AUTOINCREMENT,
+    [s493776696] TEXT,
+    [s493783007] INTEGER
+);"
+
+    ''' <summary>Creates the database file from LibrarySchema when the file it names is missing.</summary>
+    Private Sub CreateIfMissing(dbFileConnString As String)
+        Dim dataSource As String
+        Try
+            dataSource = New SQLiteConnectionStringBuilder(dbFileConnString).DataSource
+        Catch ex As ArgumentException
+            ' A connection string the builder cannot read names no file; opening it reports that.
+            Return
+        End Try
+        If String.IsNullOrEmpty(dataSource) OrElse System.IO.File.Exists(dataSource) Then Return
+        OpenConnection()
+        Using cmd As New SQLiteCommand(LibrarySchema, _DbServer)
+            cmd.ExecuteNonQuery()
+        End Using
+        CloseConnection()
     End Sub
 
     ''' <summary>returns the server connection object</summary>

@@ -24,7 +24,7 @@ Public NotInheritable Class SystemInfo
 
         ' An exception here keeps the fields already set and leaves the rest empty.
         Try
-            m_AppName = My.Application.Name
+            m_AppName = My.Application.Info.ProductName
             m_OSName = Trim(My.Computer.Info.OSFullName)
             m_OSPlatform = My.Computer.Info.OSPlatform
             m_OSVersion = My.Computer.Info.OSVersion

@@ -145,9 +145,9 @@ Partial Public NotInheritable Class TagEditor
 
     Public Function HasNoTags() As Boolean
         If Not hasAnyTag And Not hasTagV1 And Not hasTagV2 Then
-            Return False
-        Else
             Return True
+        Else
+            Return False
         End If
     End Function
 
@@ -652,7 +652,7 @@ Partial Public NotInheritable Class TagEditor
                     id3v1 = CType(oFile.GetTag(TagLib.TagTypes.Id3v1), TagLib.Id3v1.Tag)
                     id3v25 = CType(oFile.GetTag(TagLib.TagTypes.Id3v2), TagLib.Id3v2.Tag)
 
-                    If id3v25.Version = 4 Then
+                    If Not id3v25 Is Nothing AndAlso id3v25.Version = 4 Then
                         Dim convertPath As String = fullPath
                     End If
 

@@ -3,7 +3,7 @@ Imports System.IO
 ' Batch Class
 Partial Public NotInheritable Class TrackListEditor
     ''' <summary>
-    ''' Batch operations on the selected rows of AppGlobals.MainForm.lvFiles. lstSelFiles is a live
+    ''' Batch operations on the selected rows of AppGlobals.MainForm._fileTaggingListView. lstSelFiles is a live
     ''' view of the list's selection, because SelectedListViewItemCollection follows the current
     ''' selection. The rows processed are the ones selected when a method runs, not the ones
     ''' selected at construction.
@@ -178,26 +178,26 @@ Partial Public NotInheritable Class TrackListEditor
     ''' header. The same values go to all rows.
     ''' </summary>
     Public Sub ApplyPendingEdits()
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493762403), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493762403), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            If blnArtistSetting Then item.SubItems(AppGlobals.MainForm.colArtist.Index).Text = strArtist
-            If blnAlbumSetting Then item.SubItems(AppGlobals.MainForm.colAlbum.Index).Text = strAlbum
-            If blnTrackNumberSetting Then item.SubItems(AppGlobals.MainForm.colTrackNumber.Index).Text = Utilities.ToStringOrEmpty(intTrackNumber)
-            If blnTitleSetting Then item.SubItems(AppGlobals.MainForm.colTitle.Index).Text = strTitle
-            If blnDiscNumberSetting Then item.SubItems(AppGlobals.MainForm.colDiscNumber.Index).Text = Utilities.ToStringOrEmpty(intDiscNumber)
-            If blnYearSetting Then item.SubItems(AppGlobals.MainForm.colYear.Index).Text = Utilities.ToStringOrEmpty(intYear)
-            If blnGenreSetting Then item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = strGenre
-            If blnCommentSetting Then item.SubItems(AppGlobals.MainForm.colComment.Index).Text = strComment
-            If blnComposerSetting Then item.SubItems(AppGlobals.MainForm.colComposers.Index).Text = strComposer
-            If blnAlbumArtistSetting Then item.SubItems(AppGlobals.MainForm.colAlbumArtist.Index).Text = strAlbumArtist
-            If blnCopyrightSetting Then item.SubItems(AppGlobals.MainForm.colCopyright.Index).Text = strCopyright
-            If blnLyricsSetting Then item.SubItems(AppGlobals.MainForm.colLyrics.Index).Text = strLyrics
+            If blnArtistSetting Then item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = strArtist
+            If blnAlbumSetting Then item.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text = strAlbum
+            If blnTrackNumberSetting Then item.SubItems(AppGlobals.MainForm._taggingDiscNumberColumn.Index).Text = Utilities.ToStringOrEmpty(intTrackNumber)
+            If blnTitleSetting Then item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = strTitle
+            If blnDiscNumberSetting Then item.SubItems(AppGlobals.MainForm._taggingYearColumn.Index).Text = Utilities.ToStringOrEmpty(intDiscNumber)
+            If blnYearSetting Then item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text = Utilities.ToStringOrEmpty(intYear)
+            If blnGenreSetting Then item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = strGenre
+            If blnCommentSetting Then item.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text = strComment
+            If blnComposerSetting Then item.SubItems(AppGlobals.MainForm._taggingV1GenreColumn.Index).Text = strComposer
+            If blnAlbumArtistSetting Then item.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text = strAlbumArtist
+            If blnCopyrightSetting Then item.SubItems(AppGlobals.MainForm._taggingGroupingColumn.Index).Text = strCopyright
+            If blnLyricsSetting Then item.SubItems(AppGlobals.MainForm._taggingCommentsColumn.Index).Text = strLyrics
             ' Every non-header row is marked edited, even when no setter was called.
-            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-            AppGlobals.MainForm.lvFiles.SetModified(True)
+            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+            AppGlobals.MainForm._fileTaggingListView.SetModified(True)
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -206,12 +206,12 @@ Partial Public NotInheritable Class TrackListEditor
     ''' "01", S, "New Rock". A genre without a leading number gets strText in front.
     ''' </summary>
     Public Sub ApplyNumberedNames(ByVal blnAddToStart As Boolean, ByVal strText As String)
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761677), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761677), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim strGenreText As String = String.Empty
             Dim strNewGenre As String = String.Empty
-            strGenreText = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
+            strGenreText = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
             ' When the genre or strText is empty, the genre is set to strText as given.
             If strGenreText.Length > 0 And strText.Length > 0 Then
                 Dim strNumber As String = String.Empty
@@ -252,14 +252,14 @@ Partial Public NotInheritable Class TrackListEditor
                         strNewGenre = strNumber & strSeparators & strText & strRest
                     End If
                 End If
-                item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = Trim(strNewGenre)
+                item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(strNewGenre)
             Else
-                item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = strText
+                item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = strText
             End If
-            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-            AppGlobals.MainForm.lvFiles.SetModified(True)
+            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+            AppGlobals.MainForm._fileTaggingListView.SetModified(True)
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -267,16 +267,16 @@ Partial Public NotInheritable Class TrackListEditor
     ''' </summary>
     Public Sub PrependFileNameText(ByVal strText As String)
         Dim intCounter As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761754), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761754), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim strFileNameText As String = String.Empty
             Dim strNewFileName As String = String.Empty
-            strFileNameText = item.SubItems(AppGlobals.MainForm.colFileName.Index).Text
+            strFileNameText = item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text
             ' Rows with an empty file name column are left alone, and so is every row when strText
             ' is empty.
             If Not (strFileNameText.Length > 0 And strText.Length > 0) Then Continue For
-            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
+            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
             Dim strDirectoryName As String = String.Empty
             Dim strFileType As String = String.Empty
             Try
@@ -288,37 +288,37 @@ Partial Public NotInheritable Class TrackListEditor
                 ' in the catch and the row keeps its old name. The columns are updated only after
                 ' the move succeeds.
                 fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
-                item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
+                item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
                 ' The rename is already done on disk, so the row gets the rename status and the
                 ' list is not flagged modified. Tag edits only change the list and get a different
                 ' status plus SetModified.
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                 intCounter = intCounter + 1
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message.ToString()
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message.ToString()
             End Try
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     Public Sub AppendToGenre(ByVal strText As String)
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761762), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761762), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim strGenreText As String = String.Empty
             Dim strNewGenre As String = String.Empty
-            strGenreText = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
+            strGenreText = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
             If strGenreText.Length > 0 And strText.Length > 0 Then
                 strNewGenre = strGenreText & strText
-                item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = Trim(strNewGenre)
+                item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(strNewGenre)
             Else
-                item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = strText
+                item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = strText
             End If
-            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-            AppGlobals.MainForm.lvFiles.SetModified(True)
+            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+            AppGlobals.MainForm._fileTaggingListView.SetModified(True)
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -326,56 +326,56 @@ Partial Public NotInheritable Class TrackListEditor
     ''' rather than on the list. The list is therefore not flagged modified.
     ''' </summary>
     Public Sub ClearFirstTagField()
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761577), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761577), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            Dim strAudioFileName As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
+            Dim strAudioFileName As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
             ' The player is stopped only when this exact path is the loaded file; other files keep
             ' playing.
-            If AppGlobals.MainForm.Player.GetCurrentFile() = strAudioFileName Then
-                AppGlobals.MainForm.Player.StopPlayback()
+            If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strAudioFileName Then
+                AppGlobals.MainForm._audioFilePlayer.Stop()
             End If
             Dim flAudioFile As New TagEditor(strAudioFileName)
             Try
                 flAudioFile.RemovePictures()
-                item.SubItems(AppGlobals.MainForm.colHasPicture.Index).Text = String.Empty
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761606)
+                item.SubItems(AppGlobals.MainForm._taggingHasArtworkColumn.Index).Text = String.Empty
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761606)
             Catch ex As Exception
                 ' Only the exception message is shown, without the error prefix used elsewhere.
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = ex.Message
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = ex.Message
             Finally
                 ' Runs in Finally, so the TagEditor is released even when the removal throws.
                 flAudioFile.Dispose()
                 flAudioFile = Nothing
             End Try
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
     ''' Same as ClearFirstTagField, but clears the lyrics instead of the pictures.
     ''' </summary>
     Public Sub ClearSecondTagField()
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761656), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761656), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            Dim strAudioFileName As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-            If AppGlobals.MainForm.Player.GetCurrentFile() = strAudioFileName Then
-                AppGlobals.MainForm.Player.StopPlayback()
+            Dim strAudioFileName As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+            If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strAudioFileName Then
+                AppGlobals.MainForm._audioFilePlayer.Stop()
             End If
             Dim flAudioFile As New TagEditor(strAudioFileName)
             Try
                 flAudioFile.ClearLyrics()
-                item.SubItems(AppGlobals.MainForm.colHasLyrics.Index).Text = String.Empty
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761942)
+                item.SubItems(AppGlobals.MainForm._taggingHasLyricsColumn.Index).Text = String.Empty
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761942)
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = ex.Message
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = ex.Message
             Finally
                 flAudioFile.Dispose()
                 flAudioFile = Nothing
             End Try
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -386,13 +386,13 @@ Partial Public NotInheritable Class TrackListEditor
     ''' </summary>
     Public Sub ApplyCaseRule(ByVal mode As CaseMode)
         Dim intRenamed As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761929), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761929), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             If mode = CaseMode.Title Or mode = CaseMode.All Then
                 Dim strOrigTitle As String = String.Empty
                 Dim strNewTitle As String = String.Empty
-                strOrigTitle = Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text)
+                strOrigTitle = Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text)
                 For intCounter As Integer = 1 To Len(strOrigTitle)
                     ' Digits are the ASCII codes 48 to 57; the first other character ends the
                     ' leading number.
@@ -430,17 +430,17 @@ Partial Public NotInheritable Class TrackListEditor
                 Next
                 ' strOrigTitle is already trimmed, so only a real change marks the row.
                 If strNewTitle <> strOrigTitle Then
-                    item.SubItems(AppGlobals.MainForm.colTitle.Index).Text = Trim(strNewTitle)
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                    AppGlobals.MainForm.lvFiles.SetModified(True)
+                    item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = Trim(strNewTitle)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                    AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                 End If
             End If
             If mode = CaseMode.FileName Or mode = CaseMode.All Then
                 Dim strFileNameText As String = String.Empty
                 Dim strFilePath As String = String.Empty
                 Dim strNewFileName As String = String.Empty
-                strFilePath = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-                strFileNameText = item.SubItems(AppGlobals.MainForm.colFileName.Index).Text
+                strFilePath = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+                strFileNameText = item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text
                 For intCounter As Integer = 1 To Len(strFileNameText)
                     If Asc(Mid(strFileNameText, intCounter, 1)) > 47 And Asc(Mid(strFileNameText, intCounter, 1)) < 58 Then Continue For
                     ' File names lose only leading digits and separators. The end of the name,
@@ -463,29 +463,29 @@ Partial Public NotInheritable Class TrackListEditor
                     Try
                         Dim fiFileName As New FileInfo(strFilePath)
                         Dim strDirectoryName As String = fiFileName.DirectoryName
-                        If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                            AppGlobals.MainForm.Player.StopPlayback()
+                        If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                            AppGlobals.MainForm._audioFilePlayer.Stop()
                         End If
                         fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                        item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
-                        item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
+                        item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                        item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
                         intRenamed = intRenamed + 1
                         ' In All mode the title step may have edited tags, so the row gets the
                         ' tag-edit status and SetModified. Continue For moves to the next row and
                         ' skips the rename status.
                         If mode = CaseMode.All Then
-                            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                            AppGlobals.MainForm.lvFiles.SetModified(True)
+                            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                            AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                             Continue For
                         End If
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                     Catch ex As Exception
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                     End Try
                 End If
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -493,25 +493,25 @@ Partial Public NotInheritable Class TrackListEditor
     ''' optionally normalizes the result. Rows missing either value are skipped.
     ''' </summary>
     Public Sub ReformatArtistNames(ByVal blnNormalize As Boolean)
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761960), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761960), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim strArtistText As String = String.Empty
             Dim strTitleText As String = String.Empty
             Dim strNewTitle As String = String.Empty
-            strArtistText = Trim(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text)
-            strTitleText = Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text)
+            strArtistText = Trim(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text)
+            strTitleText = Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text)
             If Not (strTitleText.Length > 0 And strArtistText.Length > 0) Then Continue For
             strNewTitle = RemoveFirstOccurrence(strTitleText, strArtistText)
             If blnNormalize Then strNewTitle = MediaHelpers.NormalizeTitle(strNewTitle, False, False)
             ' The comparison uses the untrimmed result, while the value written is trimmed.
             If strNewTitle <> strTitleText Then
-                item.SubItems(AppGlobals.MainForm.colTitle.Index).Text = Trim(strNewTitle)
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                AppGlobals.MainForm.lvFiles.SetModified(True)
+                item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = Trim(strNewTitle)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                AppGlobals.MainForm._fileTaggingListView.SetModified(True)
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -519,24 +519,24 @@ Partial Public NotInheritable Class TrackListEditor
     ''' NormalizeTitle argument, where titles pass False.
     ''' </summary>
     Public Sub ReformatAlbumNames(ByVal blnNormalize As Boolean)
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761960), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761960), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim strArtistText As String = String.Empty
             Dim strGenreText As String = String.Empty
             Dim strNewGenre As String = String.Empty
-            strArtistText = Trim(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text)
-            strGenreText = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
+            strArtistText = Trim(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text)
+            strGenreText = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
             If Not (strGenreText.Length > 0 And strArtistText.Length > 0) Then Continue For
             strNewGenre = RemoveFirstOccurrence(strGenreText, strArtistText)
             If blnNormalize Then strNewGenre = MediaHelpers.NormalizeTitle(strNewGenre, False, True)
             If strNewGenre <> strGenreText Then
-                item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = Trim(strNewGenre)
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                AppGlobals.MainForm.lvFiles.SetModified(True)
+                item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(strNewGenre)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                AppGlobals.MainForm._fileTaggingListView.SetModified(True)
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -548,12 +548,12 @@ Partial Public NotInheritable Class TrackListEditor
         Dim intRenamed As Integer = 0
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
+            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
             Dim strArtistText As String = String.Empty
             Dim strFileNameText As String = String.Empty
             Dim strNewFileName As String = String.Empty
-            strArtistText = Trim(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text)
-            strFileNameText = Trim(item.SubItems(AppGlobals.MainForm.colFileName.Index).Text)
+            strArtistText = Trim(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text)
+            strFileNameText = Trim(item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text)
             If strArtistText.Length <= 0 Then Continue For
             strNewFileName = RemoveFirstOccurrence(strFileNameText, strArtistText)
             If blnNormalize Then strNewFileName = MediaHelpers.NormalizeTitle(strNewFileName, False, True)
@@ -594,18 +594,18 @@ Partial Public NotInheritable Class TrackListEditor
                 ' Checked again because the rebuild can produce the original name.
                 If Len(strNewFileName) > 0 AndAlso strNewFileName <> strFileNameText Then
                     Try
-                        If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                            AppGlobals.MainForm.Player.StopPlayback()
+                        If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                            AppGlobals.MainForm._audioFilePlayer.Stop()
                         End If
                         Dim fiFileName As New FileInfo(strFilePath)
                         Dim strDirectoryName As String = fiFileName.DirectoryName
                         fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                        item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
-                        item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                        item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                        item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                         intRenamed = intRenamed + 1
                     Catch ex As Exception
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                     End Try
                 End If
             End If
@@ -618,10 +618,10 @@ Partial Public NotInheritable Class TrackListEditor
     ''' </summary>
     Public Sub ReformatAllTagFields(ByVal blnNormalize As Boolean)
         Dim intRenamed As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761960), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761960), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
+            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
             Dim strFileNameText As String = String.Empty
             Dim strArtistText As String = String.Empty
             Dim strTitleText As String = String.Empty
@@ -629,26 +629,26 @@ Partial Public NotInheritable Class TrackListEditor
             Dim strNewTitle As String = String.Empty
             Dim strNewGenre As String = String.Empty
             Dim strNewFileName As String = String.Empty
-            strArtistText = Trim(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text)
-            strTitleText = Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text)
-            strGenreText = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
-            strFileNameText = Trim(item.SubItems(AppGlobals.MainForm.colFileName.Index).Text)
+            strArtistText = Trim(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text)
+            strTitleText = Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text)
+            strGenreText = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
+            strFileNameText = Trim(item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text)
             If strTitleText.Length > 0 And strArtistText.Length > 0 Then
                 strNewTitle = RemoveFirstOccurrence(strTitleText, strArtistText)
                 If blnNormalize Then strNewTitle = MediaHelpers.NormalizeTitle(strNewTitle, False, False)
                 If strNewTitle <> strTitleText Then
-                    item.SubItems(AppGlobals.MainForm.colTitle.Index).Text = Trim(strNewTitle)
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                    AppGlobals.MainForm.lvFiles.SetModified(True)
+                    item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = Trim(strNewTitle)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                    AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                 End If
             End If
             If strGenreText.Length > 0 And strArtistText.Length > 0 Then
                 strNewGenre = RemoveFirstOccurrence(strGenreText, strArtistText)
                 If blnNormalize Then strNewGenre = MediaHelpers.NormalizeTitle(strNewGenre, False, True)
                 If strNewGenre <> strGenreText Then
-                    item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = Trim(strNewGenre)
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                    AppGlobals.MainForm.lvFiles.SetModified(True)
+                    item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(strNewGenre)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                    AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                 End If
             End If
             If strArtistText.Length > 0 Then
@@ -675,80 +675,80 @@ Partial Public NotInheritable Class TrackListEditor
                     End If
                     If Len(strNewFileName) > 0 AndAlso strNewFileName <> strFileNameText Then
                         Try
-                            If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                                AppGlobals.MainForm.Player.StopPlayback()
+                            If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                                AppGlobals.MainForm._audioFilePlayer.Stop()
                             End If
                             Dim fiFileName As New FileInfo(strFilePath)
                             Dim strDirectoryName As String = fiFileName.DirectoryName
                             fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                            item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
-                            item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
+                            item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                            item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
                             intRenamed = intRenamed + 1
                             ' Tests whether the title and genre steps produced text, not whether
                             ' they changed anything. With a non-empty result, the row gets the
                             ' tag-edit status and SetModified instead of the rename status.
                             If strNewTitle.Length > 0 Or strNewGenre.Length > 0 Then
-                                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                                AppGlobals.MainForm.lvFiles.SetModified(True)
+                                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                                AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                                 Continue For
                             End If
-                            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                         Catch ex As Exception
-                            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                         End Try
                     End If
                 End If
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
     ''' The reverse of ReformatArtistNames: removes the title text from the artist column.
     ''' </summary>
     Public Sub ReformatArtistAndAlbum(ByVal blnNormalize As Boolean)
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761960), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761960), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim strArtistText As String = String.Empty
             Dim strTitleText As String = String.Empty
             Dim strNewArtist As String = String.Empty
-            strArtistText = Trim(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text)
-            strTitleText = Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text)
+            strArtistText = Trim(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text)
+            strTitleText = Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text)
             If Not (strTitleText.Length > 0 And strArtistText.Length > 0) Then Continue For
             strNewArtist = RemoveFirstOccurrence(strArtistText, strTitleText)
             If blnNormalize Then strNewArtist = MediaHelpers.NormalizeTitle(strNewArtist, False, False)
             If strNewArtist <> strArtistText Then
-                item.SubItems(AppGlobals.MainForm.colArtist.Index).Text = Trim(strNewArtist)
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                AppGlobals.MainForm.lvFiles.SetModified(True)
+                item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = Trim(strNewArtist)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                AppGlobals.MainForm._fileTaggingListView.SetModified(True)
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
     ''' Removes the title text from the genre column.
     ''' </summary>
     Public Sub ReformatAlbumAndTitle(ByVal blnNormalize As Boolean)
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761960), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761960), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim strTitleText As String = String.Empty
             Dim strGenreText As String = String.Empty
             Dim strNewGenre As String = String.Empty
-            strTitleText = Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text)
-            strGenreText = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
+            strTitleText = Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text)
+            strGenreText = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
             If Not (strGenreText.Length > 0 And strTitleText.Length > 0) Then Continue For
             strNewGenre = RemoveFirstOccurrence(strGenreText, strTitleText)
             If blnNormalize Then strNewGenre = MediaHelpers.NormalizeTitle(strNewGenre, False, True)
             If strNewGenre <> strGenreText Then
-                item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = Trim(strNewGenre)
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                AppGlobals.MainForm.lvFiles.SetModified(True)
+                item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(strNewGenre)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                AppGlobals.MainForm._fileTaggingListView.SetModified(True)
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -757,15 +757,15 @@ Partial Public NotInheritable Class TrackListEditor
     ''' </summary>
     Public Sub ReorderArticleAlbums(ByVal blnNormalize As Boolean)
         Dim intRenamed As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761960), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761960), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
+            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
             Dim strTitleText As String = String.Empty
             Dim strFileNameText As String = String.Empty
             Dim strNewFileName As String = String.Empty
-            strTitleText = Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text)
-            strFileNameText = Trim(item.SubItems(AppGlobals.MainForm.colFileName.Index).Text)
+            strTitleText = Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text)
+            strFileNameText = Trim(item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text)
             If strTitleText.Length <= 0 Then Continue For
             strNewFileName = RemoveFirstOccurrence(strFileNameText, strTitleText)
             If blnNormalize Then strNewFileName = MediaHelpers.NormalizeTitle(strNewFileName, False, True)
@@ -788,23 +788,23 @@ Partial Public NotInheritable Class TrackListEditor
                 End If
                 If Len(strNewFileName) > 0 AndAlso strNewFileName <> strFileNameText Then
                     Try
-                        If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                            AppGlobals.MainForm.Player.StopPlayback()
+                        If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                            AppGlobals.MainForm._audioFilePlayer.Stop()
                         End If
                         Dim fiFileName As New FileInfo(strFilePath)
                         Dim strDirectoryName As String = fiFileName.DirectoryName
                         fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                        item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
-                        item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                        item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                        item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                         intRenamed = intRenamed + 1
                     Catch ex As Exception
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                     End Try
                 End If
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -813,10 +813,10 @@ Partial Public NotInheritable Class TrackListEditor
     ''' </summary>
     Public Sub ReformatAllTagFieldsAlt(ByVal blnNormalize As Boolean)
         Dim intRenamed As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761960), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761960), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
+            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
             Dim strFileNameText As String = String.Empty
             Dim strArtistText As String = String.Empty
             Dim strTitleText As String = String.Empty
@@ -824,26 +824,26 @@ Partial Public NotInheritable Class TrackListEditor
             Dim strNewFileName As String = String.Empty
             Dim strNewArtist As String = String.Empty
             Dim strNewGenre As String = String.Empty
-            strArtistText = Trim(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text)
-            strTitleText = Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text)
-            strGenreText = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
-            strFileNameText = Trim(item.SubItems(AppGlobals.MainForm.colFileName.Index).Text)
+            strArtistText = Trim(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text)
+            strTitleText = Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text)
+            strGenreText = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
+            strFileNameText = Trim(item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text)
             If strTitleText.Length > 0 And strArtistText.Length > 0 Then
                 strNewArtist = RemoveFirstOccurrence(strArtistText, strTitleText)
                 If blnNormalize Then strNewArtist = MediaHelpers.NormalizeTitle(strNewArtist, False, False)
                 If strNewArtist <> strArtistText Then
-                    item.SubItems(AppGlobals.MainForm.colArtist.Index).Text = Trim(strNewArtist)
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                    AppGlobals.MainForm.lvFiles.SetModified(True)
+                    item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = Trim(strNewArtist)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                    AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                 End If
             End If
             If strGenreText.Length > 0 And strTitleText.Length > 0 Then
                 strNewGenre = RemoveFirstOccurrence(strGenreText, strTitleText)
                 If blnNormalize Then strNewGenre = MediaHelpers.NormalizeTitle(strNewGenre, False, True)
                 If strNewGenre <> strGenreText Then
-                    item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = Trim(strNewGenre)
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                    AppGlobals.MainForm.lvFiles.SetModified(True)
+                    item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(strNewGenre)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                    AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                 End If
             End If
             If strTitleText.Length > 0 Then
@@ -868,31 +868,31 @@ Partial Public NotInheritable Class TrackListEditor
                     End If
                     If Len(strNewFileName) > 0 AndAlso strNewFileName <> strFileNameText Then
                         Try
-                            If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                                AppGlobals.MainForm.Player.StopPlayback()
+                            If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                                AppGlobals.MainForm._audioFilePlayer.Stop()
                             End If
                             Dim fiFileName As New FileInfo(strFilePath)
                             Dim strDirectoryName As String = fiFileName.DirectoryName
                             fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                            item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
-                            item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
+                            item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                            item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
                             intRenamed = intRenamed + 1
                             ' Tests for non-empty results, not for changes, as in
                             ' ReformatAllTagFields.
                             If strNewArtist.Length > 0 Or strNewGenre.Length > 0 Then
-                                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                                AppGlobals.MainForm.lvFiles.SetModified(True)
+                                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                                AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                                 Continue For
                             End If
-                            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                         Catch ex As Exception
-                            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                         End Try
                     End If
                 End If
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -905,7 +905,7 @@ Partial Public NotInheritable Class TrackListEditor
         Dim intFilenameCount As Integer = 0
         ' Used as an inclusive upper bound, giving rule indexes 0 to 10.
         Dim intReplaceMaxIndex As Integer = 10
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761960), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761960), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim strArtistText As String = String.Empty
@@ -918,11 +918,11 @@ Partial Public NotInheritable Class TrackListEditor
             Dim genreTrimmed As String = String.Empty
             Dim filenameTrimmed As String = String.Empty
             Dim blnFilenameChanged As Boolean = False
-            strArtistText = Trim(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text)
-            strTitleText = Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text)
-            strGenreText = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
-            strFilenameDir = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-            strFilenameText = item.SubItems(AppGlobals.MainForm.colFileName.Index).Text
+            strArtistText = Trim(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text)
+            strTitleText = Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text)
+            strGenreText = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
+            strFilenameDir = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+            strFilenameText = item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text
             artistTrimmed = strArtistText
             titleTrimmed = strTitleText
             genreTrimmed = strGenreText
@@ -938,8 +938,8 @@ Partial Public NotInheritable Class TrackListEditor
                 Next
                 ' The cell is compared untrimmed against the trimmed result. A cell whose only
                 ' difference is surrounding spaces therefore also counts as changed.
-                If item.SubItems(AppGlobals.MainForm.colArtist.Index).Text <> Trim(artistTrimmed) Then
-                    item.SubItems(AppGlobals.MainForm.colArtist.Index).Text = Trim(artistTrimmed)
+                If item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text <> Trim(artistTrimmed) Then
+                    item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = Trim(artistTrimmed)
                     blnFilenameChanged = True
                 End If
             End If
@@ -950,8 +950,8 @@ Partial Public NotInheritable Class TrackListEditor
                         titleTrimmed = titleTrimmed.Replace(strSpecialChar, frm.arrReplaceValues(intCounter))
                     End If
                 Next
-                If item.SubItems(AppGlobals.MainForm.colTitle.Index).Text <> Trim(titleTrimmed) Then
-                    item.SubItems(AppGlobals.MainForm.colTitle.Index).Text = Trim(titleTrimmed)
+                If item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text <> Trim(titleTrimmed) Then
+                    item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = Trim(titleTrimmed)
                     blnFilenameChanged = True
                 End If
             End If
@@ -963,8 +963,8 @@ Partial Public NotInheritable Class TrackListEditor
                         blnFilenameChanged = True
                     End If
                 Next
-                If item.SubItems(AppGlobals.MainForm.colGenre.Index).Text <> Trim(genreTrimmed) Then
-                    item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = Trim(genreTrimmed)
+                If item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text <> Trim(genreTrimmed) Then
+                    item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(genreTrimmed)
                     blnFilenameChanged = True
                 End If
             End If
@@ -980,29 +980,29 @@ Partial Public NotInheritable Class TrackListEditor
                     ' The directory comes from the location column, and the source is the full
                     ' path in that column. The row is updated only after MoveTo succeeds, so a
                     ' failed move leaves the row pointing at the file that still exists.
-                    Dim strBaseDirectory As String = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
-                    If AppGlobals.MainForm.Player.GetCurrentFile() = strFilenameDir Then
-                        AppGlobals.MainForm.Player.StopPlayback()
+                    Dim strBaseDirectory As String = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
+                    If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilenameDir Then
+                        AppGlobals.MainForm._audioFilePlayer.Stop()
                     End If
                     Dim fiFileName As New FileInfo(strFilenameDir)
                     fiFileName.MoveTo(strBaseDirectory & StringDecryptor.DecryptString(493748849) & Trim(filenameTrimmed))
-                    item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strBaseDirectory & StringDecryptor.DecryptString(493748849) & Trim(filenameTrimmed)
-                    item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(filenameTrimmed)
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                    item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strBaseDirectory & StringDecryptor.DecryptString(493748849) & Trim(filenameTrimmed)
+                    item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(filenameTrimmed)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                     intFilenameCount = intFilenameCount + 1
                 Catch ex As Exception
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                 End Try
             End If
             ' Runs after the rename, so when a tag column changed, the tag-edit status replaces
             ' whatever the rename step wrote.
             If blnFilenameChanged Then
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
             End If
             ' Every processed row flags the list as modified, whether or not anything changed.
-            AppGlobals.MainForm.lvFiles.SetModified(True)
+            AppGlobals.MainForm._fileTaggingListView.SetModified(True)
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1010,14 +1010,14 @@ Partial Public NotInheritable Class TrackListEditor
     ''' file.
     ''' </summary>
     Public Sub RenameFilesFromTagText()
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493762034), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493762034), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim strFileNameText As String = String.Empty
             Dim strFilePath As String = String.Empty
             Dim strNewFileName As String = String.Empty
-            strFilePath = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-            strFileNameText = item.SubItems(AppGlobals.MainForm.colFileName.Index).Text
+            strFilePath = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+            strFileNameText = item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text
             strNewFileName = strFileNameText.Replace(StringDecryptor.DecryptString(493761809), String.Empty)
             ' A name that would become empty is skipped, so no file is renamed to nothing.
             If Len(strNewFileName) <= 0 Then Continue For
@@ -1025,19 +1025,19 @@ Partial Public NotInheritable Class TrackListEditor
                 Try
                     Dim fiFileName As New FileInfo(strFilePath)
                     Dim strDirectoryName As String = fiFileName.DirectoryName
-                    If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                        AppGlobals.MainForm.Player.StopPlayback()
+                    If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                        AppGlobals.MainForm._audioFilePlayer.Stop()
                     End If
                     fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                    item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
-                    item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                    item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                    item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                 Catch ex As Exception
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                 End Try
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1053,61 +1053,61 @@ Partial Public NotInheritable Class TrackListEditor
                                 ByVal blnFilename As Boolean,
                                 ByVal blnIgnoreCase As Boolean)
         Dim intCounter2 As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761820), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761820), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             ' Empty cells are skipped, so this never fills a blank field. With blnIgnoreCase off,
             ' String.Replace throws ArgumentException for an empty strReplaceText and nothing here
             ' catches it. Callers must pass non-empty search text.
-            If blnArtist AndAlso item.SubItems(AppGlobals.MainForm.colArtist.Index).Text.ToString().Length > 0 Then
+            If blnArtist AndAlso item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text.ToString().Length > 0 Then
                 ' These assignments reuse the pending-edit fields. After this call GetArtist,
                 ' GetTitle, GetGenre and GetFileName return the last row's value, while the
                 ' matching Setting flags stay as they were.
-                strArtist = item.SubItems(AppGlobals.MainForm.colArtist.Index).Text
+                strArtist = item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text
                 If blnIgnoreCase Then
                     strArtist = Utilities.ReplaceIgnoreCase(strArtist, strReplaceText, strReplaceWith)
                 Else
                     strArtist = strArtist.Replace(strReplaceText, strReplaceWith)
                 End If
-                If item.SubItems(AppGlobals.MainForm.colArtist.Index).Text <> strArtist Then
-                    item.SubItems(AppGlobals.MainForm.colArtist.Index).Text = strArtist
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                    AppGlobals.MainForm.lvFiles.SetModified(True)
+                If item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text <> strArtist Then
+                    item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = strArtist
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                    AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                 End If
             End If
-            If blnTitle AndAlso item.SubItems(AppGlobals.MainForm.colTitle.Index).Text.ToString().Length > 0 Then
-                strTitle = item.SubItems(AppGlobals.MainForm.colTitle.Index).Text
+            If blnTitle AndAlso item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text.ToString().Length > 0 Then
+                strTitle = item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text
                 If blnIgnoreCase Then
                     strTitle = Utilities.ReplaceIgnoreCase(strTitle, strReplaceText, strReplaceWith)
                 Else
                     strTitle = strTitle.Replace(strReplaceText, strReplaceWith)
                 End If
-                If item.SubItems(AppGlobals.MainForm.colTitle.Index).Text <> strTitle Then
-                    item.SubItems(AppGlobals.MainForm.colTitle.Index).Text = strTitle
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                    AppGlobals.MainForm.lvFiles.SetModified(True)
+                If item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text <> strTitle Then
+                    item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = strTitle
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                    AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                 End If
             End If
-            If blnGenre AndAlso item.SubItems(AppGlobals.MainForm.colGenre.Index).Text.ToString().Length > 0 Then
-                strGenre = item.SubItems(AppGlobals.MainForm.colGenre.Index).Text
+            If blnGenre AndAlso item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text.ToString().Length > 0 Then
+                strGenre = item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text
                 If blnIgnoreCase Then
                     strGenre = Utilities.ReplaceIgnoreCase(strGenre, strReplaceText, strReplaceWith)
                 Else
                     strGenre = strGenre.Replace(strReplaceText, strReplaceWith)
                 End If
-                If item.SubItems(AppGlobals.MainForm.colGenre.Index).Text <> strGenre Then
-                    item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = strGenre
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                    AppGlobals.MainForm.lvFiles.SetModified(True)
+                If item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text <> strGenre Then
+                    item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = strGenre
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                    AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                 End If
             End If
             If blnFilename Then
                 Dim fiFileName As FileInfo = Nothing
-                Dim strFilenameDir As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
+                Dim strFilenameDir As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
                 Dim strDirectoryName As String = String.Empty
                 Try
-                    If AppGlobals.MainForm.Player.GetCurrentFile() = strFilenameDir Then
-                        AppGlobals.MainForm.Player.StopPlayback()
+                    If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilenameDir Then
+                        AppGlobals.MainForm._audioFilePlayer.Stop()
                     End If
                     fiFileName = New FileInfo(strFilenameDir)
                     strDirectoryName = fiFileName.DirectoryName
@@ -1120,24 +1120,24 @@ Partial Public NotInheritable Class TrackListEditor
                         strFileName = strFileName.Replace(strReplaceText, strReplaceWith)
                     End If
                     fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strFileName))
-                    item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strFileName)
-                    item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strFileName)
+                    item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strFileName)
+                    item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strFileName)
                     intCounter2 = intCounter2 + 1
                     ' Decided by the flags, not by whether a tag actually changed. With any tag
                     ' column chosen, the row gets the tag-edit status and SetModified, and
                     ' Continue For skips the rename status below.
                     If blnArtist Or blnTitle Or blnGenre Then
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                        AppGlobals.MainForm.lvFiles.SetModified(True)
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                        AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                         Continue For
                     End If
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                 Catch ex As Exception
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                 End Try
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1147,7 +1147,7 @@ Partial Public NotInheritable Class TrackListEditor
     ''' </summary>
     Public Sub ApplyTextCaseToFields(ByVal field As TextCaseField)
         Dim intRenamed As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761851), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761851), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim blnChanged As Boolean = False
@@ -1155,57 +1155,57 @@ Partial Public NotInheritable Class TrackListEditor
                 ' The Artist case also recases the album column. All covers artist, title, genre,
                 ' comment, album artist and the file name, but not album.
                 Case TextCaseField.Artist
-                    If item.SubItems(AppGlobals.MainForm.colArtist.Index).Text.ToString().Length > 0 Then
+                    If item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text.ToString().Length > 0 Then
                         ' Reuses the pending-edit fields, so after this call the matching Get
                         ' methods return the last row's value.
-                        strArtist = StrConv(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text, VbStrConv.ProperCase)
-                        If item.SubItems(AppGlobals.MainForm.colArtist.Index).Text <> strArtist Then
-                            item.SubItems(AppGlobals.MainForm.colArtist.Index).Text = strArtist
+                        strArtist = StrConv(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text, VbStrConv.ProperCase)
+                        If item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text <> strArtist Then
+                            item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = strArtist
                             blnChanged = True
                         End If
                     End If
-                    If item.SubItems(AppGlobals.MainForm.colAlbum.Index).Text.ToString().Length > 0 Then
-                        strAlbum = StrConv(item.SubItems(AppGlobals.MainForm.colAlbum.Index).Text, VbStrConv.ProperCase)
-                        If item.SubItems(AppGlobals.MainForm.colAlbum.Index).Text <> strAlbum Then
-                            item.SubItems(AppGlobals.MainForm.colAlbum.Index).Text = strAlbum
+                    If item.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text.ToString().Length > 0 Then
+                        strAlbum = StrConv(item.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text, VbStrConv.ProperCase)
+                        If item.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text <> strAlbum Then
+                            item.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text = strAlbum
                             blnChanged = True
                         End If
                     End If
                 Case TextCaseField.Title
-                    If item.SubItems(AppGlobals.MainForm.colTitle.Index).Text.ToString().Length > 0 Then
-                        strTitle = StrConv(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text, VbStrConv.ProperCase)
-                        If item.SubItems(AppGlobals.MainForm.colTitle.Index).Text <> strTitle Then
-                            item.SubItems(AppGlobals.MainForm.colTitle.Index).Text = strTitle
+                    If item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text.ToString().Length > 0 Then
+                        strTitle = StrConv(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text, VbStrConv.ProperCase)
+                        If item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text <> strTitle Then
+                            item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = strTitle
                             blnChanged = True
                         End If
                     End If
                 Case TextCaseField.Genre
-                    If item.SubItems(AppGlobals.MainForm.colGenre.Index).Text.ToString().Length > 0 Then
-                        strGenre = StrConv(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text, VbStrConv.ProperCase)
-                        If item.SubItems(AppGlobals.MainForm.colGenre.Index).Text <> strGenre Then
-                            item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = strGenre
+                    If item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text.ToString().Length > 0 Then
+                        strGenre = StrConv(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text, VbStrConv.ProperCase)
+                        If item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text <> strGenre Then
+                            item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = strGenre
                             blnChanged = True
                         End If
                     End If
                 Case TextCaseField.Comment
-                    If item.SubItems(AppGlobals.MainForm.colComment.Index).Text.ToString().Length > 0 Then
-                        strComment = StrConv(item.SubItems(AppGlobals.MainForm.colComment.Index).Text, VbStrConv.ProperCase)
-                        If item.SubItems(AppGlobals.MainForm.colComment.Index).Text <> strComment Then
-                            item.SubItems(AppGlobals.MainForm.colComment.Index).Text = strComment
+                    If item.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text.ToString().Length > 0 Then
+                        strComment = StrConv(item.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text, VbStrConv.ProperCase)
+                        If item.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text <> strComment Then
+                            item.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text = strComment
                             blnChanged = True
                         End If
                     End If
                 Case TextCaseField.AlbumArtist
-                    If item.SubItems(AppGlobals.MainForm.colAlbumArtist.Index).Text.ToString().Length > 0 Then
-                        strAlbumArtist = StrConv(item.SubItems(AppGlobals.MainForm.colAlbumArtist.Index).Text, VbStrConv.ProperCase)
-                        If item.SubItems(AppGlobals.MainForm.colAlbumArtist.Index).Text <> strAlbumArtist Then
-                            item.SubItems(AppGlobals.MainForm.colAlbumArtist.Index).Text = strAlbumArtist
+                    If item.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text.ToString().Length > 0 Then
+                        strAlbumArtist = StrConv(item.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text, VbStrConv.ProperCase)
+                        If item.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text <> strAlbumArtist Then
+                            item.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text = strAlbumArtist
                             blnChanged = True
                         End If
                     End If
                 Case TextCaseField.FileName
-                    Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-                    Dim strBaseName As String = Utilities.GetNameWithoutExtension(item.SubItems(AppGlobals.MainForm.colFileName.Index).Text)
+                    Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+                    Dim strBaseName As String = Utilities.GetNameWithoutExtension(item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text)
                     Dim strFileType As String = String.Empty
                     Dim fiFileName As FileInfo = Nothing
                     Try
@@ -1213,81 +1213,81 @@ Partial Public NotInheritable Class TrackListEditor
                         ' The extension is kept as stored on disk and is not recased.
                         strFileType = fiFileName.Extension
                         strFileName = StrConv(strBaseName, VbStrConv.ProperCase) & strFileType
-                        If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                            AppGlobals.MainForm.Player.StopPlayback()
+                        If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                            AppGlobals.MainForm._audioFilePlayer.Stop()
                         End If
                         fiFileName.MoveTo(fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName)
-                        item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = strFileName
-                        item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                        item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = strFileName
+                        item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                         intRenamed = intRenamed + 1
                     Catch ex As Exception
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                     End Try
                 Case TextCaseField.All
-                    If item.SubItems(AppGlobals.MainForm.colArtist.Index).Text.ToString().Length > 0 Then
-                        strArtist = StrConv(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text, VbStrConv.ProperCase)
-                        If item.SubItems(AppGlobals.MainForm.colArtist.Index).Text <> strArtist Then
-                            item.SubItems(AppGlobals.MainForm.colArtist.Index).Text = strArtist
+                    If item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text.ToString().Length > 0 Then
+                        strArtist = StrConv(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text, VbStrConv.ProperCase)
+                        If item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text <> strArtist Then
+                            item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = strArtist
                             blnChanged = True
                         End If
                     End If
-                    If item.SubItems(AppGlobals.MainForm.colTitle.Index).Text.ToString().Length > 0 Then
-                        strTitle = StrConv(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text, VbStrConv.ProperCase)
-                        If item.SubItems(AppGlobals.MainForm.colTitle.Index).Text <> strTitle Then
-                            item.SubItems(AppGlobals.MainForm.colTitle.Index).Text = strTitle
+                    If item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text.ToString().Length > 0 Then
+                        strTitle = StrConv(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text, VbStrConv.ProperCase)
+                        If item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text <> strTitle Then
+                            item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = strTitle
                             blnChanged = True
                         End If
                     End If
-                    If item.SubItems(AppGlobals.MainForm.colGenre.Index).Text.ToString().Length > 0 Then
-                        strGenre = StrConv(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text, VbStrConv.ProperCase)
-                        If item.SubItems(AppGlobals.MainForm.colGenre.Index).Text <> strGenre Then
-                            item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = strGenre
+                    If item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text.ToString().Length > 0 Then
+                        strGenre = StrConv(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text, VbStrConv.ProperCase)
+                        If item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text <> strGenre Then
+                            item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = strGenre
                             blnChanged = True
                         End If
                     End If
-                    If item.SubItems(AppGlobals.MainForm.colComment.Index).Text.ToString().Length > 0 Then
-                        strComment = StrConv(item.SubItems(AppGlobals.MainForm.colComment.Index).Text, VbStrConv.ProperCase)
-                        If item.SubItems(AppGlobals.MainForm.colComment.Index).Text <> strComment Then
-                            item.SubItems(AppGlobals.MainForm.colComment.Index).Text = strComment
+                    If item.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text.ToString().Length > 0 Then
+                        strComment = StrConv(item.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text, VbStrConv.ProperCase)
+                        If item.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text <> strComment Then
+                            item.SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text = strComment
                             blnChanged = True
                         End If
                     End If
-                    If item.SubItems(AppGlobals.MainForm.colAlbumArtist.Index).Text.ToString().Length > 0 Then
-                        strAlbumArtist = StrConv(item.SubItems(AppGlobals.MainForm.colAlbumArtist.Index).Text, VbStrConv.ProperCase)
-                        If item.SubItems(AppGlobals.MainForm.colAlbumArtist.Index).Text <> strAlbumArtist Then
-                            item.SubItems(AppGlobals.MainForm.colAlbumArtist.Index).Text = strAlbumArtist
+                    If item.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text.ToString().Length > 0 Then
+                        strAlbumArtist = StrConv(item.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text, VbStrConv.ProperCase)
+                        If item.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text <> strAlbumArtist Then
+                            item.SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text = strAlbumArtist
                             blnChanged = True
                         End If
                     End If
-                    Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-                    Dim strBaseName As String = Utilities.GetNameWithoutExtension(item.SubItems(AppGlobals.MainForm.colFileName.Index).Text)
+                    Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+                    Dim strBaseName As String = Utilities.GetNameWithoutExtension(item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text)
                     Dim strFileType As String = String.Empty
                     Dim fiFileName As FileInfo = Nothing
                     Try
                         fiFileName = New FileInfo(strFilePath)
                         strFileType = fiFileName.Extension
                         strFileName = StrConv(strBaseName, VbStrConv.ProperCase) & strFileType
-                        If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                            AppGlobals.MainForm.Player.StopPlayback()
+                        If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                            AppGlobals.MainForm._audioFilePlayer.Stop()
                         End If
                         fiFileName.MoveTo(fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName)
-                        item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = strFileName
-                        item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                        item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = strFileName
+                        item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                         intRenamed = intRenamed + 1
                     Catch ex As Exception
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                     End Try
             End Select
             ' In the All case this runs after the rename, so a changed tag replaces the rename
             ' status.
             If blnChanged Then
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                AppGlobals.MainForm.lvFiles.SetModified(True)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                AppGlobals.MainForm._fileTaggingListView.SetModified(True)
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1296,15 +1296,15 @@ Partial Public NotInheritable Class TrackListEditor
     ''' </summary>
     Public Sub NumberRows()
         Dim intCounter As UInteger = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493761872), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493761872), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             intCounter = intCounter + 1
-            item.SubItems(AppGlobals.MainForm.colYear.Index).Text = intCounter.ToString()
-            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-            AppGlobals.MainForm.lvFiles.SetModified(True)
+            item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text = intCounter.ToString()
+            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+            AppGlobals.MainForm._fileTaggingListView.SetModified(True)
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     Public Sub NumberTracksByPosition()
@@ -1320,14 +1320,14 @@ Partial Public NotInheritable Class TrackListEditor
         ElseIf lstSelFiles.Count > 999 AndAlso lstSelFiles.Count < 10000 Then
             strFixedLength = StringDecryptor.DecryptString(493761903)
         End If
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763224), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763224), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim strNumberLeader As String = String.Empty
             ' A number already in colYear is used as it is. Val reads its leading number and gives
             ' 0 for text without one.
-            If item.SubItems(AppGlobals.MainForm.colYear.Index).Text <> String.Empty Then
-                strNumberLeader = String.Format(strFixedLength, Val(item.SubItems(AppGlobals.MainForm.colYear.Index).Text)) & SharedState.SharedValue
+            If item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text <> String.Empty Then
+                strNumberLeader = String.Format(strFixedLength, Val(item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text)) & SharedState.SharedValue
             Else
                 ' The counter advances only for rows without a colYear value: colYear values of
                 ' "", "5", "" give 1, 5 and 2.
@@ -1335,11 +1335,11 @@ Partial Public NotInheritable Class TrackListEditor
                 strNumberLeader = String.Format(strFixedLength, intCounter) & SharedState.SharedValue
             End If
             ' The number is prepended on every run, so running twice adds a second number.
-            item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = strNumberLeader & Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
-            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-            AppGlobals.MainForm.lvFiles.SetModified(True)
+            item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = strNumberLeader & Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
+            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+            AppGlobals.MainForm._fileTaggingListView.SetModified(True)
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1355,35 +1355,35 @@ Partial Public NotInheritable Class TrackListEditor
         ElseIf lstSelFiles.Count > 999 AndAlso lstSelFiles.Count < 10000 Then
             strFixedLength = StringDecryptor.DecryptString(493761903)
         End If
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763224), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763224), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim strNumberLeader As String = String.Empty
             Dim fiFileName As FileInfo = Nothing
-            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
+            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
             Dim strDirectoryName As String = String.Empty
             Dim strOrigFileName As String = String.Empty
             Try
-                If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                    AppGlobals.MainForm.Player.StopPlayback()
+                If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                    AppGlobals.MainForm._audioFilePlayer.Stop()
                 End If
                 fiFileName = New FileInfo(strFilePath)
                 strDirectoryName = fiFileName.DirectoryName
                 ' The old name is taken from disk with its extension, so the number goes in front
                 ' of the whole name.
                 strOrigFileName = fiFileName.Name
-                If item.SubItems(AppGlobals.MainForm.colYear.Index).Text <> String.Empty Then
-                    strNumberLeader = String.Format(strFixedLength, Val(item.SubItems(AppGlobals.MainForm.colYear.Index).Text)) & SharedState.SharedValue
+                If item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text <> String.Empty Then
+                    strNumberLeader = String.Format(strFixedLength, Val(item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text)) & SharedState.SharedValue
                     fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNumberLeader & strOrigFileName))
-                    item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNumberLeader & strOrigFileName)
-                    item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNumberLeader & strOrigFileName)
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                    item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNumberLeader & strOrigFileName)
+                    item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNumberLeader & strOrigFileName)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                 End If
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
             End Try
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1401,14 +1401,14 @@ Partial Public NotInheritable Class TrackListEditor
         ElseIf lstSelFiles.Count > 999 AndAlso lstSelFiles.Count < 10000 Then
             strFixedLength = StringDecryptor.DecryptString(493761903)
         End If
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763253), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763253), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim intOffset As Integer
             ' A new group starts whenever a row's folder differs from the previous row's. A folder
             ' that comes back after another one starts a new group.
-            If strLastDirectory <> Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text) Then
-                strLastDirectory = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
+            If strLastDirectory <> Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text) Then
+                strLastDirectory = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
                 If item.Index > 0 Then
                     intStartIndex = item.Index - 1
                 Else
@@ -1417,7 +1417,7 @@ Partial Public NotInheritable Class TrackListEditor
                 intOffset = 0
                 ' The format left after this loop is the one for the last offset reached, so it
                 ' depends on how many consecutive rows share the folder.
-                Do While intStartIndex + intOffset < lstSelFiles.Count AndAlso strLastDirectory = Utilities.GetDirectoryPath(lstSelFiles(intStartIndex + intOffset).SubItems(AppGlobals.MainForm.colLocation.Index).Text)
+                Do While intStartIndex + intOffset < lstSelFiles.Count AndAlso strLastDirectory = Utilities.GetDirectoryPath(lstSelFiles(intStartIndex + intOffset).SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
                     If intOffset < 100 Then
                         strFixedLength = StringDecryptor.DecryptString(493761906)
                     ElseIf intOffset > 99 AndAlso intOffset < 1000 Then
@@ -1430,14 +1430,14 @@ Partial Public NotInheritable Class TrackListEditor
             End If
             Dim strNumberTrailer As String = String.Empty
             ' Rows without a colYear value are left as they are.
-            If item.SubItems(AppGlobals.MainForm.colYear.Index).Text <> String.Empty Then
-                strNumberTrailer = SharedState.SharedValue & String.Format(strFixedLength, Val(item.SubItems(AppGlobals.MainForm.colYear.Index).Text))
-                item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text & strNumberTrailer)
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                AppGlobals.MainForm.lvFiles.SetModified(True)
+            If item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text <> String.Empty Then
+                strNumberTrailer = SharedState.SharedValue & String.Format(strFixedLength, Val(item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text))
+                item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text & strNumberTrailer)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                AppGlobals.MainForm._fileTaggingListView.SetModified(True)
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1456,19 +1456,19 @@ Partial Public NotInheritable Class TrackListEditor
         ElseIf lstSelFiles.Count > 999 AndAlso lstSelFiles.Count < 10000 Then
             strFixedLength = StringDecryptor.DecryptString(493761903)
         End If
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763253), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763253), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim intOffset As Integer
-            If strLastDirectory <> Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text) Then
-                strLastDirectory = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
+            If strLastDirectory <> Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text) Then
+                strLastDirectory = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
                 If item.Index <= 0 Then
                     intStartIndex = 0
                 Else
                     intStartIndex = item.Index - 1
                 End If
                 intOffset = 0
-                Do While intStartIndex + intOffset < lstSelFiles.Count AndAlso strLastDirectory = Utilities.GetDirectoryPath(lstSelFiles(intStartIndex + intOffset).SubItems(AppGlobals.MainForm.colLocation.Index).Text)
+                Do While intStartIndex + intOffset < lstSelFiles.Count AndAlso strLastDirectory = Utilities.GetDirectoryPath(lstSelFiles(intStartIndex + intOffset).SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
                     If intOffset < 100 Then
                         strFixedLength = StringDecryptor.DecryptString(493761906)
                     ElseIf intOffset > 99 AndAlso intOffset < 1000 Then
@@ -1480,16 +1480,16 @@ Partial Public NotInheritable Class TrackListEditor
                 Loop
             End If
             Dim strNumberTrailer As String = String.Empty
-            If item.SubItems(AppGlobals.MainForm.colYear.Index).Text <> String.Empty Then
-                strNumberTrailer = SharedState.SharedValue & String.Format(strFixedLength, Val(item.SubItems(AppGlobals.MainForm.colYear.Index).Text))
+            If item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text <> String.Empty Then
+                strNumberTrailer = SharedState.SharedValue & String.Format(strFixedLength, Val(item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text))
             Else
                 ' As in NumberTracksByPosition, only rows without a colYear value advance the
                 ' counter.
                 intCounter = intCounter + 1
                 strNumberTrailer = SharedState.SharedValue & String.Format(strFixedLength, intCounter)
             End If
-            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-            Dim strBaseName As String = Utilities.GetNameWithoutExtension(item.SubItems(AppGlobals.MainForm.colFileName.Index).Text)
+            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+            Dim strBaseName As String = Utilities.GetNameWithoutExtension(item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text)
             Dim strFileType As String = String.Empty
             Dim fiFileName As FileInfo = Nothing
             Try
@@ -1497,23 +1497,23 @@ Partial Public NotInheritable Class TrackListEditor
                 strFileType = fiFileName.Extension
                 ' Reuses the strFileName pending-edit field.
                 strFileName = StrConv(strBaseName, VbStrConv.ProperCase) & strFileType
-                If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                    AppGlobals.MainForm.Player.StopPlayback()
+                If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                    AppGlobals.MainForm._audioFilePlayer.Stop()
                 End If
                 fiFileName.MoveTo(fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName)
-                item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = strFileName
-                item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = strFileName
+                item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
             End Try
             ' Runs after the rename Try, so the tag-edit status replaces whatever the rename
             ' wrote.
-            item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text & strNumberTrailer)
-            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-            AppGlobals.MainForm.lvFiles.SetModified(True)
+            item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text & strNumberTrailer)
+            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+            AppGlobals.MainForm._fileTaggingListView.SetModified(True)
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1524,18 +1524,18 @@ Partial Public NotInheritable Class TrackListEditor
     Public Sub SortByTrackNumber()
         ' Array bounds in Visual Basic are inclusive, so this has Count + 1 rows. The spare last
         ' row lets the inner loop read intInner + 1 without going out of range.
-        Dim arrItems(AppGlobals.MainForm.lvFiles.SelectedItems.Count, 1) As Object
+        Dim arrItems(AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count, 1) As Object
         ' Requires at least one selected row, since SelectedItems(0) throws when the selection is
         ' empty. The first selected index is where the sorted block is put back.
-        Dim intFirstIndex As Integer = AppGlobals.MainForm.lvFiles.SelectedItems(0).Index
-        Dim intCount As Integer = AppGlobals.MainForm.lvFiles.SelectedItems.Count
+        Dim intFirstIndex As Integer = AppGlobals.MainForm._fileTaggingListView.SelectedItems(0).Index
+        Dim intCount As Integer = AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count
         Dim intRow As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763291), True)
-        For Each item As ListViewItem In AppGlobals.MainForm.lvFiles.SelectedItems
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763291), True)
+        For Each item As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
             Try
                 ' Empty, non-numeric, negative or too large text makes CUInt throw, and such rows
                 ' sort with key 0.
-                arrItems(intRow, 0) = CUInt(item.SubItems(AppGlobals.MainForm.colYear.Index).Text)
+                arrItems(intRow, 0) = CUInt(item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text)
             Catch ex As Exception
                 arrItems(intRow, 0) = 0
             End Try
@@ -1569,29 +1569,29 @@ Partial Public NotInheritable Class TrackListEditor
             ' Each row is inserted at the same index, which pushes the earlier ones down, so the
             ' descending array comes out ascending. Keys 3, 1, 2 sort to 3, 2, 1 and appear in the
             ' list as 1, 2, 3. Rows with equal keys end up in the reverse of their original order.
-            AppGlobals.MainForm.lvFiles.Items.Insert(intFirstIndex, DirectCast(arrItems(intIndex, 1), ListViewItem))
+            AppGlobals.MainForm._fileTaggingListView.Items.Insert(intFirstIndex, DirectCast(arrItems(intIndex, 1), ListViewItem))
         Next
         ' Scrolls so the block is in view, with one row above it when there is one.
         If intFirstIndex > 0 Then
-            AppGlobals.MainForm.lvFiles.TopItem = AppGlobals.MainForm.lvFiles.Items(intFirstIndex - 1)
+            AppGlobals.MainForm._fileTaggingListView.TopItem = AppGlobals.MainForm._fileTaggingListView.Items(intFirstIndex - 1)
         ElseIf intFirstIndex = 0 Then
-            AppGlobals.MainForm.lvFiles.TopItem = AppGlobals.MainForm.lvFiles.Items(0)
+            AppGlobals.MainForm._fileTaggingListView.TopItem = AppGlobals.MainForm._fileTaggingListView.Items(0)
         End If
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
     ''' Empties colYear on every selected non-header row.
     ''' </summary>
     Public Sub ClearTrackNumbers()
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763273), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763273), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            item.SubItems(AppGlobals.MainForm.colYear.Index).Text = String.Empty
-            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-            AppGlobals.MainForm.lvFiles.SetModified(True)
+            item.SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text = String.Empty
+            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+            AppGlobals.MainForm._fileTaggingListView.SetModified(True)
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1599,38 +1599,38 @@ Partial Public NotInheritable Class TrackListEditor
     ''' chosen field is overwritten without being checked first.
     ''' </summary>
     Public Sub SplitPathIntoFields(ByVal blnArtist As Boolean, ByVal blnTitle As Boolean, ByVal blnGenre As Boolean)
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763304), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763304), True)
         For Each item As ListViewItem In lstSelFiles
             If Not AppGlobals.MainForm.IsRowHeader(item) Then
-                Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
+                Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
                 ' Splits on backslash: "C:\Artist\Album\01 Song.mp3" gives four parts, so artist
                 ' is "Artist", title is "Album", and genre is "01 Song" without the extension.
                 Dim arrPathParts As String() = strFilePath.Split("\"c)
                 ' Fewer than four parts means there are not two folders above the file; such rows
                 ' only get a status.
                 If arrPathParts.Length < 4 Then
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763121)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763121)
                 Else
                     If blnArtist Then
                         Dim strArtistPart As String = arrPathParts(arrPathParts.Length - 3)
-                        item.SubItems(AppGlobals.MainForm.colArtist.Index).Text = strArtistPart
+                        item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = strArtistPart
                     End If
                     If blnTitle Then
                         Dim strTitlePart As String = arrPathParts(arrPathParts.Length - 2)
-                        item.SubItems(AppGlobals.MainForm.colTitle.Index).Text = strTitlePart
+                        item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = strTitlePart
                     End If
                     If blnGenre Then
                         Dim strGenrePart As String = Utilities.GetNameWithoutExtension(arrPathParts(arrPathParts.Length - 1))
-                        item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = strGenrePart
+                        item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = strGenrePart
                     End If
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763078)
-                    AppGlobals.MainForm.lvFiles.SetModified(True)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763078)
+                    AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                 End If
             End If
             ' Runs for every row, header rows included, so the form repaints between rows.
             Application.DoEvents()
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1639,11 +1639,11 @@ Partial Public NotInheritable Class TrackListEditor
     ''' column.
     ''' </summary>
     Public Sub ParseLeadingNumbers()
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763304), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763304), True)
         For Each item As ListViewItem In lstSelFiles
             If Not AppGlobals.MainForm.IsRowHeader(item) Then
-                Dim strFileNameText As String = Utilities.GetFileNameFromPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
-                Dim strArtistText As String = item.SubItems(AppGlobals.MainForm.colArtist.Index).Text
+                Dim strFileNameText As String = Utilities.GetFileNameFromPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
+                Dim strArtistText As String = item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text
                 Dim strNewGenre As String = String.Empty
                 Dim blnFound As Boolean = False
                 For intCounter As Integer = 1 To Len(strFileNameText)
@@ -1673,15 +1673,15 @@ Partial Public NotInheritable Class TrackListEditor
                 Next
                 ' Rows with no marker keep their values and status.
                 If blnFound Then
-                    item.SubItems(AppGlobals.MainForm.colArtist.Index).Text = strArtistText
-                    item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = strNewGenre
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763078)
-                    AppGlobals.MainForm.lvFiles.SetModified(True)
+                    item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = strArtistText
+                    item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = strNewGenre
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763078)
+                    AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                 End If
             End If
             Application.DoEvents()
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1689,26 +1689,26 @@ Partial Public NotInheritable Class TrackListEditor
     ''' Utilities.GetLastPathSegment returns nothing get a status instead.
     ''' </summary>
     Public Sub FillFolderNameField()
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763304), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763304), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Try
                 Dim strFolderName As String = String.Empty
-                Dim fiFileName As New FileInfo(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
+                Dim fiFileName As New FileInfo(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
                 Dim strLastSegment As String = Utilities.GetLastPathSegment(fiFileName.DirectoryName)
                 If strLastSegment.Length > 0 Then
                     strFolderName = strLastSegment
-                    item.SubItems(AppGlobals.MainForm.colTitle.Index).Text = strFolderName
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763078)
-                    AppGlobals.MainForm.lvFiles.SetModified(True)
+                    item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = strFolderName
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763078)
+                    AppGlobals.MainForm._fileTaggingListView.SetModified(True)
                 Else
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763121)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763121)
                 End If
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
             End Try
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1717,11 +1717,11 @@ Partial Public NotInheritable Class TrackListEditor
     ''' as artist, SharedValue, genre. An empty genre becomes the artist.
     ''' </summary>
     Public Sub FormatTrackNumbers()
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763185), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763185), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            Dim strArtistText As String = item.SubItems(AppGlobals.MainForm.colArtist.Index).Text
-            Dim strGenreText As String = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
+            Dim strArtistText As String = item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text
+            Dim strGenreText As String = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
             Dim strNewGenre As String = String.Empty
             Dim strSpacer As String = String.Empty
             If strGenreText.Length <= 0 Then
@@ -1755,11 +1755,11 @@ Partial Public NotInheritable Class TrackListEditor
             If Len(strNewGenre) = 0 Then
                 strNewGenre = strArtistText & SharedState.SharedValue & strGenreText
             End If
-            item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = Trim(strNewGenre)
-            item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-            AppGlobals.MainForm.lvFiles.SetModified(True)
+            item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = Trim(strNewGenre)
+            item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+            AppGlobals.MainForm._fileTaggingListView.SetModified(True)
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1787,8 +1787,8 @@ Partial Public NotInheritable Class TrackListEditor
         strFormat = strFormat & StringDecryptor.DecryptString(493748271)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-            Dim strFileNameText As String = item.SubItems(AppGlobals.MainForm.colFileName.Index).Text
+            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+            Dim strFileNameText As String = item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text
             Dim strDirectoryName As String = String.Empty
             Dim strFileType As String = String.Empty
             Dim fiFileName As FileInfo
@@ -1820,12 +1820,12 @@ Partial Public NotInheritable Class TrackListEditor
                 ' MoveTo does not overwrite, so a name already used in the folder fails for that
                 ' row only.
                 fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewName))
-                item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewName)
-                item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewName)
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewName)
+                item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewName)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                 intRenamed = intRenamed + 1
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message.ToString()
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message.ToString()
             Finally
                 fiFileName = Nothing
             End Try
@@ -1844,7 +1844,7 @@ Partial Public NotInheritable Class TrackListEditor
         Dim intRenamed As Integer = 0
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
+            Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
             Dim strDirectoryName As String = String.Empty
             Dim strFileType As String = String.Empty
             Dim fiFileName As FileInfo
@@ -1859,12 +1859,12 @@ Partial Public NotInheritable Class TrackListEditor
                 End If
                 strNewFileName = intNumber.ToString() & strFileType
                 fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
-                item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
+                item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                 intRenamed = intRenamed + 1
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message.ToString()
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message.ToString()
             Finally
                 fiFileName = Nothing
             End Try
@@ -1884,10 +1884,10 @@ Partial Public NotInheritable Class TrackListEditor
         Dim blnAddIndex As Boolean = False
         Dim strIndexPrefix As String = String.Empty
         Dim intRenamed As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763478), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763478), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            If Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text) <> String.Empty Then
+            If Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text) <> String.Empty Then
                 If blnAddIndex Then
                     intIndex = intIndex + 1
                     If intIndex < 10 Then
@@ -1900,32 +1900,32 @@ Partial Public NotInheritable Class TrackListEditor
                 End If
                 Dim fiFileName As FileInfo
                 Try
-                    strFilePath = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-                    If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                        AppGlobals.MainForm.Player.StopPlayback()
+                    strFilePath = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+                    If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                        AppGlobals.MainForm._audioFilePlayer.Stop()
                     End If
                     fiFileName = New FileInfo(strFilePath)
                     strDirectoryName = fiFileName.DirectoryName
                     strFileType = fiFileName.Extension
                     ' Trimmed before sanitizing and again when used, so the new name has no outer
                     ' spaces.
-                    strNewFileName = Trim(strIndexPrefix & Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text) & strFileType)
+                    strNewFileName = Trim(strIndexPrefix & Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text) & strFileType)
                     strNewFileName = Utilities.SanitizeFileName(strNewFileName)
                     fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                    item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
-                    item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                    item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                    item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                     intRenamed = intRenamed + 1
                 Catch ex As Exception
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                 Finally
                     fiFileName = Nothing
                 End Try
             Else
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763469)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763469)
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1941,11 +1941,11 @@ Partial Public NotInheritable Class TrackListEditor
         Dim blnAddIndex As Boolean = False
         Dim strIndexPrefix As String = String.Empty
         Dim intRenamed As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763478), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763478), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            If Trim(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text) = String.Empty Then Continue For
-            If Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text) = String.Empty Then Continue For
+            If Trim(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text) = String.Empty Then Continue For
+            If Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text) = String.Empty Then Continue For
             If blnAddIndex Then
                 intIndex = intIndex + 1
                 If intIndex < 10 Then
@@ -1958,29 +1958,29 @@ Partial Public NotInheritable Class TrackListEditor
             End If
             Dim fiFileName As FileInfo
             Try
-                strFilePath = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-                If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                    AppGlobals.MainForm.Player.StopPlayback()
+                strFilePath = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+                If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                    AppGlobals.MainForm._audioFilePlayer.Stop()
                 End If
                 fiFileName = New FileInfo(strFilePath)
                 strDirectoryName = fiFileName.DirectoryName
                 strFileType = fiFileName.Extension
-                Dim strArtistText As String = Trim(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text)
-                Dim strGenreText As String = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
+                Dim strArtistText As String = Trim(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text)
+                Dim strGenreText As String = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
                 strNewFileName = Trim(strIndexPrefix & strArtistText & SharedState.SharedValue & strGenreText) & strFileType
                 strNewFileName = Utilities.SanitizeFileName(strNewFileName)
                 fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
-                item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                 intRenamed = intRenamed + 1
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
             Finally
                 fiFileName = Nothing
             End Try
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -1996,11 +1996,11 @@ Partial Public NotInheritable Class TrackListEditor
         Dim blnAddIndex As Boolean = False
         Dim strIndexPrefix As String = String.Empty
         Dim intRenamed As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763478), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763478), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            If Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text) = String.Empty Then Continue For
-            If Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text) = String.Empty Then Continue For
+            If Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text) = String.Empty Then Continue For
+            If Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text) = String.Empty Then Continue For
             If blnAddIndex Then
                 intIndex = intIndex + 1
                 If intIndex < 10 Then
@@ -2013,29 +2013,29 @@ Partial Public NotInheritable Class TrackListEditor
             End If
             Dim fiFileName As FileInfo
             Try
-                strFilePath = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-                If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                    AppGlobals.MainForm.Player.StopPlayback()
+                strFilePath = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+                If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                    AppGlobals.MainForm._audioFilePlayer.Stop()
                 End If
                 fiFileName = New FileInfo(strFilePath)
                 strDirectoryName = fiFileName.DirectoryName
                 strFileType = fiFileName.Extension
-                Dim strTitleText As String = Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text)
-                Dim strGenreText As String = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
+                Dim strTitleText As String = Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text)
+                Dim strGenreText As String = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
                 strNewFileName = Trim(strIndexPrefix & strTitleText & SharedState.SharedValue & strGenreText) & strFileType
                 strNewFileName = Utilities.SanitizeFileName(strNewFileName)
                 fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
-                item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                 intRenamed = intRenamed + 1
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
             Finally
                 fiFileName = Nothing
             End Try
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -2051,12 +2051,12 @@ Partial Public NotInheritable Class TrackListEditor
         Dim blnAddIndex As Boolean = False
         Dim strIndexPrefix As String = String.Empty
         Dim intRenamed As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763478), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763478), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            If Trim(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text) = String.Empty Then Continue For
-            If Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text) = String.Empty Then Continue For
-            If Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text) = String.Empty Then Continue For
+            If Trim(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text) = String.Empty Then Continue For
+            If Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text) = String.Empty Then Continue For
+            If Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text) = String.Empty Then Continue For
             If blnAddIndex Then
                 intIndex = intIndex + 1
                 If intIndex < 10 Then
@@ -2069,30 +2069,30 @@ Partial Public NotInheritable Class TrackListEditor
             End If
             Dim fiFileName As FileInfo
             Try
-                strFilePath = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-                If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                    AppGlobals.MainForm.Player.StopPlayback()
+                strFilePath = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+                If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                    AppGlobals.MainForm._audioFilePlayer.Stop()
                 End If
                 fiFileName = New FileInfo(strFilePath)
                 strDirectoryName = fiFileName.DirectoryName
                 strFileType = fiFileName.Extension
-                Dim strArtistText As String = Trim(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text)
-                Dim strTitleText As String = Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text)
-                Dim strGenreText As String = Trim(item.SubItems(AppGlobals.MainForm.colGenre.Index).Text)
+                Dim strArtistText As String = Trim(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text)
+                Dim strTitleText As String = Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text)
+                Dim strGenreText As String = Trim(item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text)
                 strNewFileName = Trim(strIndexPrefix & strArtistText & SharedState.SharedValue & strTitleText & SharedState.SharedValue & strGenreText) & strFileType
                 strNewFileName = Utilities.SanitizeFileName(strNewFileName)
                 fiFileName.MoveTo(strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName))
-                item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
-                item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = Trim(strNewFileName)
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = strDirectoryName & StringDecryptor.DecryptString(493748849) & Trim(strNewFileName)
+                item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = Trim(strNewFileName)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                 intRenamed = intRenamed + 1
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
             Finally
                 fiFileName = Nothing
             End Try
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>
@@ -2109,27 +2109,27 @@ Partial Public NotInheritable Class TrackListEditor
         Dim strSourceDirectory As String = String.Empty
         Dim strTargetDirectory As String = String.Empty
         ' The maximum counts header rows too, but only file rows advance the bar.
-        AppGlobals.MainForm.pbProgress.Maximum = lstSelFiles.Count
-        AppGlobals.MainForm.pbProgress.Visible = True
+        AppGlobals.MainForm._mainProgressBar.Maximum = lstSelFiles.Count
+        AppGlobals.MainForm._mainProgressBar.Visible = True
         For Each item As ListViewItem In lstSelFiles
             ' Header rows are removed from the list rather than skipped.
             If AppGlobals.MainForm.IsRowHeader(item) Then
                 item.Remove()
                 Continue For
             End If
-            strSourceDirectory = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
-            strFileNameText = Utilities.GetFileNameFromPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
-            AppGlobals.MainForm.stlblStatus.Text = StringDecryptor.DecryptString(493758771) & strFileNameText & StringDecryptor.DecryptString(493758948)
+            strSourceDirectory = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
+            strFileNameText = Utilities.GetFileNameFromPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
+            AppGlobals.MainForm._mainStatusLabel.Text = StringDecryptor.DecryptString(493758771) & strFileNameText & StringDecryptor.DecryptString(493758948)
             strTargetDirectory = strTargetFolder
             Try
-                If AppGlobals.MainForm.Player.GetCurrentFile() = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text Then
-                    AppGlobals.MainForm.Player.StopPlayback()
+                If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text Then
+                    AppGlobals.MainForm._audioFilePlayer.Stop()
                 End If
                 Dim blnMoved As Boolean = False
                 Dim blnSkipped As Boolean = False
                 Dim blnReplaced As Boolean = False
                 Dim blnKeptBoth As Boolean = False
-                Dim fiSource As New FileInfo(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
+                Dim fiSource As New FileInfo(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
                 ' Only a file with exactly the source name counts as a clash.
                 If My.Computer.FileSystem.FileExists(strTargetDirectory & StringDecryptor.DecryptString(493748849) & strFileNameText) Then
                     ' The dialog appears only until one of the all-choices is made. The flags are
@@ -2190,20 +2190,20 @@ Partial Public NotInheritable Class TrackListEditor
                 ' A moved file no longer matches its location column, so its row is removed.
                 ' Skipped rows stay in the list with the skip status.
                 If blnSkipped Then
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763500)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763500)
                 ElseIf blnMoved OrElse blnReplaced OrElse blnKeptBoth Then
                     item.Remove()
                     intMoved = intMoved + 1
                 End If
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763550) & ex.Message
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763550) & ex.Message
             End Try
             intProcessed = intProcessed + 1
-            AppGlobals.MainForm.pbProgress.Value = intProcessed
+            AppGlobals.MainForm._mainProgressBar.Value = intProcessed
         Next
-        AppGlobals.MainForm.pbProgress.Value = 0
-        AppGlobals.MainForm.pbProgress.Visible = False
-        AppGlobals.MainForm.stlblStatus.Text = StringDecryptor.DecryptString(493763569) & Trim(intMoved.ToString()) & StringDecryptor.DecryptString(493763580)
+        AppGlobals.MainForm._mainProgressBar.Value = 0
+        AppGlobals.MainForm._mainProgressBar.Visible = False
+        AppGlobals.MainForm._mainStatusLabel.Text = StringDecryptor.DecryptString(493763569) & Trim(intMoved.ToString()) & StringDecryptor.DecryptString(493763580)
     End Sub
 
     ''' <summary>
@@ -2219,14 +2219,14 @@ Partial Public NotInheritable Class TrackListEditor
         Dim strNewDirectory As String = String.Empty
         For Each item As ListViewItem In lstSelFiles
             If Not AppGlobals.MainForm.IsRowHeader(item) Then
-                strSourceDirectory = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
+                strSourceDirectory = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
                 strFolderName = Utilities.GetBaseName(strSourceDirectory)
                 strNewDirectory = strTargetFolder & StringDecryptor.DecryptString(493748849) & strFolderName
                 ' A folder already at its destination is not moved. strLastDirectory keeps the
                 ' same folder from being moved again for its following rows.
                 If strSourceDirectory <> strNewDirectory AndAlso strLastDirectory <> strSourceDirectory Then
                     strLastDirectory = strSourceDirectory
-                    AppGlobals.MainForm.stlblStatus.Text = StringDecryptor.DecryptString(493758771) & strFolderName & StringDecryptor.DecryptString(493758948)
+                    AppGlobals.MainForm._mainStatusLabel.Text = StringDecryptor.DecryptString(493758771) & strFolderName & StringDecryptor.DecryptString(493758948)
                     Try
                         Dim diFolder As New DirectoryInfo(strLastDirectory)
                         ' DirectoryInfo.MoveTo cannot move across volumes and fails if the
@@ -2234,7 +2234,7 @@ Partial Public NotInheritable Class TrackListEditor
                         diFolder.MoveTo(strNewDirectory)
                         intMoved = intMoved + 1
                     Catch ex As Exception
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                         ' The first failure stops the whole batch. The failing row and all rows
                         ' after it stay in the list.
                         Exit For
@@ -2245,7 +2245,7 @@ Partial Public NotInheritable Class TrackListEditor
             ' earlier, since their paths no longer hold.
             item.Remove()
         Next
-        AppGlobals.MainForm.stlblStatus.Text = StringDecryptor.DecryptString(493763569) & Trim(Str(intMoved)) & StringDecryptor.DecryptString(493763566)
+        AppGlobals.MainForm._mainStatusLabel.Text = StringDecryptor.DecryptString(493763569) & Trim(Str(intMoved)) & StringDecryptor.DecryptString(493763566)
     End Sub
 
     ''' <summary>
@@ -2259,12 +2259,12 @@ Partial Public NotInheritable Class TrackListEditor
         Dim strDirectoryName As String = String.Empty
         Dim strTargetDirectory As String = String.Empty
         Dim intMoved As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763356), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763356), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            If Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text) <> String.Empty Then
-                strFilePath = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
-                strFolderName = Trim(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text)
+            If Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text) <> String.Empty Then
+                strFilePath = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
+                strFolderName = Trim(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text)
                 strFileNameText = Utilities.GetFileNameFromPath(strFilePath)
                 strDirectoryName = Utilities.GetDirectoryPath(strFilePath)
                 strTargetDirectory = strDirectoryName & StringDecryptor.DecryptString(493748849) & strFolderName
@@ -2272,8 +2272,8 @@ Partial Public NotInheritable Class TrackListEditor
                 If Not diTarget.Exists Then
                     diTarget.Create()
                 End If
-                If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                    AppGlobals.MainForm.Player.StopPlayback()
+                If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                    AppGlobals.MainForm._audioFilePlayer.Stop()
                 End If
                 Try
                     Dim fiFileName As New FileInfo(strFilePath)
@@ -2282,18 +2282,18 @@ Partial Public NotInheritable Class TrackListEditor
                     ' The row is removed only after the move succeeds.
                     item.Remove()
                 Catch ex As Exception
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                 End Try
             Else
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763387)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763387)
             End If
         Next
         If intMoved > 0 Then
             ' The message names the target folder of the last row processed, not every folder
             ' used.
-            AppGlobals.MainForm.ShowBusy(intMoved.ToString() & StringDecryptor.DecryptString(493763368) & strTargetDirectory, False)
+            AppGlobals.MainForm.SetStatus(intMoved.ToString() & StringDecryptor.DecryptString(493763368) & strTargetDirectory, False)
         Else
-            AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493763403), False)
+            AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493763403), False)
         End If
     End Sub
 
@@ -2313,25 +2313,25 @@ Partial Public NotInheritable Class TrackListEditor
         Dim strTargetDirectory As String = String.Empty
         Dim strSourceFolderName As String = String.Empty
         Dim strCopyDirectory As String = String.Empty
-        AppGlobals.MainForm.pbProgress.Maximum = lstSelFiles.Count
-        AppGlobals.MainForm.pbProgress.Visible = True
+        AppGlobals.MainForm._mainProgressBar.Maximum = lstSelFiles.Count
+        AppGlobals.MainForm._mainProgressBar.Visible = True
         For Each item As ListViewItem In lstSelFiles
             ' Header rows are skipped here, not removed as in MoveFilesToFolder.
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
-            strSourceDirectory = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
-            strFileNameText = Utilities.GetFileNameFromPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
+            strSourceDirectory = Utilities.GetDirectoryPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
+            strFileNameText = Utilities.GetFileNameFromPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
             strSourceFolderName = Utilities.GetBaseName(strSourceDirectory)
-            AppGlobals.MainForm.stlblStatus.Text = StringDecryptor.DecryptString(493758971) & strFileNameText & StringDecryptor.DecryptString(493758948)
+            AppGlobals.MainForm._mainStatusLabel.Text = StringDecryptor.DecryptString(493758971) & strFileNameText & StringDecryptor.DecryptString(493758948)
             strCopyDirectory = strTargetFolder
             Try
-                If AppGlobals.MainForm.Player.GetCurrentFile() = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text Then
-                    AppGlobals.MainForm.Player.StopPlayback()
+                If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text Then
+                    AppGlobals.MainForm._audioFilePlayer.Stop()
                 End If
                 Dim blnCopied As Boolean = False
                 Dim blnSkipped As Boolean = False
                 Dim blnReplaced As Boolean = False
                 Dim blnKeptBoth As Boolean = False
-                Dim fiSource As New FileInfo(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
+                Dim fiSource As New FileInfo(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
                 If My.Computer.FileSystem.FileExists(strCopyDirectory & StringDecryptor.DecryptString(493748849) & strFileNameText) Then
                     If Not blnSkipAll AndAlso Not blnReplaceAll AndAlso Not blnKeepBothAll Then
                         Dim fiTarget As New FileInfo(strCopyDirectory & StringDecryptor.DecryptString(493748849) & strFileNameText)
@@ -2381,20 +2381,20 @@ Partial Public NotInheritable Class TrackListEditor
                     blnCopied = True
                 End If
                 If blnSkipped Then
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763500)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763500)
                 ElseIf blnCopied OrElse blnReplaced OrElse blnKeptBoth Then
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763424)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763424)
                     intCopied = intCopied + 1
                 End If
             Catch ex As Exception
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
             End Try
             intProcessed = intProcessed + 1
-            AppGlobals.MainForm.pbProgress.Value = intProcessed
+            AppGlobals.MainForm._mainProgressBar.Value = intProcessed
         Next
-        AppGlobals.MainForm.pbProgress.Value = 0
-        AppGlobals.MainForm.pbProgress.Visible = False
-        AppGlobals.MainForm.stlblStatus.Text = StringDecryptor.DecryptString(493762707) & Trim(Str(intCopied)) & StringDecryptor.DecryptString(493763580)
+        AppGlobals.MainForm._mainProgressBar.Value = 0
+        AppGlobals.MainForm._mainProgressBar.Visible = False
+        AppGlobals.MainForm._mainStatusLabel.Text = StringDecryptor.DecryptString(493762707) & Trim(Str(intCopied)) & StringDecryptor.DecryptString(493763580)
     End Sub
 
     ''' <summary>
@@ -2406,44 +2406,44 @@ Partial Public NotInheritable Class TrackListEditor
         Dim intProcessed As Integer = 0
         Dim strFileNameText As String = String.Empty
         Dim strFileType As String = String.Empty
-        AppGlobals.MainForm.stlblStatus.Text = StringDecryptor.DecryptString(493762717) & strTargetFolder & StringDecryptor.DecryptString(493762747)
-        AppGlobals.MainForm.pbProgress.Maximum = lstSelFiles.Count
-        AppGlobals.MainForm.pbProgress.Visible = True
+        AppGlobals.MainForm._mainStatusLabel.Text = StringDecryptor.DecryptString(493762717) & strTargetFolder & StringDecryptor.DecryptString(493762747)
+        AppGlobals.MainForm._mainProgressBar.Maximum = lstSelFiles.Count
+        AppGlobals.MainForm._mainProgressBar.Visible = True
         For Each item As ListViewItem In lstSelFiles
             If Not AppGlobals.MainForm.IsRowHeader(item) Then
-                strFileNameText = Utilities.GetFileNameFromPath(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
-                strFileType = Utilities.GetExtension(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
-                AppGlobals.MainForm.stlblStatus.Text = StringDecryptor.DecryptString(493758971) & strFileNameText & StringDecryptor.DecryptString(493758948)
+                strFileNameText = Utilities.GetFileNameFromPath(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
+                strFileType = Utilities.GetExtension(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
+                AppGlobals.MainForm._mainStatusLabel.Text = StringDecryptor.DecryptString(493758971) & strFileNameText & StringDecryptor.DecryptString(493758948)
                 Try
                     ' The subfolder path starts from this fixed text, then the artist, then the
                     ' separator and the title. An empty artist or title is left out.
                     Dim strSubFolder As String = StringDecryptor.DecryptString(493762721)
-                    If Len(item.SubItems(AppGlobals.MainForm.colArtist.Index).Text) > 0 Then
-                        strSubFolder = strSubFolder & item.SubItems(AppGlobals.MainForm.colArtist.Index).Text
+                    If Len(item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text) > 0 Then
+                        strSubFolder = strSubFolder & item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text
                     End If
-                    If Len(item.SubItems(AppGlobals.MainForm.colTitle.Index).Text) > 0 Then
-                        strSubFolder = strSubFolder & StringDecryptor.DecryptString(493748849) & item.SubItems(AppGlobals.MainForm.colTitle.Index).Text
+                    If Len(item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text) > 0 Then
+                        strSubFolder = strSubFolder & StringDecryptor.DecryptString(493748849) & item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text
                     End If
                     ' The copy goes to the path that Utilities.CreateDirectoryPath returns.
                     Dim strTargetDirectory As String = Utilities.CreateDirectoryPath(strTargetFolder, strSubFolder, False)
-                    Dim fiFileName As New FileInfo(item.SubItems(AppGlobals.MainForm.colLocation.Index).Text)
+                    Dim fiFileName As New FileInfo(item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text)
                     fiFileName.CopyTo(strTargetDirectory & StringDecryptor.DecryptString(493748849) & strFileNameText)
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493763424)
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493763424)
                 Catch ex As Exception
-                    item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                    item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                 End Try
                 ' Counts every non-header row tried, failures included, and the closing message
                 ' uses this count.
                 intProcessed = intProcessed + 1
-                AppGlobals.MainForm.pbProgress.Value = intProcessed
+                AppGlobals.MainForm._mainProgressBar.Value = intProcessed
             End If
             ' Runs once per row, header rows included, so the form repaints and the progress bar
             ' updates during long copies.
             Application.DoEvents()
         Next
-        AppGlobals.MainForm.pbProgress.Value = 0
-        AppGlobals.MainForm.pbProgress.Visible = False
-        AppGlobals.MainForm.stlblStatus.Text = StringDecryptor.DecryptString(493762707) & Trim(Str(intProcessed)) & StringDecryptor.DecryptString(493763580)
+        AppGlobals.MainForm._mainProgressBar.Value = 0
+        AppGlobals.MainForm._mainProgressBar.Visible = False
+        AppGlobals.MainForm._mainStatusLabel.Text = StringDecryptor.DecryptString(493762707) & Trim(Str(intProcessed)) & StringDecryptor.DecryptString(493763580)
     End Sub
 
     ''' <summary>
@@ -2486,54 +2486,54 @@ Partial Public NotInheritable Class TrackListEditor
     ''' </summary>
     Public Sub ApplyFieldOperation(ByVal operation As ReplaceOperation)
         Dim intRenamed As Integer = 0
-        AppGlobals.MainForm.ShowBusy(StringDecryptor.DecryptString(493762735), True)
+        AppGlobals.MainForm.SetStatus(StringDecryptor.DecryptString(493762735), True)
         For Each item As ListViewItem In lstSelFiles
             If AppGlobals.MainForm.IsRowHeader(item) Then Continue For
             Dim blnChanged As Boolean = False
             Select Case operation
                 Case ReplaceOperation.Artist
-                    If item.SubItems(AppGlobals.MainForm.colArtist.Index).Text.ToString().Length > 0 Then
+                    If item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text.ToString().Length > 0 Then
                         ' Reuses the pending-edit fields, as ApplyFindReplace does, so the
                         ' matching Get methods return the last row's value afterwards.
-                        strArtist = item.SubItems(AppGlobals.MainForm.colArtist.Index).Text.Replace(StringDecryptor.DecryptString(493756755), String.Empty)
+                        strArtist = item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text.Replace(StringDecryptor.DecryptString(493756755), String.Empty)
                         strArtist = NormalizeSpacing(strArtist)
-                        If item.SubItems(AppGlobals.MainForm.colArtist.Index).Text <> strArtist Then
-                            item.SubItems(AppGlobals.MainForm.colArtist.Index).Text = strArtist
+                        If item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text <> strArtist Then
+                            item.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text = strArtist
                             blnChanged = True
                         End If
                     End If
                 Case ReplaceOperation.Album
-                    If item.SubItems(AppGlobals.MainForm.colAlbum.Index).Text.ToString().Length > 0 Then
-                        strAlbum = item.SubItems(AppGlobals.MainForm.colAlbum.Index).Text.Replace(StringDecryptor.DecryptString(493756755), String.Empty)
+                    If item.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text.ToString().Length > 0 Then
+                        strAlbum = item.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text.Replace(StringDecryptor.DecryptString(493756755), String.Empty)
                         strAlbum = NormalizeSpacing(strAlbum)
-                        If item.SubItems(AppGlobals.MainForm.colAlbum.Index).Text <> strAlbum Then
-                            item.SubItems(AppGlobals.MainForm.colAlbum.Index).Text = strAlbum
+                        If item.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text <> strAlbum Then
+                            item.SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text = strAlbum
                             blnChanged = True
                         End If
                     End If
                 Case ReplaceOperation.Title
-                    If item.SubItems(AppGlobals.MainForm.colTitle.Index).Text.ToString().Length > 0 Then
-                        strTitle = item.SubItems(AppGlobals.MainForm.colTitle.Index).Text.Replace(StringDecryptor.DecryptString(493756755), String.Empty)
+                    If item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text.ToString().Length > 0 Then
+                        strTitle = item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text.Replace(StringDecryptor.DecryptString(493756755), String.Empty)
                         strTitle = NormalizeSpacing(strTitle)
-                        If item.SubItems(AppGlobals.MainForm.colTitle.Index).Text <> strTitle Then
-                            item.SubItems(AppGlobals.MainForm.colTitle.Index).Text = strTitle
+                        If item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text <> strTitle Then
+                            item.SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text = strTitle
                             blnChanged = True
                         End If
                     End If
                 Case ReplaceOperation.Genre
-                    If item.SubItems(AppGlobals.MainForm.colGenre.Index).Text.ToString().Length > 0 Then
-                        strGenre = item.SubItems(AppGlobals.MainForm.colGenre.Index).Text.Replace(StringDecryptor.DecryptString(493756755), String.Empty)
+                    If item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text.ToString().Length > 0 Then
+                        strGenre = item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text.Replace(StringDecryptor.DecryptString(493756755), String.Empty)
                         strGenre = NormalizeSpacing(strGenre)
-                        If item.SubItems(AppGlobals.MainForm.colGenre.Index).Text <> strGenre Then
-                            item.SubItems(AppGlobals.MainForm.colGenre.Index).Text = strGenre
+                        If item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text <> strGenre Then
+                            item.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text = strGenre
                             blnChanged = True
                         End If
                     End If
                 Case ReplaceOperation.FileName
-                    Dim strFilePath As String = item.SubItems(AppGlobals.MainForm.colLocation.Index).Text
+                    Dim strFilePath As String = item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
                     ' The base name comes from the file name column and the extension from the
                     ' path on disk. The column must match the file for the new name to be right.
-                    Dim strBaseName As String = Utilities.GetNameWithoutExtension(item.SubItems(AppGlobals.MainForm.colFileName.Index).Text)
+                    Dim strBaseName As String = Utilities.GetNameWithoutExtension(item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text)
                     Dim strFileType As String = String.Empty
                     Dim fiFileName As FileInfo = Nothing
                     Try
@@ -2541,26 +2541,26 @@ Partial Public NotInheritable Class TrackListEditor
                         strFileType = fiFileName.Extension
                         strFileName = strBaseName.Replace(StringDecryptor.DecryptString(493756755), String.Empty)
                         strFileName = NormalizeSpacing(strFileName) & strFileType
-                        If AppGlobals.MainForm.Player.GetCurrentFile() = strFilePath Then
-                            AppGlobals.MainForm.Player.StopPlayback()
+                        If AppGlobals.MainForm._audioFilePlayer.GetFilePath() = strFilePath Then
+                            AppGlobals.MainForm._audioFilePlayer.Stop()
                         End If
                         fiFileName.MoveTo(fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName)
-                        item.SubItems(AppGlobals.MainForm.colFileName.Index).Text = strFileName
-                        item.SubItems(AppGlobals.MainForm.colLocation.Index).Text = fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761776)
+                        item.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text = strFileName
+                        item.SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text = fiFileName.DirectoryName & StringDecryptor.DecryptString(493748849) & strFileName
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761776)
                         intRenamed = intRenamed + 1
                     Catch ex As Exception
-                        item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                        item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                     End Try
             End Select
             ' In the FileName case blnChanged stays False, so the row keeps the rename or error
             ' status.
             If blnChanged Then
-                item.SubItems(AppGlobals.MainForm.colFileStatus.Index).Text = StringDecryptor.DecryptString(493761692)
-                AppGlobals.MainForm.lvFiles.SetModified(True)
+                item.SubItems(AppGlobals.MainForm._taggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
+                AppGlobals.MainForm._fileTaggingListView.SetModified(True)
             End If
         Next
-        AppGlobals.MainForm.ShowBusy(String.Empty, False)
+        AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
 
     ''' <summary>

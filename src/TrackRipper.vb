@@ -259,11 +259,11 @@ Friend NotInheritable Class TrackRipper
                 If GetUseEncodedNames() Then
                     ' Step11 & m_TrackFormat is used as a composite format string with the track
                     ' number as {0}.
-                    MP3_File_ = folder & "\" & String.Format(My.Resources.Step11 & m_TrackFormat, trackNumber) & Dm & "wav"
-                    MP3_File_2 = folder & "\" & String.Format(My.Resources.Step11 & m_TrackFormat, trackNumber) & Dm & "mp3"
+                    MP3_File_ = folder & "\" & String.Format(My.Resources.Step11 & m_TrackFormat, trackNumber) & Dm & ".wav"
+                    MP3_File_2 = folder & "\" & String.Format(My.Resources.Step11 & m_TrackFormat, trackNumber) & Dm & ".mp3"
                 Else
-                    MP3_File_ = folder & "\" & Dm & "wav"
-                    MP3_File_2 = folder & "\" & Dm & "mp3"
+                    MP3_File_ = folder & "\" & Dm & ".wav"
+                    MP3_File_2 = folder & "\" & Dm & ".mp3"
                 End If
 
                 fileExist = False
@@ -367,6 +367,11 @@ Friend NotInheritable Class TrackRipper
                         Finally
                             m_Drive.UnLockCD()
                         End Try
+                    Catch ex As Exception
+                        ' A track that cannot be written (for example a folder that cannot be written) is
+                        ' reported, and the rip stops as on cancel.
+                        MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                        m_AbortAll = True
                     Finally
                     End Try
                 End If
@@ -470,8 +475,8 @@ Friend NotInheritable Class TrackRipper
         Dim priStr() As String
         Try
             mp3F = TagLib.File.Create(priFileName)
-            mp3Tag1 = DirectCast(mp3F.GetTag(TagLib.TagTypes.Id3v1), TagLib.Id3v1.Tag)
-            mp3Tag2 = DirectCast(mp3F.GetTag(TagLib.TagTypes.Id3v2), TagLib.Id3v2.Tag)
+            mp3Tag1 = DirectCast(mp3F.GetTag(TagLib.TagTypes.Id3v1, True), TagLib.Id3v1.Tag)
+            mp3Tag2 = DirectCast(mp3F.GetTag(TagLib.TagTypes.Id3v2, True), TagLib.Id3v2.Tag)
             ReDim priStr(0)
             ' ID3v1 text fields hold 30 characters, so artist, album and title are cut to 30
             ' before trimming; the v2 tag gets the full text.

@@ -1,6 +1,6 @@
 Imports Mp3teAES
 
-Partial Public NotInheritable Class TrialManager
+Partial Public NotInheritable Class TrialLicense
     ''' <summary>
     ''' The numeric values are also the defaults. An uninitialised TrialModes, or a function ending
     ''' without a Return, means FileLoadLimitation.
@@ -31,7 +31,7 @@ Partial Public NotInheritable Class TrialManager
         _TM = Mode
     End Sub
 
-    Public Function GetCurrentMode() As TrialModes
+    Public Function GetTrialMode() As TrialModes
         Return _TM
     End Function
     Public Function GetLoadCount() As Integer
@@ -54,11 +54,11 @@ Partial Public NotInheritable Class TrialManager
         'Open Connection
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         Try
             conn.Open()
         Catch p As MySql.Data.MySqlClient.MySqlException
@@ -101,11 +101,11 @@ Partial Public NotInheritable Class TrialManager
         'Open Connection
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         Try
             conn.Open()
         Catch p As MySql.Data.MySqlClient.MySqlException
@@ -207,11 +207,11 @@ Partial Public NotInheritable Class TrialManager
                                     If r > 0 Then
                                         _ExpiryDays = r
                                         RetStatus = TrialStatus.ic_NotExpired
-                                        ' This passes the mode of the shared AppContext.Trial, not
+                                        ' This passes the mode of the shared AppGlobals._licenseChecker, not
                                         ' this instance's _TM, so the flag written follows the
                                         ' shared object's mode when this instance is a different
                                         ' one.
-                                        SetExpiredFlag(AppContext.Trial.GetCurrentMode())
+                                        SetExpiredFlag(AppGlobals._licenseChecker.GetTrialMode())
                                     Else  'Must be 0 meaning usage is up
                                         RetStatus = TrialStatus.ic_NoMoreUsesEx_CountError
                                         _TM = TrialModes.FileLoadLimitation
@@ -219,7 +219,7 @@ Partial Public NotInheritable Class TrialManager
                                 ElseIf _TM = TrialModes.FileLoadLimitation Then
                                     ' In load-limit mode the expired flag is set without checking
                                     ' r.
-                                    SetExpiredFlag(AppContext.Trial.GetCurrentMode())
+                                    SetExpiredFlag(AppGlobals._licenseChecker.GetTrialMode())
                                 End If
                                 Return RetStatus
                             Else
@@ -325,7 +325,7 @@ Partial Public NotInheritable Class TrialManager
                     _TM = TrialModes.FileLoadLimitation
                     ' The mode file is written only when it does not exist yet, so a mode stored
                     ' on an earlier run survives a failed database connection.
-                    If Len(Dir(AppContext.Connection.AppDirs() & ResourceStrings.GetString(1479149873), FileAttribute.Normal)) = 0 Then
+                    If Len(Dir(AppGlobals._paths.GetDataFolder() & ResourceStrings.GetString(1479149873), FileAttribute.Normal)) = 0 Then
                         StoreSaves(TrialModes.FileLoadLimitation)
                     End If
                     Return RetStatus
@@ -355,21 +355,21 @@ Partial Public NotInheritable Class TrialManager
         Dim StringToSave As String = ResourceStrings.GetString(1479149938) & ModeText
         ' This uses key index 0. ReadTrialMode decrypts with the same index, so both must change
         ' together or every read falls back to FileLoadLimitation.
-        Dim StringToWrite As String = AesCipher.AESEncryptDecrypt(StringToSave, System.Text.Encoding.Default.GetString(GetKeyBytes(0)), AesCipher.AESCryptographicAction.aca_Encrypt)
+        Dim StringToWrite As String = AesCrypto.TransformText(StringToSave, System.Text.Encoding.Default.GetString(GetKeyBytes(0)), AesCrypto.CryptoMode.Encrypt)
         ' The mode file is overwritten, never appended, so it always holds exactly one encrypted
         ' mode.
-        My.Computer.FileSystem.WriteAllText(AppContext.Connection.AppDirs() & ResourceStrings.GetString(1479149873), StringToWrite, False)
+        My.Computer.FileSystem.WriteAllText(AppGlobals._paths.GetDataFolder() & ResourceStrings.GetString(1479149873), StringToWrite, False)
     End Sub
 
     Public Function ReadTrialMode() As TrialModes
         Try
             Dim hmm As String = String.Empty
-            hmm = My.Computer.FileSystem.ReadAllText(AppContext.Connection.AppDirs() & ResourceStrings.GetString(1479149873))
+            hmm = My.Computer.FileSystem.ReadAllText(AppGlobals._paths.GetDataFolder() & ResourceStrings.GetString(1479149873))
             Dim rmode As String = String.Empty
             Try
                 ' A file that fails to decrypt counts as FileLoadLimitation, the most restrictive
                 ' reading.
-                rmode = AesCipher.AESEncryptDecrypt(hmm, System.Text.Encoding.Default.GetString(GetKeyBytes(0)), AesCipher.AESCryptographicAction.aca_Decrypt).Replace(ResourceStrings.GetString(1479155220), String.Empty)
+                rmode = AesCrypto.TransformText(hmm, System.Text.Encoding.Default.GetString(GetKeyBytes(0)), AesCrypto.CryptoMode.Decrypt).Replace(ResourceStrings.GetString(1479155220), String.Empty)
             Catch decryptEx As Exception
                 Return TrialModes.FileLoadLimitation
             End Try
@@ -415,11 +415,11 @@ Partial Public NotInheritable Class TrialManager
         'Open Connection
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         Try
             conn.Open()
         Catch p As MySql.Data.MySqlClient.MySqlException
@@ -469,14 +469,14 @@ Partial Public NotInheritable Class TrialManager
         Dim TheAdapter As New MySql.Data.MySqlClient.MySqlDataAdapter
         ' A month or day below 10 is padded to two digits, so 3 becomes 03. The text is always
         ' month, separator, day, separator, four-digit year.
-        Dim TodayText As String = Formatter.PadZeros(Now.Month.ToString, 2) & ResourceStrings.GetString(1479154740) & Formatter.PadZeros(Now.Day.ToString, 2) & ResourceStrings.GetString(1479154740) & Now.Year.ToString
+        Dim TodayText As String = Utilities.PadWithZeros(Now.Month.ToString, 2) & ResourceStrings.GetString(1479154740) & Utilities.PadWithZeros(Now.Day.ToString, 2) & ResourceStrings.GetString(1479154740) & Now.Year.ToString
 
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         ' Open sits inside this Try, unlike the lookup helpers. A failed connection therefore
         ' returns GenericReturn, never NoInternet, and the caller treats it as a count error.
         Try
@@ -512,8 +512,8 @@ Partial Public NotInheritable Class TrialManager
             cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479154050), UserLogs.Location())
             cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479149297), UserLogs.PhoneNumber())
             cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479149287), String.Empty)  'Details
-            cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479154080), AppContext.Product.GetVersion())
-            cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479154134), AppContext.Product.GetReleaseDate().ToShortDateString)
+            cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479154080), AppGlobals._session.GetVersionText())
+            cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479154134), AppGlobals._session.GetReleaseDate().ToShortDateString)
             cmd.ExecuteNonQuery()
             ' This id is the row key that SelectIncrementCount, UpdateLoadDate and IncrementLoad
             ' take.
@@ -537,11 +537,11 @@ Partial Public NotInheritable Class TrialManager
         'Open Connection
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         Try
             conn.Open()
         Catch p As MySql.Data.MySqlClient.MySqlException
@@ -577,15 +577,15 @@ Partial Public NotInheritable Class TrialManager
         Dim Qstr As String = String.Empty
         ' The date text has the same month-day-year layout as the one stored by InsertVAddress, so
         ' both writes to the date column match.
-        Dim TodayText As String = Formatter.PadZeros(Now.Month.ToString, 2) & ResourceStrings.GetString(1479154740) & Formatter.PadZeros(Now.Day.ToString, 2) & ResourceStrings.GetString(1479154740) & Now.Year.ToString
+        Dim TodayText As String = Utilities.PadWithZeros(Now.Month.ToString, 2) & ResourceStrings.GetString(1479154740) & Utilities.PadWithZeros(Now.Day.ToString, 2) & ResourceStrings.GetString(1479154740) & Now.Year.ToString
         'Open Connection
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         Try
             conn.Open()
         Catch p As MySql.Data.MySqlClient.MySqlException
@@ -620,11 +620,11 @@ Partial Public NotInheritable Class TrialManager
         'Open Connection
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         Try
             conn.Open()
         Catch p As MySql.Data.MySqlClient.MySqlException
@@ -659,11 +659,11 @@ Partial Public NotInheritable Class TrialManager
         'Open Connection
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         Try
             conn.Open()
         Catch p As MySql.Data.MySqlClient.MySqlException
@@ -675,7 +675,7 @@ Partial Public NotInheritable Class TrialManager
             cmd.Connection = conn
             TheAdapter.SelectCommand = cmd
             ' Only expiry and load modes have a statement. TmMode is supplied by ValidateLoadState
-            ' from AppContext.Trial.
+            ' from AppGlobals._licenseChecker.
             If TmMode = TrialModes.ExpiryLimitation Then
                 Qstr = ResourceStrings.GetString(1479149022)
             ElseIf TmMode = TrialModes.FileLoadLimitation Then
@@ -703,11 +703,11 @@ Partial Public NotInheritable Class TrialManager
         'Open Connection
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         Try
             conn.Open()
         Catch p As MySql.Data.MySqlClient.MySqlException
@@ -745,14 +745,14 @@ Partial Public NotInheritable Class TrialManager
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         Dim cmd As New MySql.Data.MySqlClient.MySqlCommand
         Dim TheAdapter As New MySql.Data.MySqlClient.MySqlDataAdapter
-        Dim TodayText As String = Formatter.PadZeros(Now.Month.ToString, 2) & ResourceStrings.GetString(1479154740) & Formatter.PadZeros(Now.Day.ToString, 2) & ResourceStrings.GetString(1479154740) & Now.Year.ToString
+        Dim TodayText As String = Utilities.PadWithZeros(Now.Month.ToString, 2) & ResourceStrings.GetString(1479154740) & Utilities.PadWithZeros(Now.Day.ToString, 2) & ResourceStrings.GetString(1479154740) & Now.Year.ToString
 
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         Try
             conn.Open()
             'Make sure we have the command assigned the connection
@@ -770,8 +770,8 @@ Partial Public NotInheritable Class TrialManager
             cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479148509), TodayText)
             cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479148483), ResourceStrings.GetString(1479148529))
 
-            cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479154080), AppContext.Product.GetVersion())
-            cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479154134), AppContext.Product.GetReleaseDate().ToShortDateString)
+            cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479154080), AppGlobals._session.GetVersionText())
+            cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479154134), AppGlobals._session.GetReleaseDate().ToShortDateString)
             cmd.Parameters.AddWithValue(ResourceStrings.GetString(1479154170), ResourceStrings.GetString(1479148513)) 'Save Limitation
             cmd.ExecuteNonQuery()
             ' This id is the row key that SelectIncrementCountSave takes.
@@ -795,11 +795,11 @@ Partial Public NotInheritable Class TrialManager
         'Open Connection
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         Try
             conn.Open()
         Catch p As MySql.Data.MySqlClient.MySqlException
@@ -833,11 +833,11 @@ Partial Public NotInheritable Class TrialManager
         'Open Connection
         Dim conn As New MySql.Data.MySqlClient.MySqlConnection
         'Enter the server, username, and password for the new database connection
-        conn.ConnectionString = AppContext.Connection.ConnectionParts(1) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(2) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(3) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(4) & ResourceStrings.GetString(1479155633) & _
-                                AppContext.Connection.ConnectionParts(5) & ResourceStrings.GetString(1479153924)
+        conn.ConnectionString = AppGlobals._paths.MySqlSettings(1) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(2) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(3) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(4) & ResourceStrings.GetString(1479155633) & _
+                                AppGlobals._paths.MySqlSettings(5) & ResourceStrings.GetString(1479153924)
         Try
             conn.Open()
         Catch p As MySql.Data.MySqlClient.MySqlException

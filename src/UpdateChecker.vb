@@ -213,7 +213,7 @@ Public NotInheritable Class UpdateChecker
                 If dlgCompleted IsNot Nothing Then
                     dlgCompleted.Invoke()
                 End If
-            Case FileDownloader.DownloadState.Cancelled
+            Case FileDownloader.DownloadState.Closed
                 Me.mblnAbortDownload = True
                 FormUpdateNotify.DownloadStatus = "Download aborted"
                 Me.FormUpdateNotify.WasAborted = True
@@ -226,7 +226,7 @@ Public NotInheritable Class UpdateChecker
                     dlgStatusChanged.Invoke(snd.GetErrorMessage())
                 End If
                 Me.FormUpdateNotify.ResetUI()
-            Case FileDownloader.DownloadState.Downloading
+            Case FileDownloader.DownloadState.ConnectedDownloading
                 FormUpdateNotify.DownloadStatus = "Downloading"
         End Select
     End Sub

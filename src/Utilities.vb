@@ -398,13 +398,12 @@ Module Utilities
         Return tempString
     End Function
     ''' <summary>
-    ''' Expects month/day/year separated by "/". Fewer than three parts makes the index 2 lookup
-    ''' throw.
+    ''' Expects month/day/year separated by "/". Fewer than three parts gives Date.MinValue.
     ''' </summary>
     Public Function ParseDate(ByVal incomingDate As String) As Date
         Dim returnValue As Date
         Dim tempStrings As String() = Split(incomingDate, "/")
-        If tempStrings.Length = 0 Then Return Date.MinValue
+        If tempStrings.Length < 3 Then Return Date.MinValue
         returnValue = DateSerial(tempStrings(2), tempStrings(0), tempStrings(1))
         If returnValue <> Date.MinValue Then
             Return returnValue
@@ -412,6 +411,12 @@ Module Utilities
             Return Date.MinValue
         End If
 
+    End Function
+    ''' <summary>
+    ''' Writes a date as month/day/year, the form ParseDate reads.
+    ''' </summary>
+    Public Function FormatDate(ByVal incomingDate As Date) As String
+        Return incomingDate.ToString("MM\/dd\/yyyy")
     End Function
     ''' <summary>
     ''' Pads the first two parts to two digits and leaves the third alone, so "1:5:30" with ":"

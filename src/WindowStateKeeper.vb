@@ -14,6 +14,14 @@ Friend NotInheritable Class WindowStateKeeper
 
     Public Delegate Sub StateLoadedHandler(ByVal keeper As WindowStateKeeper)
 
+    Public Sub AddStateLoadedHandler(ByVal handler As StateLoadedHandler)
+        AddHandler StateLoaded, handler
+    End Sub
+
+    Public Sub RemoveStateLoadedHandler(ByVal handler As StateLoadedHandler)
+        RemoveHandler StateLoaded, handler
+    End Sub
+
     Private isDisposed As Boolean
     ''' <summary>
     ''' Reports whether the form has been activated and has not yet started closing.
@@ -57,7 +65,7 @@ Friend NotInheritable Class WindowStateKeeper
 
     Sub New(ByVal classCode As String)
         ' Any other code shows a message and requests that the application exit.
-        If classCode <> "Why?acdc!" Then
+        If classCode <> StringDecryptor.DecryptString(493757217) Then
             MsgBox("Class Constructor prohibited!")
             Application.Exit()
         End If

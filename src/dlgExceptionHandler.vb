@@ -71,9 +71,9 @@ Public Class dlgExceptionHandler
         errorForm.ShowDialog()
 
         ' An aborted or canceled report form returns without sending or touching the clipboard.
-        If (errorForm.ErrorDialogResult = dlgExceptionReportError.ReportChoice.Aborted) Or (errorForm.ErrorDialogResult = dlgExceptionReportError.ReportChoice.Canceled) Then Exit Sub
+        If (errorForm.ErrorDialogResult = dlgExceptionReportError.ReportChoice.Aborted) Or (errorForm.ErrorDialogResult = dlgExceptionReportError.ReportChoice.Cancelled) Then Exit Sub
 
-        If (errorForm.ErrorDialogResult = dlgExceptionReportError.ReportChoice.Sent) Then
+        If (errorForm.ErrorDialogResult = dlgExceptionReportError.ReportChoice.Submitted) Then
             ' The contact line replaces any earlier body and the comments are appended after it,
             ' so this order must stay.
             If errorForm.ContactEmailAddress.Length > 0 Then myErrorBody = errorForm.ContactEmailAddress & " reports the following problem."

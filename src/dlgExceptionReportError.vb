@@ -1,5 +1,12 @@
 Public Class dlgExceptionReportError
 
+    Public Enum ReportChoice
+        None
+        Submitted
+        Cancelled
+        Aborted
+    End Enum
+
     ''' <summary>
     ''' Stays None if the window is closed without either button.
     ''' </summary>

@@ -17,6 +17,10 @@ Public Class dlgFileOverwriteConfirm
     ''' <summary>
     ''' Holds a path; only its file-name part is shown in the dialog.
     ''' </summary>
+    Public Function GetFileToCopyLabel() As Label
+        Return lblFileToCopy
+    End Function
+
     Property FullFileName() As String
         Get
             Return _fileToCopy

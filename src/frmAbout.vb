@@ -8,14 +8,14 @@ Public Class frmAbout
     End Sub
 
     Private Sub btnHelpAboutEULA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelpAboutEULA.Click
-        AppInfo.Activation.ViewEULA(True)
+        AppGlobals.MainForm.ShowEula(True)
     End Sub
 
     Private Sub LinkLabelVisitHomePage_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelVisitHomePage.LinkClicked
         Try
             ' Opens the bug report address despite the link's name. Any failure to launch it is
             ' shown in a message box instead of being thrown.
-            Process.Start(AppInfo.Paths.BugReport())
+            Process.Start(AppGlobals._paths.BugReport())
         Catch
             MsgBox("Please ensure you are connected to the internet and try again.")
         End Try
@@ -23,7 +23,7 @@ Public Class frmAbout
 
     Private Sub PicBoxLastFM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicBoxLastFM.Click
         Try
-            Process.Start("http://www.altetra.net")
+            Process.Start(AppGlobals._paths.GetHomepageUrl())
         Catch
             MsgBox("Internet connection requidred.")
         End Try

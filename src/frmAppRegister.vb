@@ -36,6 +36,33 @@ Public Class frmAppRegister
         End Get
     End Property
 
+    ''' <summary>
+    ''' The key number is written product-serial-key; these read its three parts.
+    ''' </summary>
+    Public ReadOnly Property ProductCode As String
+        Get
+            Return GetKeyPart(0)
+        End Get
+    End Property
+
+    Public ReadOnly Property SerialNumber As String
+        Get
+            Return GetKeyPart(1)
+        End Get
+    End Property
+
+    Public ReadOnly Property KeyCode As String
+        Get
+            Return GetKeyPart(2)
+        End Get
+    End Property
+
+    Private Function GetKeyPart(ByVal index As Integer) As String
+        Dim parts() As String = Split(_keyNumber, "-")
+        If index < parts.Length Then Return parts(index)
+        Return String.Empty
+    End Function
+
     Private Sub frmAppRegister_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.ActiveControl = txtFirstName

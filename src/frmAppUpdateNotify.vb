@@ -196,6 +196,10 @@ Public Class frmAppUpdateNotify
         Me.prgBarPlusCurrentProgress.SetValue(CInt(p_dblDownloadProgress * 100))
     End Sub
 
+    Public Sub DownloadComplete()
+        UpdateAvailable()
+    End Sub
+
     Private Sub UpdateAvailable()
         Me.Close()
     End Sub

@@ -40,10 +40,10 @@ Partial Class frmBatchAssignIRSCCodes
         'grdPnlBackground
         '
         Me.grdPnlBackground.BackColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.Caption = ""
-        Me.grdPnlBackground.GradientColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.CaptionFont = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.grdPnlBackground.BorderWidth = 0
+        Me.grdPnlBackground.SetDisplayText("")
+        Me.grdPnlBackground.SetTextColor(System.Drawing.Color.Silver)
+        Me.grdPnlBackground.SetTextFont(New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.grdPnlBackground.SetTextOffsetY(0)
         Me.grdPnlBackground.Controls.Add(Me.Label5)
         Me.grdPnlBackground.Controls.Add(Me.txtYearOfReference)
         Me.grdPnlBackground.Controls.Add(Me.Label4)
@@ -57,8 +57,7 @@ Partial Class frmBatchAssignIRSCCodes
         Me.grdPnlBackground.Controls.Add(Me.btnOk)
         Me.grdPnlBackground.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grdPnlBackground.ForeColor = System.Drawing.Color.DarkGray
-        Me.grdPnlBackground.GradientAngle = 90.0!
-        Me.grdPnlBackground.ShowCaption = False
+        Me.grdPnlBackground.SetGradientAngle(90.0!)
         Me.grdPnlBackground.Location = New System.Drawing.Point(0, 0)
         Me.grdPnlBackground.Name = "grdPnlBackground"
         Me.grdPnlBackground.Size = New System.Drawing.Size(353, 131)

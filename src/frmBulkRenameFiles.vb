@@ -7,6 +7,7 @@ Public Class frmBulkRenameFiles
         Noop
         btOk
         btCancel
+        ReNameResults = btOk
     End Enum
 
     ''' <summary>

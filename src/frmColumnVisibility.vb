@@ -39,128 +39,128 @@ Public Class frmColumnVisibility
         ' A hidden column keeps its place in the tagging list with zero width, so the list's
         ' column indexes are the same whether it is shown or hidden.
         If My.Settings.colTaggingListViewVisibleStatus = False Then
-            MainForm.ColumnHeaderStatus.Width = 0
+            MainForm._taggingStatusColumn.Width = 0
         Else
             ' The width setting is only read here, never written, so hiding a column keeps its
             ' remembered width. For example, a saved width of 150 gives 0 when unticked and 150
             ' again when ticked. If the saved width is 0, the column stays invisible even when
             ' ticked.
-            MainForm.ColumnHeaderStatus.Width = My.Settings.colTaggingListViewWidthStatus
+            MainForm._taggingStatusColumn.Width = My.Settings.colTaggingListViewWidthStatus
         End If
         If My.Settings.colTaggingListViewVisibleFileName = False Then
-            MainForm.ColumnHeaderFileName.Width = 0
+            MainForm._taggingFileNameColumn.Width = 0
         Else
-            MainForm.ColumnHeaderFileName.Width = My.Settings.colTaggingListViewWidthFileName
+            MainForm._taggingFileNameColumn.Width = My.Settings.colTaggingListViewWidthFileName
         End If
         If My.Settings.colTaggingListViewVisibleHasArtwork = False Then
-            MainForm.ColumnHeaderHasArtwork.Width = 0
+            MainForm._taggingHasArtworkColumn.Width = 0
         Else
-            MainForm.ColumnHeaderHasArtwork.Width = My.Settings.colTaggingListViewWidthHasArtwork
+            MainForm._taggingHasArtworkColumn.Width = My.Settings.colTaggingListViewWidthHasArtwork
         End If
         If My.Settings.colTaggingListViewVisibleArtist = False Then
-            MainForm.ColumnHeaderArtist.Width = 0
+            MainForm._taggingArtistColumn.Width = 0
         Else
-            MainForm.ColumnHeaderArtist.Width = My.Settings.colTaggingListViewWidthArtist
+            MainForm._taggingArtistColumn.Width = My.Settings.colTaggingListViewWidthArtist
         End If
         If My.Settings.colTaggingListViewVisibleAlbumArtist = False Then
-            MainForm.ColumnHeaderAlbumArtist.Width = 0
+            MainForm._taggingAlbumArtistColumn.Width = 0
         Else
-            MainForm.ColumnHeaderAlbumArtist.Width = My.Settings.colTaggingListViewWidthAlbumArtist
+            MainForm._taggingAlbumArtistColumn.Width = My.Settings.colTaggingListViewWidthAlbumArtist
         End If
         If My.Settings.colTaggingListViewVisibleComposers = False Then
-            MainForm.ColumnHeaderComposers.Width = 0
+            MainForm._taggingComposersColumn.Width = 0
         Else
-            MainForm.ColumnHeaderComposers.Width = My.Settings.colTaggingListViewWidthComposers
+            MainForm._taggingComposersColumn.Width = My.Settings.colTaggingListViewWidthComposers
         End If
         If My.Settings.colTaggingListViewVisibleAlbum = False Then
-            MainForm.ColumnHeaderAlbum.Width = 0
+            MainForm._taggingAlbumColumn.Width = 0
         Else
-            MainForm.ColumnHeaderAlbum.Width = My.Settings.colTaggingListViewWidthAlbum
+            MainForm._taggingAlbumColumn.Width = My.Settings.colTaggingListViewWidthAlbum
         End If
         If My.Settings.colTaggingListViewVisibleDiscNumber = False Then
-            MainForm.ColumnHeaderDiscNo.Width = 0
+            MainForm._taggingDiscNumberColumn.Width = 0
         Else
-            MainForm.ColumnHeaderDiscNo.Width = My.Settings.colTaggingListViewWidthDiscNumber
+            MainForm._taggingDiscNumberColumn.Width = My.Settings.colTaggingListViewWidthDiscNumber
         End If
         If My.Settings.colTaggingListViewVisibleTrackNumber = False Then
-            MainForm.ColumnHeaderTrackNo.Width = 0
+            MainForm._taggingTrackNumberColumn.Width = 0
         Else
-            MainForm.ColumnHeaderTrackNo.Width = My.Settings.colTaggingListViewWidthTrackNumber
+            MainForm._taggingTrackNumberColumn.Width = My.Settings.colTaggingListViewWidthTrackNumber
         End If
         If My.Settings.colTaggingListViewVisibleTitle = False Then
-            MainForm.ColumnHeaderTitle.Width = 0
+            MainForm._taggingTitleColumn.Width = 0
         Else
-            MainForm.ColumnHeaderTitle.Width = My.Settings.colTaggingListViewWidthTitle
+            MainForm._taggingTitleColumn.Width = My.Settings.colTaggingListViewWidthTitle
         End If
         If My.Settings.colTaggingListViewVisibleTime = False Then
-            MainForm.ColumnHeaderTime.Width = 0
+            MainForm._taggingTimeColumn.Width = 0
         Else
-            MainForm.ColumnHeaderTime.Width = My.Settings.colTaggingListViewWidthTime
+            MainForm._taggingTimeColumn.Width = My.Settings.colTaggingListViewWidthTime
         End If
         If My.Settings.colTaggingListViewVisibleHasLyrics = False Then
-            MainForm.ColumnHeaderHasLyrics.Width = 0
+            MainForm._taggingHasLyricsColumn.Width = 0
         Else
-            MainForm.ColumnHeaderHasLyrics.Width = My.Settings.colTaggingListViewWidthHasLyrics
+            MainForm._taggingHasLyricsColumn.Width = My.Settings.colTaggingListViewWidthHasLyrics
         End If
         If My.Settings.colTaggingListViewVisibleYear = False Then
-            MainForm.ColumnHeaderYear.Width = 0
+            MainForm._taggingYearColumn.Width = 0
         Else
-            MainForm.ColumnHeaderYear.Width = My.Settings.colTaggingListViewWidthYear
+            MainForm._taggingYearColumn.Width = My.Settings.colTaggingListViewWidthYear
         End If
         If My.Settings.colTaggingListViewVisibleV1Genre = False Then
-            MainForm.ColumnHeaderID3V1Genre.Width = 0
+            MainForm._taggingV1GenreColumn.Width = 0
         Else
-            MainForm.ColumnHeaderID3V1Genre.Width = My.Settings.colTaggingListViewWidthV1Genre
+            MainForm._taggingV1GenreColumn.Width = My.Settings.colTaggingListViewWidthV1Genre
         End If
         If My.Settings.colTaggingListViewVisibleV2Genre = False Then
-            MainForm.ColumnHeaderID3V2Genre.Width = 0
+            MainForm._taggingV2GenreColumn.Width = 0
         Else
-            MainForm.ColumnHeaderID3V2Genre.Width = My.Settings.colTaggingListViewWidthV2Genre
+            MainForm._taggingV2GenreColumn.Width = My.Settings.colTaggingListViewWidthV2Genre
         End If
         If My.Settings.colTaggingListViewVisibleGrouping = False Then
-            MainForm.ColumnHeaderGrouping.Width = 0
+            MainForm._taggingGroupingColumn.Width = 0
         Else
-            MainForm.ColumnHeaderGrouping.Width = My.Settings.colTaggingListViewWidthGrouping
+            MainForm._taggingGroupingColumn.Width = My.Settings.colTaggingListViewWidthGrouping
         End If
         If My.Settings.colTaggingListViewVisibleBPM = False Then
-            MainForm.ColumnHeaderBPM.Width = 0
+            MainForm._taggingBpmColumn.Width = 0
         Else
-            MainForm.ColumnHeaderBPM.Width = My.Settings.colTaggingListViewWidthBPM
+            MainForm._taggingBpmColumn.Width = My.Settings.colTaggingListViewWidthBPM
         End If
         If My.Settings.colTaggingListViewVisibleID3TagVer = False Then
-            MainForm.ColumnHeaderID3TagVer.Width = 0
+            MainForm._taggingId3TagVersionColumn.Width = 0
         Else
-            MainForm.ColumnHeaderID3TagVer.Width = My.Settings.colTaggingListViewWidthID3TagVer
+            MainForm._taggingId3TagVersionColumn.Width = My.Settings.colTaggingListViewWidthID3TagVer
         End If
         If My.Settings.colTaggingListViewVisibleBitRate = False Then
-            MainForm.ColumnHeaderBitRate.Width = 0
+            MainForm._taggingBitRateColumn.Width = 0
         Else
-            MainForm.ColumnHeaderBitRate.Width = My.Settings.colTaggingListViewWidthBitRate
+            MainForm._taggingBitRateColumn.Width = My.Settings.colTaggingListViewWidthBitRate
         End If
         If My.Settings.colTaggingListViewVisibleFrequency = False Then
-            MainForm.ColumnHeaderFrequency.Width = 0
+            MainForm._taggingFrequencyColumn.Width = 0
         Else
-            MainForm.ColumnHeaderFrequency.Width = My.Settings.colTaggingListViewWidthFrequency
+            MainForm._taggingFrequencyColumn.Width = My.Settings.colTaggingListViewWidthFrequency
         End If
         If My.Settings.colTaggingListViewVisibleChannels = False Then
-            MainForm.ColumnHeaderChannels.Width = 0
+            MainForm._taggingAudioChannelsColumn.Width = 0
         Else
-            MainForm.ColumnHeaderChannels.Width = My.Settings.colTaggingListViewWidthChannels
+            MainForm._taggingAudioChannelsColumn.Width = My.Settings.colTaggingListViewWidthChannels
         End If
         If My.Settings.colTaggingListViewVisibleFileDate = False Then
-            MainForm.ColumnHeaderFileDatet.Width = 0
+            MainForm._taggingFileDateColumn.Width = 0
         Else
-            MainForm.ColumnHeaderFileDatet.Width = My.Settings.colTaggingListViewWidthFileDate
+            MainForm._taggingFileDateColumn.Width = My.Settings.colTaggingListViewWidthFileDate
         End If
         If My.Settings.colTaggingListViewVisibleFileSize = False Then
-            MainForm.ColumnHeaderFileSize.Width = 0
+            MainForm._taggingFileSizeColumn.Width = 0
         Else
-            MainForm.ColumnHeaderFileSize.Width = My.Settings.colTaggingListViewWidthFileSize
+            MainForm._taggingFileSizeColumn.Width = My.Settings.colTaggingListViewWidthFileSize
         End If
         If My.Settings.colTaggingListViewVisibleComments = False Then
-            MainForm.ColumnHeaderComments.Width = 0
+            MainForm._taggingCommentsColumn.Width = 0
         Else
-            MainForm.ColumnHeaderComments.Width = My.Settings.colTaggingListViewWidthComments
+            MainForm._taggingCommentsColumn.Width = My.Settings.colTaggingListViewWidthComments
         End If
     End Sub
 
@@ -168,7 +168,7 @@ Public Class frmColumnVisibility
     ''' Copies each stored visibility flag onto the checkbox at the same index used by Apply, so the
     ''' two methods must list the settings in the same order.
     ''' </summary>
-    Private Sub frmColumnVisibility_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmColumnVisibility_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ListViewDisplayColumns.Items(0).Checked = My.Settings.colTaggingListViewVisibleStatus
         ListViewDisplayColumns.Items(1).Checked = My.Settings.colTaggingListViewVisibleFileName
         ListViewDisplayColumns.Items(2).Checked = My.Settings.colTaggingListViewVisibleHasArtwork

@@ -37,10 +37,10 @@ Partial Class frmDictionaryEditTerm
         'grdPnlBackground
         '
         Me.grdPnlBackground.BackColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.BottomColor = String.Empty
-        Me.grdPnlBackground.BottomTopBorderColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.Border_Style = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.grdPnlBackground.BorderTopPercent = 0.0!
+        Me.grdPnlBackground.SetDisplayText(String.Empty)
+        Me.grdPnlBackground.SetTextColor(System.Drawing.Color.Silver)
+        Me.grdPnlBackground.SetTextFont(New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.grdPnlBackground.SetTextOffsetY(0)
         Me.grdPnlBackground.Controls.Add(Me.btnPasteToValueToReplace)
         Me.grdPnlBackground.Controls.Add(Me.btnPasteToReplacementValue)
         Me.grdPnlBackground.Controls.Add(Me.txtReplacementValue)
@@ -51,8 +51,7 @@ Partial Class frmDictionaryEditTerm
         Me.grdPnlBackground.Controls.Add(Me.btnOk)
         Me.grdPnlBackground.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grdPnlBackground.ForeColor = System.Drawing.Color.DarkGray
-        Me.grdPnlBackground.GradientAngle = 90.0!
-        Me.grdPnlBackground.GradientShapeRectangular = False
+        Me.grdPnlBackground.SetGradientAngle(90.0!)
         Me.grdPnlBackground.Location = New System.Drawing.Point(0, 0)
         Me.grdPnlBackground.Name = "grdPnlBackground"
         Me.grdPnlBackground.Size = New System.Drawing.Size(404, 116)

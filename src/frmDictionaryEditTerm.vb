@@ -59,6 +59,7 @@ Public Class frmDictionaryEditTerm
     Public Enum TermResult
         Valid = 1
         Canceled = 2
+        OK = Valid
     End Enum
 
 #End Region

@@ -2,6 +2,8 @@ Public Class frmEditTagAlbum
     Public Enum EditResult As Integer
         Ok = 1
         Cancel = 2
+        Accepted = Ok
+        resOK = Ok
     End Enum
 
     Private _formResult As EditResult          ' Form Result

@@ -24,7 +24,7 @@ Partial Class frmEditTagArtist
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.grdPnlBackground = New Mp3TagExpress.AudioLibraryPanel
+        Me.grdPnlBackground = New GradientLabelPanel
         Me.txtAlbumArtist = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.txtArtist = New System.Windows.Forms.TextBox
@@ -154,7 +154,7 @@ Partial Class frmEditTagArtist
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents grdPnlBackground As Mp3TagExpress.AudioLibraryPanel
+    Friend WithEvents grdPnlBackground As GradientLabelPanel
     Friend WithEvents txtAlbumArtist As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents txtArtist As System.Windows.Forms.TextBox

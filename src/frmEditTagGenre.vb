@@ -4,6 +4,8 @@ Public Class frmEditTagGenre
         None
         OK
         Cancel
+        Accepted = OK
+        resOK = OK
     End Enum
 
     Private _formResult As FormResultKind
@@ -35,7 +37,7 @@ Public Class frmEditTagGenre
 
     Private Sub frmEditTagGenre_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         SetPropertiesFromMySettings()
-        cboV1Genre.DataSource = AppGlobals.MainForm.MasterGenreList.GetArray()
+        cboV1Genre.DataSource = AppGlobals.MainForm._genreCatalog.GetArray()
         ' Set after DataSource, since binding the list selects its first item and would replace
         ' this text.
         cboV1Genre.Text = _v1Genre

@@ -34,10 +34,9 @@ Partial Class frmEditTagISRCCode
         'grdPnlBackground
         '
         Me.grdPnlBackground.BackColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.ButtonText = String.Empty
-        Me.grdPnlBackground.BackColorBottom = System.Drawing.Color.Silver
+        Me.grdPnlBackground.SetDisplayText(String.Empty)
+        Me.grdPnlBackground.SetTextColor(System.Drawing.Color.Silver)
         Me.grdPnlBackground.Font = New System.Drawing.Font("Trebuchet MS", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.grdPnlBackground.ControlOverlay = Nothing
         Me.grdPnlBackground.Controls.Add(Me.btnPaste)
         Me.grdPnlBackground.Controls.Add(Me.txtISRCCode)
         Me.grdPnlBackground.Controls.Add(Me.Label1)
@@ -45,8 +44,7 @@ Partial Class frmEditTagISRCCode
         Me.grdPnlBackground.Controls.Add(Me.btnOk)
         Me.grdPnlBackground.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grdPnlBackground.ForeColor = System.Drawing.Color.DarkGray
-        Me.grdPnlBackground.GradientAngle = 90.0!
-        Me.grdPnlBackground.Is_GradientMode = False
+        Me.grdPnlBackground.SetGradientAngle(90.0!)
         Me.grdPnlBackground.Location = New System.Drawing.Point(0, 0)
         Me.grdPnlBackground.Name = "grdPnlBackground"
         Me.grdPnlBackground.Size = New System.Drawing.Size(302, 84)

@@ -24,7 +24,7 @@ Partial Class frmEditTagMulti
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.BackgroundPanel = New Global.GradientLabelPanel()
+        Me.BackgroundPanel = New GradientLabelPanel()
         Me.ComposersFormatLabel = New System.Windows.Forms.Label()
         Me.EditCommentsButton = New System.Windows.Forms.Button()
         Me.ComposersTextBox = New System.Windows.Forms.TextBox()
@@ -489,7 +489,7 @@ Partial Class frmEditTagMulti
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents BackgroundPanel As Global.GradientLabelPanel
+    Friend WithEvents BackgroundPanel As GradientLabelPanel
     Friend WithEvents AlbumTextBox As System.Windows.Forms.TextBox
     Friend WithEvents AlbumLabel As System.Windows.Forms.Label
     Friend WithEvents DiscNumberTextBox As System.Windows.Forms.TextBox

@@ -202,7 +202,7 @@ Public Class frmEditTagMulti
         If mUintDisc > 0 Then DiscNumberTextBox.Text = Utilities.ToStringOrEmpty(mUintDisc)
 
         ' Specifically populating all available genre names from Db to display on cbo list
-        V1GenreComboBox.DataSource = AppGlobals.MainForm.DbAccess.cachedGenres
+        V1GenreComboBox.DataSource = AppGlobals.MainForm._genreCatalog.GetArray()
 
         V1GenreComboBox.Text = mStringV1Genre
         V2GenreTextBox.Text = mStringV2Genre
@@ -281,8 +281,8 @@ Public Class frmEditTagMulti
     Private Sub btnUseFileNameForTrackTitle_Click(sender As Object, e As EventArgs) Handles UseFileNameButton.Click
         ' This takes the title from the location column of the first selected item, and requires
         ' at least one selected item.
-        Dim fn = AppGlobals.MainForm.lvdFiles.SelectedIndices(0)
-        Dim stringFn = AppGlobals.MainForm.lvdFiles.Items(fn).SubItems(AppGlobals.MainForm.colLocation.Index).Text
+        Dim fn = AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0)
+        Dim stringFn = AppGlobals.MainForm._fileTaggingListView.Items(fn).SubItems(AppGlobals.MainForm._taggingFullFileNameColumn.Index).Text
         Me.TrackTitleTextBox.Text = Utilities.GetNameWithoutExtension(stringFn)
     End Sub
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles CancelButton.Click
@@ -341,7 +341,7 @@ Public Class frmEditTagMulti
         If (mIsNavigationalEditingEnabled) Then
 
             'Save changes from the current form values into the list view item
-            RaiseEvent CommitChangesToListViewItem(AppGlobals.MainForm.lvdFiles.SelectedIndices(0))
+            RaiseEvent CommitChangesToListViewItem(AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0))
 
             'Until the save is invoked and averts this, this bool is reset
             Me.mCanSave = False
@@ -373,8 +373,8 @@ Public Class frmEditTagMulti
 
         ' SelectedIndices(0) requires at least one selected item. With 10 items, fn = 9 is the
         ' last index and returns here, because fn + 1 = 10 is not less than Count.
-        Dim fn = AppGlobals.MainForm.lvdFiles.SelectedIndices(0)
-        If fn + 1 >= AppGlobals.MainForm.lvdFiles.Items.Count Then Return
+        Dim fn = AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0)
+        If fn + 1 >= AppGlobals.MainForm._fileTaggingListView.Items.Count Then Return
         If mCanSave Then
 
             If MsgBox("There are unsaved changes in the form. Save changes before navigating?", MsgBoxStyle.YesNo, "Save Changes?") = MsgBoxResult.Yes Then
@@ -387,11 +387,11 @@ Public Class frmEditTagMulti
 
         'Update the selection
         'De-select the current item
-        AppGlobals.MainForm.lvdFiles.FocusedItem.Selected = False
+        AppGlobals.MainForm._fileTaggingListView.FocusedItem.Selected = False
         'Move the selection, set focus
-        AppGlobals.MainForm.lvdFiles.Items(fn + 1).Focused = True
+        AppGlobals.MainForm._fileTaggingListView.Items(fn + 1).Focused = True
         'Select the next file
-        AppGlobals.MainForm.lvdFiles.Items(fn + 1).Selected = True
+        AppGlobals.MainForm._fileTaggingListView.Items(fn + 1).Selected = True
         Try
             PopulateFormFromFocusedListViewItem(fn + 1)
             ' The text assignments in PopulateFormFromFocusedListViewItem run after loading and so
@@ -403,7 +403,7 @@ Public Class frmEditTagMulti
         End Try
         ' At the last index Next is disabled and focus moves to the panel, so keyboard focus does
         ' not stay on a disabled button.
-        If fn + 1 = AppGlobals.MainForm.lvdFiles.Items.Count - 1 Then
+        If fn + 1 = AppGlobals.MainForm._fileTaggingListView.Items.Count - 1 Then
             NextButton.Enabled = False
             BackgroundPanel.Focus()
         End If
@@ -423,7 +423,7 @@ Public Class frmEditTagMulti
     Private Sub btnLast_Click(sender As Object, e As EventArgs) Handles LastButton.Click
 
 
-        Dim fn = AppGlobals.MainForm.lvdFiles.SelectedIndices(0)
+        Dim fn = AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0)
         ' Index 0 has no previous item.
         If fn < 1 Then Return
 
@@ -436,11 +436,11 @@ Public Class frmEditTagMulti
 
         'Update the selection
         'De-select the current item
-        AppGlobals.MainForm.lvdFiles.FocusedItem.Selected = False
+        AppGlobals.MainForm._fileTaggingListView.FocusedItem.Selected = False
         'Move the selection, set focus
-        AppGlobals.MainForm.lvdFiles.Items(fn - 1).Focused = True
+        AppGlobals.MainForm._fileTaggingListView.Items(fn - 1).Focused = True
         'Select the previous file
-        AppGlobals.MainForm.lvdFiles.Items(fn - 1).Selected = True
+        AppGlobals.MainForm._fileTaggingListView.Items(fn - 1).Selected = True
         Try
             PopulateFormFromFocusedListViewItem(fn - 1)
             Me.mCanSave = False
@@ -634,7 +634,7 @@ Public Class frmEditTagMulti
 #Region "Control Methods"
     Private Sub SpawnCommentEditForm()
         ' Without a selection there is no item to read the comment from.
-        If Not AppGlobals.MainForm.IsListViewSelection(AppGlobals.MainForm.lvdFiles) Then
+        If Not AppGlobals.MainForm.IsListViewSelection(AppGlobals.MainForm._fileTaggingListView) Then
             Exit Sub
         End If
 
@@ -643,8 +643,8 @@ Public Class frmEditTagMulti
 
         ' populate comment field
         f.Comments =
-            AppGlobals.MainForm.lvdFiles.SelectedItems(index:=0).
-                    SubItems(AppGlobals.MainForm.colComment.Index).Text
+            AppGlobals.MainForm._fileTaggingListView.SelectedItems(index:=0).
+                    SubItems(AppGlobals.MainForm._taggingCommentsColumn.Index).Text
         f.ShowDialog()
         result = f.FormResult
 
@@ -653,12 +653,12 @@ Public Class frmEditTagMulti
             ' Only the first selected item's comment was shown, so a change is detected against
             ' that item alone. The new text is then applied to every selected item.
             bSame = (f.Comments =
-                                AppGlobals.MainForm.lvdFiles.SelectedItems(index:=0).
-                                SubItems(AppGlobals.MainForm.colComment.Index).Text)
+                                AppGlobals.MainForm._fileTaggingListView.SelectedItems(index:=0).
+                                SubItems(AppGlobals.MainForm._taggingCommentsColumn.Index).Text)
             If Not bSame Then
                 ' comments modified
-                AppGlobals.MainForm.Colorizer.setModified(AppGlobals.MainForm.lvdFiles.SelectedItems)
-                With New TrackListEditor(AppGlobals.MainForm.lvdFiles.SelectedItems)
+                AppGlobals.MainForm._taggingUndoManager.RecordSelection(AppGlobals.MainForm._fileTaggingListView.SelectedItems)
+                With New TrackListEditor(AppGlobals.MainForm._fileTaggingListView.SelectedItems)
                     ' queue commit
                     .SetLyrics(f.Comments)
                     ' commit changes
@@ -677,28 +677,28 @@ Public Class frmEditTagMulti
     ''' Loads the values of the list view item at the given index into the form
     ''' </summary>
     Private Sub PopulateFormFromFocusedListViewItem(ByVal index As Integer)
-        mStringArtist = AppGlobals.MainForm.lvdFiles.Items(index).SubItems(AppGlobals.MainForm.colArtist.Index).Text
+        mStringArtist = AppGlobals.MainForm._fileTaggingListView.Items(index).SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text
         ArtistTextBox.Text = mStringArtist
-        mStringAlbumArtist = AppGlobals.MainForm.lvdFiles.Items(index).SubItems(AppGlobals.MainForm.colAlbumArtist.Index).Text
+        mStringAlbumArtist = AppGlobals.MainForm._fileTaggingListView.Items(index).SubItems(AppGlobals.MainForm._taggingAlbumArtistColumn.Index).Text
         AlbumArtistTextBox.Text = mStringAlbumArtist
-        mStringAlbum = AppGlobals.MainForm.lvdFiles.Items(index).SubItems(AppGlobals.MainForm.colAlbum.Index).Text
+        mStringAlbum = AppGlobals.MainForm._fileTaggingListView.Items(index).SubItems(AppGlobals.MainForm._taggingAlbumColumn.Index).Text
         AlbumTextBox.Text = mStringAlbum
 
         ' Text that does not parse, such as "" or "n/a", gives 0 and an empty box, the same as a
         ' missing value. Year and disc below follow the same rule.
         Try
-            mUintTrack = CType(AppGlobals.MainForm.lvdFiles.Items(index).SubItems(AppGlobals.MainForm.colTrack.Index).Text, UInteger)
+            mUintTrack = CType(AppGlobals.MainForm._fileTaggingListView.Items(index).SubItems(AppGlobals.MainForm._taggingTrackNumberColumn.Index).Text, UInteger)
             TrackNumberTextBox.Text = mUintTrack.ToString
         Catch ex As Exception
             mUintTrack = 0
             TrackNumberTextBox.Text = String.Empty
         End Try
 
-        mStringTrackTitle = AppGlobals.MainForm.lvdFiles.Items(index).SubItems(AppGlobals.MainForm.colTitle.Index).Text
+        mStringTrackTitle = AppGlobals.MainForm._fileTaggingListView.Items(index).SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text
         TrackTitleTextBox.Text = mStringTrackTitle
 
         Try
-            mUintYear = CType(AppGlobals.MainForm.lvdFiles.Items(index).SubItems(AppGlobals.MainForm.colYear.Index).Text, UInteger)
+            mUintYear = CType(AppGlobals.MainForm._fileTaggingListView.Items(index).SubItems(AppGlobals.MainForm._taggingYearColumn.Index).Text, UInteger)
             YearTextBox.Text = mUintYear.ToString
         Catch ex As Exception
             mUintYear = 0
@@ -706,20 +706,20 @@ Public Class frmEditTagMulti
         End Try
 
         Try
-            mUintDisc = CType(AppGlobals.MainForm.lvdFiles.Items(index).SubItems(AppGlobals.MainForm.colDisc.Index).Text, UInteger)
+            mUintDisc = CType(AppGlobals.MainForm._fileTaggingListView.Items(index).SubItems(AppGlobals.MainForm._taggingDiscNumberColumn.Index).Text, UInteger)
             DiscNumberTextBox.Text = mUintDisc.ToString
         Catch ex As Exception
             mUintDisc = 0
             DiscNumberTextBox.Text = String.Empty
         End Try
 
-        mStringV1Genre = AppGlobals.MainForm.lvdFiles.Items(index).SubItems(AppGlobals.MainForm.colV1Genre.Index).Text
+        mStringV1Genre = AppGlobals.MainForm._fileTaggingListView.Items(index).SubItems(AppGlobals.MainForm._taggingV1GenreColumn.Index).Text
         V1GenreComboBox.Text = mStringV1Genre
-        mStringV2Genre = AppGlobals.MainForm.lvdFiles.Items(index).SubItems(AppGlobals.MainForm.colV2Genre.Index).Text
+        mStringV2Genre = AppGlobals.MainForm._fileTaggingListView.Items(index).SubItems(AppGlobals.MainForm._taggingV2GenreColumn.Index).Text
         V2GenreTextBox.Text = mStringV2Genre
-        mStringGrouping = AppGlobals.MainForm.lvdFiles.Items(index).SubItems(AppGlobals.MainForm.colGrouping.Index).Text
+        mStringGrouping = AppGlobals.MainForm._fileTaggingListView.Items(index).SubItems(AppGlobals.MainForm._taggingGroupingColumn.Index).Text
         GroupingTextBox.Text = mStringGrouping
-        mStringComposers = AppGlobals.MainForm.lvdFiles.Items(index).SubItems(AppGlobals.MainForm.colComposers.Index).Text
+        mStringComposers = AppGlobals.MainForm._fileTaggingListView.Items(index).SubItems(AppGlobals.MainForm._taggingComposersColumn.Index).Text
         ComposersTextBox.Text = mStringComposers
     End Sub
 #End Region

@@ -5,6 +5,7 @@ Public Class frmEditTagTrackTitle
     None
     Ok
     Cancel
+    Accepted = Ok
   End Enum
 #End Region
 

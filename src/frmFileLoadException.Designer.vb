@@ -32,7 +32,7 @@ Partial Class frmFileLoadException
         Me.tsbtnLyricsPrint = New System.Windows.Forms.ToolStripDropDownButton()
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
         Me.tsbtnPlaylistLyrics = New System.Windows.Forms.ToolStripDropDownButton()
-        Me.RichTextBoxPrintCtrl1 = New RichTextBoxPrintCtrl()
+        Me.RichTextBoxPrintCtrl1 = New PrintableRichTextBox()
         Me.PrintDialog1 = New System.Windows.Forms.PrintDialog()
         Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
         Me.FontPickerDialog = New System.Windows.Forms.FontDialog()
@@ -179,7 +179,7 @@ Partial Class frmFileLoadException
     Friend WithEvents tsbtnLyricsPrint As System.Windows.Forms.ToolStripDropDownButton
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tsbtnPlaylistLyrics As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents RichTextBoxPrintCtrl1 As RichTextBoxPrintCtrl
+    Friend WithEvents RichTextBoxPrintCtrl1 As PrintableRichTextBox
     Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
     Friend WithEvents FontPickerDialog As System.Windows.Forms.FontDialog

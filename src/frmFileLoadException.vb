@@ -106,7 +106,7 @@ Public Class frmFileLoadException
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Print returns the index of the first character that did not fit on this page, so the
         ' next page starts from there.
-        printIndex = RichTextBoxPrintCtrl1.Print(printIndex, RichTextBoxPrintCtrl1.TextLength, e)
+        printIndex = RichTextBoxPrintCtrl1.PrintPage(printIndex, RichTextBoxPrintCtrl1.TextLength, e)
         If printIndex < RichTextBoxPrintCtrl1.TextLength Then
             e.HasMorePages = True
         Else
@@ -177,8 +177,8 @@ Public Class frmFileLoadException
 
     Private Sub tsbtnLyricsSelectFont_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbtnLyricsSelectFont.Click
         _currentControlToFont = RichTextBoxPrintCtrl1
-        AppInfo.DataPool.FontSelected = Me.SelectFont(_currentControlToFont.Font)
-        RichTextBoxPrintCtrl1.Font = AppInfo.DataPool.FontSelected
+        AppGlobals.FontSelected = Me.SelectFont(_currentControlToFont.Font)
+        RichTextBoxPrintCtrl1.Font = AppGlobals.FontSelected
     End Sub
 
 #End Region
@@ -191,7 +191,7 @@ Public Class frmFileLoadException
 
         If resultDialog = DialogResult.OK AndAlso Me.SaveFileDialog1.FileName.Length > 0 Then
             ' The file is written from the error log, not from the text box.
-            AppInfo.FileLoadErrorLog.SaveReport(Me.SaveFileDialog1.FileName)
+            AppGlobals._sharedState.SaveReport(Me.SaveFileDialog1.FileName)
         End If
 
     End Sub

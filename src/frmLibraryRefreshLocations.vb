@@ -72,9 +72,9 @@ Public Class frmLibraryRefreshLocations
         ' The database path is built from the data directory, and its suffix depends on
         ' intMusicLibraryID.
         If intMusicLibraryID = StringDecryptor.DecryptString(493781356) Then
-            strDirectoryToSearch = strDirectoryToSearch & StringDecryptor.DecryptString(493782686) & AppGlobals._paths.GetDataDirectory() & StringDecryptor.DecryptString(493782707)
+            strDirectoryToSearch = strDirectoryToSearch & StringDecryptor.DecryptString(493782686) & AppGlobals._paths.GetDataFolder() & StringDecryptor.DecryptString(493782707)
         Else
-            strDirectoryToSearch = strDirectoryToSearch & StringDecryptor.DecryptString(493782686) & AppGlobals._paths.GetDataDirectory() & StringDecryptor.DecryptString(493782701)
+            strDirectoryToSearch = strDirectoryToSearch & StringDecryptor.DecryptString(493782686) & AppGlobals._paths.GetDataFolder() & StringDecryptor.DecryptString(493782701)
         End If
 
         Try

@@ -62,6 +62,14 @@ Public Class frmLyrics
         End Set
     End Property
 
+    Public Function GetLyricsTextBox() As RichTextBox
+        Return RichTextBoxPrintCtrl1
+    End Function
+
+    Public Function GetTextControl() As RichTextBox
+        Return RichTextBoxPrintCtrl1
+    End Function
+
     Public Property ShowToolTips() As Boolean
         Get
             Return ToolTip1.Active
@@ -193,6 +201,16 @@ Public Class frmLyrics
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Writes the edited lyrics into the focused row's file through the main form, then takes the
+    ''' saved text as the unchanged state.
+    ''' </summary>
+    Private Sub tsbtnLyricsSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        AppGlobals.MainForm.UpdateUIFromLyricsForm(Me)
+        strLyrics_ = RichTextBoxPrintCtrl1.Text
+        booHasChanges = False
+    End Sub
+
     Private Sub tsbtnLyricsPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnLyricsPrint.Click
         ' TopMost is turned off so the preview window can appear above this form, then turned back
         ' on once it closes.
@@ -204,8 +222,8 @@ Public Class frmLyrics
 
     Private Sub tsbtnLyricsSelectFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbtnLyricsSelectFont.Click
         ctrlToResetFont = Me.RichTextBoxPrintCtrl1
-        AppGlobals.MainForm.FontDialog = SelectFont(ctrlToResetFont.Font)
-        Me.RichTextBoxPrintCtrl1.Font = AppGlobals.MainForm.FontDialog
+        AppGlobals.MainForm.LyricsFont = SelectFont(ctrlToResetFont.Font)
+        Me.RichTextBoxPrintCtrl1.Font = AppGlobals.MainForm.LyricsFont
     End Sub
 
 #End Region 'ToolStrip Buttons Event Handlers

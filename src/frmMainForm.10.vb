@@ -408,8 +408,8 @@ Partial Public Class frmMainForm
 
         End If
 
-        ' The save goes through the form held by AppInfo.MainForm rather than Me.
-        AppInfo.MainForm.SaveArtwork(GetLogoPictureBox())
+        ' The save goes through the form held by AppGlobals.MainForm rather than Me.
+        AppGlobals.MainForm.SaveArtwork(GetLogoPictureBox())
 
     End Sub
 

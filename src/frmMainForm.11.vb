@@ -5,7 +5,7 @@ Partial Public Class frmMainForm
 
     Friend Sub OnPlaylistLoaded(ByVal a As Object)
 
-        GetPlayListView().Items.AddRange(GetViewController().bzc().ToArray(GetType(ListViewItem))) ' add filemp3 listviewitem array to grid
+        GetPlayListView().Items.AddRange(GetViewController().GetItems().ToArray(GetType(ListViewItem))) ' add filemp3 listviewitem array to grid
 
         GetProgressBar().Visible = False
 
@@ -17,7 +17,7 @@ Partial Public Class frmMainForm
             ' sides, and a true a(2) takes priority over the count message.
             If a(1) > 0 Or a(2) Then
                 If a(2) Then
-                    GetStatusLabel2().Text = StringDecryptor.DecryptString(493809448) + AppGlobals._paths.ecy(1).ToString + StringDecryptor.DecryptString(493809474)
+                    GetStatusLabel2().Text = StringDecryptor.DecryptString(493809448) + AppGlobals._paths.FileLoadLimits(1).ToString + StringDecryptor.DecryptString(493809474)
                 Else
                     GetStatusLabel2().Text = a(1).ToString + StringDecryptor.DecryptString(493809528)
                 End If
@@ -40,10 +40,10 @@ Partial Public Class frmMainForm
 
         ' The prompt appears only when dbq() is positive; on Yes the same path goes to dbt before
         ' being run elevated.
-        If AppGlobals._sharedState.dbq() > 0 Then
-            If MsgBox(AppGlobals._sharedState.dbq().ToString + StringDecryptor.DecryptString(493808802), MsgBoxStyle.YesNo, StringDecryptor.DecryptString(493808870)) = MsgBoxResult.Yes Then
-                AppGlobals._sharedState.dbt(AppGlobals._paths.edy() + StringDecryptor.DecryptString(493808671))
-                Utilities.RunAsAdministrator(AppGlobals._paths.edy() + StringDecryptor.DecryptString(493808671))
+        If AppGlobals._sharedState.GetCount() > 0 Then
+            If MsgBox(AppGlobals._sharedState.GetCount().ToString + StringDecryptor.DecryptString(493808802), MsgBoxStyle.YesNo, StringDecryptor.DecryptString(493808870)) = MsgBoxResult.Yes Then
+                AppGlobals._sharedState.SaveReport(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
+                Utilities.RunAsAdministrator(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
             End If
         End If
     End Sub
@@ -88,7 +88,7 @@ Partial Public Class frmMainForm
 
     Friend Sub OnLibraryLoaded(ByVal a As Object)
 
-        __n17d6747a2d2edae98b7cfff1().Items.AddRange(GetPlaylistController().etc().ToArray(GetType(ListViewItem))) ' add filemp3 listviewitem array to grid
+        GetFileListView().Items.AddRange(GetPlaylistController().GetItems().ToArray(GetType(ListViewItem))) ' add filemp3 listviewitem array to grid
 
         GetProgressBar().Visible = False
         Me.Cursor = Cursors.Arrow
@@ -96,7 +96,7 @@ Partial Public Class frmMainForm
         Try
             If a(1) > 0 Or a(2) Then
                 If a(2) Then
-                    GetStatusLabel2().Text = StringDecryptor.DecryptString(493809448) + AppGlobals._paths.ecy(1).ToString + StringDecryptor.DecryptString(493809474)
+                    GetStatusLabel2().Text = StringDecryptor.DecryptString(493809448) + AppGlobals._paths.FileLoadLimits(1).ToString + StringDecryptor.DecryptString(493809474)
                 Else
                     GetStatusLabel2().Text = a(1).ToString + StringDecryptor.DecryptString(493809528)
                 End If
@@ -114,10 +114,10 @@ Partial Public Class frmMainForm
         GetHelpMenuItem().Text = StringDecryptor.DecryptString(493784743)
         GetClickItem01().Text = StringDecryptor.DecryptString(493784743)
 
-        If AppGlobals._sharedState.dbq() > 0 Then
-            If MsgBox(AppGlobals._sharedState.dbq().ToString + StringDecryptor.DecryptString(493808802), MsgBoxStyle.YesNo, StringDecryptor.DecryptString(493808870)) = MsgBoxResult.Yes Then
-                AppGlobals._sharedState.dbt(AppGlobals._paths.edy() + StringDecryptor.DecryptString(493808671))
-                Utilities.RunAsAdministrator(AppGlobals._paths.edy() + StringDecryptor.DecryptString(493808671))
+        If AppGlobals._sharedState.GetCount() > 0 Then
+            If MsgBox(AppGlobals._sharedState.GetCount().ToString + StringDecryptor.DecryptString(493808802), MsgBoxStyle.YesNo, StringDecryptor.DecryptString(493808870)) = MsgBoxResult.Yes Then
+                AppGlobals._sharedState.SaveReport(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
+                Utilities.RunAsAdministrator(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
             End If
         End If
     End Sub
@@ -162,7 +162,7 @@ Partial Public Class frmMainForm
         End If
 
         Try
-            __n5a25098e2fc2ecd8900dfded().Text = li.SubItems(GetColumnHeaderTwelve().Index).Text
+            GetFilePathLabel().Text = li.SubItems(GetColumnHeaderTwelve().Index).Text
             ' Column twelve's text is the key used for tag reading, lyrics lookup and bst.
             Dim strArray As New TagEditor(li.SubItems(GetColumnHeaderTwelve().Index).Text)
 
@@ -240,14 +240,14 @@ Partial Public Class frmMainForm
         ' This requires the list itself to have focus; the Enter branch in OnListKeyDown runs the
         ' same steps without that check, so change both together.
         If GetPlayListView().Focused = True AndAlso GetPlayListView().FocusedItem IsNot Nothing AndAlso IsRowHeader(GetPlayListView().FocusedItem) = False Then
-            GetListControl().buf()
-            GetListControl().bst(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+            GetListControl().Stop()
+            GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
             GetTitleLabel().Text = StringDecryptor.DecryptString(493800101)
-            GetListControl().buc(0)
-            __nbd3bacb252a68e2583bc9594().Maximum = GetListControl().btw()
-            GetLabel01().Text = Utilities.FormatSeconds(GetListControl().btw(), StringDecryptor.DecryptString(493764554))
-            GetListControl().bsv(GetCommandSet().__n37bcab674ccf9ec35a5a05d3().Checked)
-            GetTagSourcePrimary().dhf(True)
+            GetListControl().Play(0)
+            GetTrackPositionBar().Maximum = GetListControl().GetLengthSeconds()
+            GetLabel01().Text = Utilities.FormatSeconds(GetListControl().GetLengthSeconds(), StringDecryptor.DecryptString(493764554))
+            GetListControl().SetLoop(GetCommandSet().GetLoopMenuItem().Checked)
+            GetTagSourcePrimary().SetPlaying(True)
         End If
     End Sub
 
@@ -261,30 +261,30 @@ Partial Public Class frmMainForm
                 e.Handled = True
             Case Keys.Enter
                 If GetPlayListView().FocusedItem IsNot Nothing AndAlso IsRowHeader(GetPlayListView().FocusedItem) = False Then
-                    GetListControl().buf()
-                    GetListControl().bst(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+                    GetListControl().Stop()
+                    GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
                     GetTitleLabel().Text = StringDecryptor.DecryptString(493800101)
-                    GetListControl().buc(0)
-                    __nbd3bacb252a68e2583bc9594().Maximum = GetListControl().btw()
-                    GetLabel01().Text = Utilities.FormatSeconds(GetListControl().btw(), StringDecryptor.DecryptString(493764554))
-                    GetListControl().bsv(GetCommandSet().__n37bcab674ccf9ec35a5a05d3().Checked)
-                    GetTagSourcePrimary().dhf(True)
+                    GetListControl().Play(0)
+                    GetTrackPositionBar().Maximum = GetListControl().GetLengthSeconds()
+                    GetLabel01().Text = Utilities.FormatSeconds(GetListControl().GetLengthSeconds(), StringDecryptor.DecryptString(493764554))
+                    GetListControl().SetLoop(GetCommandSet().GetLoopMenuItem().Checked)
+                    GetTagSourcePrimary().SetPlaying(True)
                 End If
             Case Keys.Escape
-                GetListControl().buf()
-                GetTagSourcePrimary().dhf(False)
+                GetListControl().Stop()
+                GetTagSourcePrimary().SetPlaying(False)
             Case Keys.Space
                 ' When dhe() is true, the first branch always exits, so the second branch is
                 ' reached only when dhe() is false and also needs btz() with bua() above zero;
                 ' otherwise Space does nothing.
-                If GetTagSourcePrimary().dhe() Then
-                    GetListControl().bue()
-                    GetTagSourcePrimary().dhf(False)
+                If GetTagSourcePrimary().IsPlaying() Then
+                    GetListControl().TogglePause()
+                    GetTagSourcePrimary().SetPlaying(False)
                     Exit Sub
                 End If
-                If GetListControl().btz() AndAlso GetListControl().bua() > 0 Then
-                    GetListControl().bue()
-                    GetTagSourcePrimary().dhf(True)
+                If GetListControl().IsPaused() AndAlso GetListControl().GetPositionSeconds() > 0 Then
+                    GetListControl().TogglePause()
+                    GetTagSourcePrimary().SetPlaying(True)
                     Exit Sub
                 End If
         End Select
@@ -354,7 +354,7 @@ Partial Public Class frmMainForm
 
     Friend Sub OnFolderBrowseCompleted(ByVal a As Object)
 
-        GetPlayListView().Items.AddRange(GetFileExplorer().GetTaggingListView().bzc().ToArray(GetType(ListViewItem))) ' add filemp3 listviewitem array to grid
+        GetPlayListView().Items.AddRange(GetFileExplorer().GetTaggingListView().GetItems().ToArray(GetType(ListViewItem))) ' add filemp3 listviewitem array to grid
 
         GetProgressBar().Visible = False
         Me.Cursor = Cursors.Arrow
@@ -363,7 +363,7 @@ Partial Public Class frmMainForm
             ' The path is saved only when files were loaded or a(2) is set.
             Settings.FifthText = GetFileExplorer().SelectedPath
             If a(2) Then
-                GetStatusLabel2().Text = StringDecryptor.DecryptString(493809448) + AppGlobals._paths.ecy(1).ToString + StringDecryptor.DecryptString(493809474)
+                GetStatusLabel2().Text = StringDecryptor.DecryptString(493809448) + AppGlobals._paths.FileLoadLimits(1).ToString + StringDecryptor.DecryptString(493809474)
             Else
                 GetStatusLabel2().Text = a(1).ToString + StringDecryptor.DecryptString(493809528)
             End If
@@ -389,10 +389,10 @@ Partial Public Class frmMainForm
 
         ' Unlike the other load handlers, this prompt also requires
         ' IsLoadingAllFilesInCurrentNode.
-        If GetFileExplorer().IsLoadingAllFilesInCurrentNode AndAlso AppGlobals._sharedState.dbq() > 0 AndAlso AppGlobals._sharedState.dbq() > 0 Then
-            If MsgBox(AppGlobals._sharedState.dbq().ToString + StringDecryptor.DecryptString(493808802), MsgBoxStyle.YesNo, StringDecryptor.DecryptString(493808870)) = MsgBoxResult.Yes Then
-                AppGlobals._sharedState.dbt(AppGlobals._paths.edy() + StringDecryptor.DecryptString(493808671))
-                Utilities.RunAsAdministrator(AppGlobals._paths.edy() + StringDecryptor.DecryptString(493808671))
+        If GetFileExplorer().IsLoadingAllFilesInCurrentNode AndAlso AppGlobals._sharedState.GetCount() > 0 AndAlso AppGlobals._sharedState.GetCount() > 0 Then
+            If MsgBox(AppGlobals._sharedState.GetCount().ToString + StringDecryptor.DecryptString(493808802), MsgBoxStyle.YesNo, StringDecryptor.DecryptString(493808870)) = MsgBoxResult.Yes Then
+                AppGlobals._sharedState.SaveReport(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
+                Utilities.RunAsAdministrator(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
             End If
         End If
 

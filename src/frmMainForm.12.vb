@@ -62,10 +62,10 @@ Partial Public Class frmMainForm
             ' This prompt runs after every load while the expired count is above zero, whatever
             ' the trial branch chose. On Yes, the renewal file is written first and the same path
             ' is then run elevated.
-            If AppGlobals._sharedState.GetExpiredCount() > 0 Then
-                myDatagridCount = AppGlobals._sharedState.GetExpiredCount()
+            If AppGlobals._sharedState.GetCount() > 0 Then
+                myDatagridCount = AppGlobals._sharedState.GetCount()
                 If MsgBox(myDatagridCount.ToString + StringDecryptor.DecryptString(493808802), MsgBoxStyle.YesNo, StringDecryptor.DecryptString(493808870)) = MsgBoxResult.Yes Then
-                    AppGlobals._sharedState.WriteRenewalFile(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
+                    AppGlobals._sharedState.SaveReport(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
                     Utilities.RunAsAdministrator(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
                 End If
             End If
@@ -92,11 +92,11 @@ Partial Public Class frmMainForm
                 GetStatusLabel2().Text = GetPlaylistController().GetLoadedCount().ToString + StringDecryptor.DecryptString(493809528)
             End If
 
-            If AppGlobals._sharedState.GetExpiredCount() > 0 Then
-                myDatagridCount = AppGlobals._sharedState.GetExpiredCount()
+            If AppGlobals._sharedState.GetCount() > 0 Then
+                myDatagridCount = AppGlobals._sharedState.GetCount()
 
                 If MsgBox(myDatagridCount.ToString + StringDecryptor.DecryptString(493808802), MsgBoxStyle.YesNo, StringDecryptor.DecryptString(493808870)) = MsgBoxResult.Yes Then
-                    AppGlobals._sharedState.WriteRenewalFile(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
+                    AppGlobals._sharedState.SaveReport(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
                     Utilities.RunAsAdministrator(AppGlobals._paths.GetDataFolder() + StringDecryptor.DecryptString(493808671))
                 End If
             End If

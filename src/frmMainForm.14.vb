@@ -304,7 +304,7 @@ Partial Public Class frmMainForm
 
         frm.ShowDialog()
 
-        If frm.FormResult = frmRenameFile.RenameResult.FileRenameResults Then
+        If frm.FormResult = frmRenameFile.NavigationResult.Forward Then
 
             Dim strNewFileName As String = frm.FileName
 
@@ -314,8 +314,8 @@ Partial Public Class frmMainForm
 
                 ' This check compares bss() with the bare file name, not the full path, and buf()
                 ' must run before MoveTo below.
-                If GetListControl().bss() = strName Then
-                    GetListControl().buf()
+                If GetListControl().GetFilePath() = strName Then
+                    GetListControl().Stop()
                 End If
 
                 Dim fiOrg As New FileInfo(strFilePath & "\" & strName)
@@ -590,13 +590,13 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        ' Only the first selected item is used, and columns two and three are passed to afp and
-        ' afr before afv is called.
+        ' Only the first selected item is used, and columns two and three are passed to the album lookup
+        ' (artist, album) before its window is shown.
         Dim lstItem As ListViewItem = GetPlayListView().SelectedItems.Item(0)
 
-        __nac6e02e48b65fecf83d6f5a0().afp(lstItem.SubItems(GetColumnHeaderTwo().Index).Text)
-        __nac6e02e48b65fecf83d6f5a0().afr(lstItem.SubItems(GetColumnHeaderThree().Index).Text)
-        __nac6e02e48b65fecf83d6f5a0().afv()
+        GetBrowser().SetArtistName(lstItem.SubItems(GetColumnHeaderTwo().Index).Text)
+        GetBrowser().SetAlbumTitle(lstItem.SubItems(GetColumnHeaderThree().Index).Text)
+        GetBrowser().RestoreFormState()
 
     End Sub
 

@@ -23,7 +23,7 @@ Partial Public Class frmMainForm
           End If
         End If
 
-        GetPlayerControl.LoadItems(GetPlayListView.SelectedItems)
+        GetPlayerControl.RecordSelection(GetPlayListView.SelectedItems)
         For Each lsiTrackToUpdate As ListViewItem In GetPlayListView.SelectedItems
 
           If row.SelectedTrack > 0 Then
@@ -80,7 +80,7 @@ Partial Public Class frmMainForm
           End If
           ' Update the processed status
           lsiTrackToUpdate.SubItems(GetColumnHeaderEleven.Index).Text = StringDecryptor.DecryptString(493761692)
-          AppGlobals.MainForm.GetPlayListView.Modified = True
+          AppGlobals.MainForm.GetPlayListView.SetModified(True)
         Next
 
         ' Update the picturebox with the album cover
@@ -150,7 +150,7 @@ Partial Public Class frmMainForm
           _isFiltered = True
           lsiTrackToUpdate.Checked = True
           _isFiltered = False
-          GetTagListView.Modified = True
+          GetTagListView.SetModified(True)
           GetSecondButton.Visible = True
           GetUncheckAllButton.Visible = True
         Next
@@ -185,7 +185,7 @@ Partial Public Class frmMainForm
   Private Sub AddSelectedTracks()
     ' Trial limit applies only when _appState is Nothing and the trial mode limits file loads; it
     ' is checked once on entry, against TrialLimits(1).
-    If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.TrialMode = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.GetTagListView.LoadedCount >= AppGlobals._paths.TrialLimits(1) Then
+    If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm.GetTagListView.FileCount >= AppGlobals._paths.FileLoadLimits(1) Then
       Return
     End If
     Dim intAddedCount As Integer = 0
@@ -271,7 +271,7 @@ Partial Public Class frmMainForm
         ' LoadedCount and intAddedCount rise only after a successful add; any other failure skips
         ' the track silently.
         GetTagListView.Items.Add(lsiNewTrack)
-        GetTagListView.LoadedCount = GetTagListView.LoadedCount + 1
+        GetTagListView.FileCount = GetTagListView.FileCount + 1
         intAddedCount += 1
       Catch ex As Exception
       End Try

@@ -279,29 +279,29 @@ GetOut:
 
     Private Sub TogglePlayback(sender As Object)
         ' A selection is required only to start playback. Pause and resume work without one.
-        If Not GetListControl().MediaplayerIsPlaying() Then
+        If Not GetListControl().IsPlaying() Then
             If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
         End If
         If GetTagSourcePrimary().IsPlaying() Then
-            GetListControl().MediaplayerTogglePause()
+            GetListControl().TogglePause()
             GetTagSourcePrimary().SetPlaying(False)
             Exit Sub
         End If
         ' Resumes only when paused with a file loaded. Otherwise the focused item is loaded fresh
         ' and started from position zero.
-        If GetListControl().MediaplayerIsPaused() AndAlso GetListControl().MediaplayerCurrentFileNumber() > 0 Then
-            GetListControl().MediaplayerTogglePause()
+        If GetListControl().IsPaused() AndAlso GetListControl().GetPositionSeconds() > 0 Then
+            GetListControl().TogglePause()
             GetTagSourcePrimary().SetPlaying(True)
             Exit Sub
         End If
-        GetListControl().MediaPlayerStop()
-        GetListControl().MediaPlayerAddTrack(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+        GetListControl().Stop()
+        GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
         GetTitleLabel().Text = StringDecryptor.DecryptString(493800101)
-        GetListControl().MediaPlayerTrackDuration(0)
+        GetListControl().Play(0)
         ' The position bar's range is the track length reported by the player.
-        GetTrackPositionBar().Maximum = GetListControl().MediaPlayerTrackLength()
-        GetLabel01().Text = Utilities.FormatSeconds(GetListControl().MediaPlayerTrackLength(), StringDecryptor.DecryptString(493764554))
-        GetListControl().MediaPlayerSetRepeat(GetCommandSet().GetRepeatMenuItem().Checked)
+        GetTrackPositionBar().Maximum = GetListControl().GetLengthSeconds()
+        GetLabel01().Text = Utilities.FormatSeconds(GetListControl().GetLengthSeconds(), StringDecryptor.DecryptString(493764554))
+        GetListControl().SetLoop(GetCommandSet().GetLoopMenuItem().Checked)
         GetTagSourcePrimary().SetPlaying(True)
         UpdateTrackDetails(GetPlayListView().FocusedItem)
     End Sub
@@ -309,8 +309,8 @@ GetOut:
     Private Sub StopPlayback(sender As Object)
         If (GetPlayListView().Items.Count = 0) Then Exit Sub
         ' A file number of zero means nothing is loaded, so there is nothing to stop.
-        If GetListControl().MediaplayerCurrentFileNumber() > 0 Then
-            GetListControl().MediaPlayerStop()
+        If GetListControl().GetPositionSeconds() > 0 Then
+            GetListControl().Stop()
             GetTagSourcePrimary().SetPlaying(False)
         End If
     End Sub
@@ -318,8 +318,8 @@ GetOut:
     Private Sub SelectPreviousItem(sender As Object)
 
         If (GetPlayListView().Items.Count = 0) Then Exit Sub
-        If GetListControl().MediaplayerCurrentFileNumber() > 0 Then
-            GetListControl().MediaPlayerStop()
+        If GetListControl().GetPositionSeconds() > 0 Then
+            GetListControl().Stop()
         End If
 
         Dim Index As Integer
@@ -358,16 +358,16 @@ GetOut:
         GetPlayListView().Focus()
         GetPlayListView().Items(Index).Selected = True
         GetPlayListView().Items(Index).Focused = True
-        GetListControl().MediaPlayerAddTrack(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
-        GetListControl().MediaPlayerTrackDuration(0)
+        GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+        GetListControl().Play(0)
         UpdateTrackDetails(GetPlayListView().FocusedItem)
     End Sub
 
     Private Sub SelectNextItem(sender As Object)
 
         If GetPlayListView().Items.Count = 0 Then Exit Sub
-        If GetListControl().MediaplayerCurrentFileNumber() > 0 Then
-            GetListControl().MediaPlayerStop()
+        If GetListControl().GetPositionSeconds() > 0 Then
+            GetListControl().Stop()
         End If
 
         Dim Index As Integer
@@ -400,8 +400,8 @@ GetOut:
         GetPlayListView().Focus()
         GetPlayListView().Items(Index).Selected = True
         GetPlayListView().Items(Index).Focused = True
-        GetListControl().MediaPlayerAddTrack(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
-        GetListControl().MediaPlayerTrackDuration(0)
+        GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+        GetListControl().Play(0)
         UpdateTrackDetails(GetPlayListView().FocusedItem)
 
     End Sub

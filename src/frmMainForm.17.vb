@@ -2,14 +2,14 @@ Partial Public Class frmMainForm
     Inherits Form
 
     ''' <summary>
-    ''' Resets the tag display. When clearSources is True it also empties the list control and marks
-    ''' the primary tag source as not loaded. The labels and preview image are blanked either way,
+    ''' Resets the tag display. When clearSources is True it also stops the tagging player and shows
+    ''' its play button as stopped. The labels and preview image are blanked either way,
     ''' so False keeps the loaded sources and clears only what is shown.
     ''' </summary>
     Private Sub ClearTagFields(ByVal clearSources As Boolean)
         If clearSources Then
-            GetListControl().ClearItems()
-            GetTagSourcePrimary().SetLoaded(False)
+            GetListControl().Stop()
+            GetTagSourcePrimary().SetPlaying(False)
         End If
 
         GetTitleLabel().Text = String.Empty

@@ -28,47 +28,47 @@ Partial Public Class frmMainForm
     ''' Slider N drives band N-1; slider 11 drives the preamp instead of a band.
     ''' </summary>
     Private Sub OnTrackBar1Scroll(ByVal a As System.Windows.Forms.TrackBar)
-        Me.GetListControl().SetBand0Gain(Me.GetCommandSet().GetBand0Value())
+        Me.GetListControl().SetBand0Gain(Me.GetCommandSet().GetBand1Value())
     End Sub
 
     Private Sub OnTrackBar2Scroll(ByVal a As System.Windows.Forms.TrackBar)
-        Me.GetListControl().SetBand1Gain(Me.GetCommandSet().GetBand1Value())
+        Me.GetListControl().SetBand1Gain(Me.GetCommandSet().GetBand2Value())
     End Sub
 
     Private Sub OnTrackBar3Scroll(ByVal a As System.Windows.Forms.TrackBar)
-        Me.GetListControl().SetBand2Gain(Me.GetCommandSet().GetBand2Value())
+        Me.GetListControl().SetBand2Gain(Me.GetCommandSet().GetBand3Value())
     End Sub
 
     Private Sub OnTrackBar4Scroll(ByVal a As System.Windows.Forms.TrackBar)
-        Me.GetListControl().SetBand3Gain(Me.GetCommandSet().GetBand3Value())
+        Me.GetListControl().SetBand3Gain(Me.GetCommandSet().GetBand4Value())
     End Sub
 
     Private Sub OnTrackBar5Scroll(ByVal a As System.Windows.Forms.TrackBar)
-        Me.GetListControl().SetBand4Gain(Me.GetCommandSet().GetBand4Value())
+        Me.GetListControl().SetBand4Gain(Me.GetCommandSet().GetBand5Value())
     End Sub
 
     Private Sub OnTrackBar6Scroll(ByVal a As System.Windows.Forms.TrackBar)
-        Me.GetListControl().SetBand5Gain(Me.GetCommandSet().GetBand5Value())
+        Me.GetListControl().SetBand5Gain(Me.GetCommandSet().GetBand6Value())
     End Sub
 
     Private Sub OnTrackBar7Scroll(ByVal a As System.Windows.Forms.TrackBar)
-        Me.GetListControl().SetBand6Gain(Me.GetCommandSet().GetBand6Value())
+        Me.GetListControl().SetBand6Gain(Me.GetCommandSet().GetBand7Value())
     End Sub
 
     Private Sub OnTrackBar8Scroll(ByVal a As System.Windows.Forms.TrackBar)
-        Me.GetListControl().SetBand7Gain(Me.GetCommandSet().GetBand7Value())
+        Me.GetListControl().SetBand7Gain(Me.GetCommandSet().GetBand8Value())
     End Sub
 
     Private Sub OnTrackBar9Scroll(ByVal a As System.Windows.Forms.TrackBar)
-        Me.GetListControl().SetBand8Gain(Me.GetCommandSet().GetBand8Value())
+        Me.GetListControl().SetBand8Gain(Me.GetCommandSet().GetBand9Value())
     End Sub
 
     Private Sub OnTrackBar10Scroll(ByVal a As System.Windows.Forms.TrackBar)
-        Me.GetListControl().SetBand9Gain(Me.GetCommandSet().GetBand9Value())
+        Me.GetListControl().SetBand9Gain(Me.GetCommandSet().GetBand10Value())
     End Sub
 
     Private Sub OnTrackBar11Scroll(ByVal a As System.Windows.Forms.TrackBar)
-        Me.GetListControl().SetPreamp(Me.GetCommandSet().GetPreampValue())
+        Me.GetListControl().SetPreamp(Me.GetCommandSet().GetMasterGain())
     End Sub
 
     Private Sub UpdateStatusOnCheck(ByVal a As System.Object, ByVal e As System.EventArgs)
@@ -324,7 +324,7 @@ Partial Public Class frmMainForm
         End If
     End Sub
 
-    Private Sub ResetCursor(ByVal a As Integer)
+    Private Sub RestoreDefaultCursor(ByVal a As Integer)
         ' DoEvents lets the cursor change take effect straight away.
         Me.Cursor = Cursors.Arrow
         Application.DoEvents()

@@ -18,12 +18,12 @@ Partial Public Class frmMainForm
         ' The button's own text is the connection state: this value means disconnected and leads
         ' to a load, and any other value leads to a disconnect. The same value is written back on
         ' disconnect, so both texts must stay in step.
-        If DropDownButton02.Text = StringDecryptor.DecryptString(493802833) Then
+        If GetDropDownButton02().Text = StringDecryptor.DecryptString(493802833) Then
 
             Me.Cursor = Cursors.WaitCursor
 
             'exibe mensagem de conexao em curso
-            StatusLabel2.Text = StringDecryptor.DecryptString(493811804)
+            GetStatusLabel2().Text = StringDecryptor.DecryptString(493811804)
             Application.DoEvents()
 
             'cria a instancia do membro
@@ -54,20 +54,20 @@ Partial Public Class frmMainForm
                                          StringDecryptor.DecryptString(493782592), _
                                          StringDecryptor.DecryptString(493782568))) Then
 
-                dgvAudioLibrary.DataSource = Nothing
+                _audioLibraryDataGridView.DataSource = Nothing
 
             Else
 
                 'carrega o combo de filtros por gêneros 
                 For Each row As DataRow In datasetGenreTypes.Tables(0).Rows
                     ' Column 1 of each genre row becomes the filter entry.
-                    With FilterComboBox.Items
+                    With _audioLibraryLocationsComboBox.Items
                         .Add(row.Item(1))
                     End With
                 Next
 
                 'seleciona o primeiro item de filtro por gênero
-                FilterComboBox.SelectedIndex = 0
+                _audioLibraryLocationsComboBox.SelectedIndex = 0
 
                 datasetGenreTypes.Dispose()
                 datasetGenreTypes = Nothing
@@ -77,41 +77,41 @@ Partial Public Class frmMainForm
             'remove os itens da grade se houver
             Try
                 ' A failure while clearing is ignored so that loading the items can go on.
-                AudioLibrary02.Clear()
+                GetAudioLibrary02().Clear()
             Catch exErrorOnClearDataSource As Exception
             End Try
 
             'Carrega os itens
             Dim sucess As Boolean
-            sucess = _library.FillDataSet(AudioLibrary02, _
+            sucess = _library.FillDataSet(GetAudioLibrary02(), _
                                           StringDecryptor.DecryptString(493812124), _
                                           StringDecryptor.DecryptString(493768519))
 
             If sucess = False Then
 
                 'remove a associação dos dados
-                dgvAudioLibrary.DataSource = Nothing
+                _audioLibraryDataGridView.DataSource = Nothing
 
             Else
 
 
-                tsmstBarProgress.Visible = True
+                _audioLibraryGridPanel.Visible = True
                 Application.DoEvents()
 
-                ' The grid shows the table through BindingSource02, so the search filter applies
+                ' The grid shows the table through the binding source, so the search filter applies
                 ' to it.
-                dgvAudioLibrary.DataSource = BindingSource02
+                _audioLibraryDataGridView.DataSource = GetBindingSource02()
 
                 'Exibe a quantidade de audio items
-                StatusLabel2.Text = CType(AudioLibrary02.GetTableCollection()(0) _
+                GetStatusLabel2().Text = CType(GetAudioLibrary02().GetTableCollection()(0) _
                                                            .Rows.Count, String) & StringDecryptor.DecryptString(493812180)
 
                 'habilita a desconexões
-                DropDownButton02.Text = StringDecryptor.DecryptString(493771567)
-                DropDownButton02.Image = UiResources.GetBitmap11()
-                DropDownButton03.Visible = True
-                DropDownButton04.Visible = True
-                DropDownButton05.Visible = True
+                GetDropDownButton02().Text = StringDecryptor.DecryptString(493771567)
+                GetDropDownButton02().Image = UiResources.GetBitmap11()
+                GetDropDownButton03().Visible = True
+                _audioLibraryRemoveButton.Visible = True
+                _audioLibraryPlaylistAddButton.Visible = True
 
             End If
 
@@ -126,23 +126,23 @@ Partial Public Class frmMainForm
 
             Try
                 _library.CloseConnection()
-                dgvAudioLibrary.DataSource = Nothing
+                _audioLibraryDataGridView.DataSource = Nothing
 
-                StatusLabel2.Text = StringDecryptor.DecryptString(493812174)
+                GetStatusLabel2().Text = StringDecryptor.DecryptString(493812174)
 
-                DropDownButton02.Text = StringDecryptor.DecryptString(493802833)
-                DropDownButton02.Image = UiResources.GetBitmap2()
-                DropDownButton03.Visible = False
-                DropDownButton04.Visible = False
-                DropDownButton05.Visible = False
-                tsmstBarProgress.Visible = False
+                GetDropDownButton02().Text = StringDecryptor.DecryptString(493802833)
+                GetDropDownButton02().Image = UiResources.GetBitmap2()
+                GetDropDownButton03().Visible = False
+                _audioLibraryRemoveButton.Visible = False
+                _audioLibraryPlaylistAddButton.Visible = False
+                _audioLibraryGridPanel.Visible = False
             Catch ex As Exception
                 MsgBox(ex.Message)
                 End
             Finally
                 ' Finally clears the items and drops the library reference even when closing
                 ' fails.
-                AudioLibrary02.Clear()
+                GetAudioLibrary02().Clear()
                 ' A disconnected form keeps _library as Nothing until the next load creates it
                 ' again.
                 _library = Nothing
@@ -156,7 +156,7 @@ Partial Public Class frmMainForm
     Private Sub OnEditSelectedClick(ByVal sender As System.Object, _
                                     ByVal e As System.EventArgs)
 
-        If (IsDataGridViewSelection(dgvAudioLibrary)) Then
+        If (IsDataGridViewSelection(_audioLibraryDataGridView)) Then
             RemoveSelectedFromLibrary()
         End If
 
@@ -166,7 +166,7 @@ Partial Public Class frmMainForm
     Private Sub OnSaveSelectedClick(ByVal sender As System.Object, _
                                     ByVal e As System.EventArgs)
 
-        If (IsDataGridViewSelection(dgvAudioLibrary)) Then
+        If (IsDataGridViewSelection(_audioLibraryDataGridView)) Then
             FillListViewFromSelection()
         End If
 
@@ -225,8 +225,8 @@ Partial Public Class frmMainForm
     Friend Sub SetProgressMaximum3(ByVal limit As Integer)
 
         ' The bar is shown and its limit set before any progress value is sent.
-        ProgressBar.Visible = True
-        ProgressBar.Maximum = limit
+        GetProgressBar().Visible = True
+        GetProgressBar().Maximum = limit
 
     End Sub
 
@@ -251,8 +251,8 @@ Partial Public Class frmMainForm
         ' Value must lie between Minimum and Maximum, so SetProgressMaximum3 has to run before the
         ' first progress report arrives. state(0) and state(1) are the progress and status items
         ' packed by ReportProgressStatus.
-        ProgressBar.Value = CInt(state(0))
-        StatusLabel2.Text = StringDecryptor.DecryptString(493809464) & state(1)
+        GetProgressBar().Value = CInt(state(0))
+        GetStatusLabel2().Text = StringDecryptor.DecryptString(493809464) & state(1)
 
     End Sub
 
@@ -264,44 +264,44 @@ Partial Public Class frmMainForm
 
     Friend Sub RefreshLibraryView(ByVal updateLibrary As Boolean)
 
-        ProgressBar.Visible = False
+        GetProgressBar().Visible = False
 
         ' The grid is reloaded only when the importer inserted at least one item. Otherwise the
         ' current rows stay bound.
-        If LibraryImporter.CountInsertedItems() > 0 Then
-            StatusLabel2.Text = StringDecryptor.DecryptString(493812030)
+        If _audioLibraryLoader.RecordedCount() > 0 Then
+            GetStatusLabel2().Text = StringDecryptor.DecryptString(493812030)
             Application.DoEvents()
 
-            _library.FillDataSet(AudioLibrary02, _
+            _library.FillDataSet(GetAudioLibrary02(), _
                                  StringDecryptor.DecryptString(493812192), _
                                  StringDecryptor.DecryptString(493768519))
 
-            StatusLabel2.Text = LibraryImporter.CountInsertedItems().ToString() & StringDecryptor.DecryptString(493812050)
+            GetStatusLabel2().Text = _audioLibraryLoader.RecordedCount().ToString() & StringDecryptor.DecryptString(493812050)
         Else
-            StatusLabel2.Text = StringDecryptor.DecryptString(493812045)
+            GetStatusLabel2().Text = StringDecryptor.DecryptString(493812045)
         End If
 
-        tsmstBarProgress.Visible = True
+        _audioLibraryGridPanel.Visible = True
         Application.DoEvents()
 
-        dgvAudioLibrary.DataSource = BindingSource02
+        _audioLibraryDataGridView.DataSource = GetBindingSource02()
         Me.Cursor = Cursors.Arrow
-        dgvAudioLibrary.Cursor = Cursors.Arrow
+        _audioLibraryDataGridView.Cursor = Cursors.Arrow
 
-        DropDownButton02.Text = StringDecryptor.DecryptString(493771567)
-        DropDownButton02.Image = UiResources.GetBitmap11()
+        GetDropDownButton02().Text = StringDecryptor.DecryptString(493771567)
+        GetDropDownButton02().Image = UiResources.GetBitmap11()
 
         ' The button text is changed only when it holds this one value, and any other text is
         ' kept.
-        If DropDownButton03.Text = StringDecryptor.DecryptString(493770153) Then
-            DropDownButton03.Text = StringDecryptor.DecryptString(493770564)
+        If GetDropDownButton03().Text = StringDecryptor.DecryptString(493770153) Then
+            GetDropDownButton03().Text = StringDecryptor.DecryptString(493770564)
         End If
 
         Try
             ' The importer is disposed only after CountInsertedItems has been read for the last
             ' time. A dispose failure is ignored so the view still finishes refreshing.
-            LibraryImporter.Dispose()
-            LibraryImporter = Nothing
+            _audioLibraryLoader.Dispose()
+            _audioLibraryLoader = Nothing
         Catch exErrorOnDisposeAudioLibraryManager As Exception
 
         End Try
@@ -314,17 +314,17 @@ Partial Public Class frmMainForm
                                     ByVal e As System.EventArgs)
 
         ' Len returns 0 for Nothing as well as for an empty string.
-        If Len(txtSearch.Text) > 0 Then
-            ApplyFolderFilter(txtSearch.Text)
+        If Len(_audioLibraryFindTextBox.Text) > 0 Then
+            ApplyFolderFilter(_audioLibraryFindTextBox.Text)
         Else
             ' With empty search text, the binding filter is cleared before ApplyFolderFilter runs
             ' with an empty string.
-            BindingSource02.Filter = String.Empty
+            GetBindingSource02().Filter = String.Empty
             ApplyFolderFilter(String.Empty)
         End If
 
         ' List.Count counts only the rows that pass the current filter.
-        StatusLabel2.Text = BindingSource02.List.Count.ToString() & StringDecryptor.DecryptString(493813393)
+        GetStatusLabel2().Text = GetBindingSource02().List.Count.ToString() & StringDecryptor.DecryptString(493813393)
 
     End Sub
 
@@ -332,38 +332,38 @@ Partial Public Class frmMainForm
                                     ByVal e As System.EventArgs)
         ' Every column filter choice reapplies the current search text, so the filter follows the
         ' new column selection.
-        ApplyFolderFilter(txtSearch.Text)
+        ApplyFolderFilter(_audioLibraryFindTextBox.Text)
     End Sub
 
     Private Sub OnFilterAlbumClick(ByVal sender As System.Object, _
                                    ByVal e As System.EventArgs)
-        ApplyFolderFilter(txtSearch.Text)
+        ApplyFolderFilter(_audioLibraryFindTextBox.Text)
     End Sub
 
     Private Sub OnFilterGenreClick(ByVal sender As System.Object, _
                                    ByVal e As System.EventArgs)
-        ApplyFolderFilter(txtSearch.Text)
+        ApplyFolderFilter(_audioLibraryFindTextBox.Text)
     End Sub
 
     Private Sub OnFilterYearClick(ByVal sender As System.Object, _
                                   ByVal e As System.EventArgs)
-        ApplyFolderFilter(txtSearch.Text)
+        ApplyFolderFilter(_audioLibraryFindTextBox.Text)
     End Sub
 
     Private Sub OnFilterTitleClick(ByVal sender As System.Object, _
                                    ByVal e As System.EventArgs)
-        ApplyFolderFilter(txtSearch.Text)
+        ApplyFolderFilter(_audioLibraryFindTextBox.Text)
     End Sub
 
     Private Sub OnFilterFolderClick(ByVal sender As System.Object, _
                                     ByVal e As System.EventArgs)
-        ApplyFolderFilter(txtSearch.Text)
+        ApplyFolderFilter(_audioLibraryFindTextBox.Text)
     End Sub
 
     Private Sub OnClearSearchClick(ByVal sender As System.Object, _
                                    ByVal e As System.EventArgs)
-        txtSearch.Text = String.Empty
-        txtSearch.Focus()
+        _audioLibraryFindTextBox.Text = String.Empty
+        _audioLibraryFindTextBox.Focus()
     End Sub
 
     Private Sub OnRefreshClick(ByVal sender As System.Object, _
@@ -389,20 +389,20 @@ Partial Public Class frmMainForm
 
         'inicializa a pasta root
         If _currentTitle Is String.Empty Then
-            FolderBrowser.RootFolder = Environment.SpecialFolder.MyComputer
+            GetFolderBrowser().RootFolder = Environment.SpecialFolder.MyComputer
         Else
-            FolderBrowser.SelectedPath = _currentTitle
+            GetFolderBrowser().SelectedPath = _currentTitle
         End If
 
         Dim result As System.Windows.Forms.DialogResult
 
         'exibe a caixa de dialogo
-        result = FolderBrowser.ShowDialog()
+        result = GetFolderBrowser().ShowDialog()
 
         If result = DialogResult.OK Then
 
             'retorna caminho selecionado
-            _currentTitle = FolderBrowser.SelectedPath
+            _currentTitle = GetFolderBrowser().SelectedPath
 
             audioDirectory = _currentTitle
 
@@ -412,10 +412,10 @@ Partial Public Class frmMainForm
 
             ' SelectedRows is walked from the end, so the transfer list holds the rows in reverse
             ' collection order.
-            For Index As Integer = dgvAudioLibrary.SelectedRows.Count - 1 To 0 Step -1
+            For Index As Integer = _audioLibraryDataGridView.SelectedRows.Count - 1 To 0 Step -1
 
                 Dim gridRow As DataGridViewRow
-                gridRow = dgvAudioLibrary.SelectedRows(Index)
+                gridRow = _audioLibraryDataGridView.SelectedRows(Index)
 
                 Dim audioItem As FileTransfer.TransferItem
                 audioItem = New FileTransfer.TransferItem()
@@ -436,11 +436,11 @@ Partial Public Class frmMainForm
 
             Me.Cursor = Cursors.Arrow
 
-            ' Each action creates a new FileTransfer, which replaces the one held in ListEditor.
-            ListEditor = New FileTransfer()
-            ListEditor.SetFolder(audioDirectory)
-            ListEditor.SetItems(selectedRows)
-            ListEditor.MoveFiles()
+            ' Each action creates a new FileTransfer, which replaces the one held in GetListEditor().
+            SetListEditor(New FileTransfer())
+            GetListEditor().SetFolder(audioDirectory)
+            GetListEditor().SetItems(selectedRows)
+            GetListEditor().MoveFiles()
 
         End If
     End Sub
@@ -452,29 +452,29 @@ Partial Public Class frmMainForm
 
         'inicializa a pasta root
         If _currentTitle Is String.Empty Then
-            FolderBrowser.RootFolder = Environment.SpecialFolder.MyComputer
+            GetFolderBrowser().RootFolder = Environment.SpecialFolder.MyComputer
         Else
-            FolderBrowser.SelectedPath = _currentTitle
+            GetFolderBrowser().SelectedPath = _currentTitle
         End If
 
 
         Dim result As System.Windows.Forms.DialogResult
 
-        result = FolderBrowser.ShowDialog()
+        result = GetFolderBrowser().ShowDialog()
 
         If result = DialogResult.OK Then
 
-            _currentTitle = FolderBrowser.SelectedPath
+            _currentTitle = GetFolderBrowser().SelectedPath
             audioDirectory = _currentTitle
 
             Dim selectedRows As New List(Of FileTransfer.TransferItem)
 
             Me.Cursor = Cursors.WaitCursor
 
-            For Index As Integer = dgvAudioLibrary.SelectedRows.Count - 1 To 0 Step -1
+            For Index As Integer = _audioLibraryDataGridView.SelectedRows.Count - 1 To 0 Step -1
 
                 Dim gridRow As DataGridViewRow
-                gridRow = dgvAudioLibrary.SelectedRows(Index)
+                gridRow = _audioLibraryDataGridView.SelectedRows(Index)
 
                 Dim audioItem As FileTransfer.TransferItem
                 audioItem = New FileTransfer.TransferItem()
@@ -493,19 +493,19 @@ Partial Public Class frmMainForm
             Dim lastRowFromGrid As String = String.Empty
 
             ' This needs at least one selected row. With none, the index is -1 and Item throws.
-            Dim lastRowSelectedFromGrid As Integer = dgvAudioLibrary.SelectedRows.Count - 1
+            Dim lastRowSelectedFromGrid As Integer = _audioLibraryDataGridView.SelectedRows.Count - 1
 
             ' Prefixing String.Empty turns a Nothing cell value into an empty string, so Length
             ' can be read safely.
-            lastRowFromGrid = String.Empty & dgvAudioLibrary.SelectedRows.Item(lastRowSelectedFromGrid).Cells(StringDecryptor.DecryptString(493802125)).Value
+            lastRowFromGrid = String.Empty & _audioLibraryDataGridView.SelectedRows.Item(lastRowSelectedFromGrid).Cells(StringDecryptor.DecryptString(493802125)).Value
 
             If lastRowFromGrid.Length > 0 Then
-                ListEditor = New FileTransfer()
+                SetListEditor(New FileTransfer())
                 ' The target folder is the chosen directory joined to the last selected row's
                 ' value.
-                ListEditor.SetFolder(audioDirectory & StringDecryptor.DecryptString(493748849) & lastRowFromGrid)
-                ListEditor.SetItems(selectedRows)
-                ListEditor.MoveFiles()
+                GetListEditor().SetFolder(audioDirectory & StringDecryptor.DecryptString(493748849) & lastRowFromGrid)
+                GetListEditor().SetItems(selectedRows)
+                GetListEditor().MoveFiles()
             Else
                 MsgBox(StringDecryptor.DecryptString(493813382))
             End If
@@ -520,28 +520,28 @@ Partial Public Class frmMainForm
 
         'inicializa a pasta root
         If _currentTitle Is String.Empty Then
-            FolderBrowser.RootFolder = Environment.SpecialFolder.MyComputer
+            GetFolderBrowser().RootFolder = Environment.SpecialFolder.MyComputer
         Else
-            FolderBrowser.SelectedPath = _currentTitle
+            GetFolderBrowser().SelectedPath = _currentTitle
         End If
 
 
         Dim result As System.Windows.Forms.DialogResult
 
-        result = FolderBrowser.ShowDialog()
+        result = GetFolderBrowser().ShowDialog()
 
         If result = DialogResult.OK Then
 
-            _currentTitle = FolderBrowser.SelectedPath
+            _currentTitle = GetFolderBrowser().SelectedPath
             audioDirectory = _currentTitle
             Dim selectedRows As New List(Of FileTransfer.TransferItem)
 
             Me.Cursor = Cursors.WaitCursor
 
-            For Index As Integer = dgvAudioLibrary.SelectedRows.Count - 1 To 0 Step -1
+            For Index As Integer = _audioLibraryDataGridView.SelectedRows.Count - 1 To 0 Step -1
 
                 Dim gridRow As DataGridViewRow
-                gridRow = dgvAudioLibrary.SelectedRows(Index)
+                gridRow = _audioLibraryDataGridView.SelectedRows(Index)
 
                 Dim audioItem As FileTransfer.TransferItem
                 audioItem = New FileTransfer.TransferItem()
@@ -566,19 +566,19 @@ Partial Public Class frmMainForm
             Dim lastDisplayName As String = String.Empty
             Dim lastComment As String = String.Empty
 
-            Dim lastRowSelectedFromGrid As Integer = dgvAudioLibrary.SelectedRows.Count - 1
+            Dim lastRowSelectedFromGrid As Integer = _audioLibraryDataGridView.SelectedRows.Count - 1
 
-            lastDisplayName = String.Empty & dgvAudioLibrary.SelectedRows.Item(lastRowSelectedFromGrid).Cells(StringDecryptor.DecryptString(493802125)).Value
-            lastComment = String.Empty & dgvAudioLibrary.SelectedRows.Item(lastRowSelectedFromGrid).Cells(StringDecryptor.DecryptString(493802152)).Value
+            lastDisplayName = String.Empty & _audioLibraryDataGridView.SelectedRows.Item(lastRowSelectedFromGrid).Cells(StringDecryptor.DecryptString(493802125)).Value
+            lastComment = String.Empty & _audioLibraryDataGridView.SelectedRows.Item(lastRowSelectedFromGrid).Cells(StringDecryptor.DecryptString(493802152)).Value
 
             ' Tags are applied only when both the last row's display name and its comment are
             ' non-empty. And evaluates both sides.
             If lastDisplayName.Length > 0 And lastComment.Length > 0 Then
-                ListEditor = New FileTransfer()
-                ListEditor.SetFolder(audioDirectory)
-                ListEditor.SetItems(selectedRows)
+                SetListEditor(New FileTransfer())
+                GetListEditor().SetFolder(audioDirectory)
+                GetListEditor().SetItems(selectedRows)
                 ' This handler writes tags to the selected files instead of moving them.
-                ListEditor.ApplyTags()
+                GetListEditor().ApplyTags()
             Else
                 MsgBox(StringDecryptor.DecryptString(493813265))
             End If
@@ -590,11 +590,11 @@ Partial Public Class frmMainForm
     Private Sub OnRowSelectionChanged(ByVal sender As Object, _
                                       ByVal e As System.EventArgs)
 
-        If IsDataGridViewSelection(dgvAudioLibrary) Then
-            Dim lastRowSelectedFromGrid As Integer = dgvAudioLibrary.SelectedRows.Count - 1
+        If IsDataGridViewSelection(_audioLibraryDataGridView) Then
+            Dim lastRowSelectedFromGrid As Integer = _audioLibraryDataGridView.SelectedRows.Count - 1
             ' This keeps the last entry of SelectedRows, the same row the import handlers read as
             ' the last selection.
-            _currentLibraryRow = dgvAudioLibrary.SelectedRows(lastRowSelectedFromGrid)
+            _currentLibraryRow = _audioLibraryDataGridView.SelectedRows(lastRowSelectedFromGrid)
         End If
 
     End Sub

@@ -84,7 +84,7 @@ Partial Public Class frmMainForm
 				Dim lngAffectedCt As Integer = -1
 				' efields(5) gives six entries, indexes 0 to 5, one per column set below; adding a
 				' column means raising the bound.
-				Dim efields(5) As LibraryStore.QueryParameter
+				Dim efields(5) As SqliteDatabase.ColumnValue
 
 				efields(0).ColumnName = StringTable.DecryptString(493759477)
 				efields(0).Value = strArtist
@@ -145,7 +145,7 @@ Partial Public Class frmMainForm
 	End Sub
 
 	Private Sub OnRefreshClick()
-		GetFolderView().RefreshView()
+		GetFolderView().GetRefreshButton().PerformClick()
 	End Sub
 
 	''' <summary>
@@ -162,17 +162,17 @@ Partial Public Class frmMainForm
 			strFilter = String.Empty
 
 			If GetFilterOption1().Checked Then
-				strFilter = StringTable.DecryptString(493813752) & TextFormatter.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
+				strFilter = StringTable.DecryptString(493813752) & Utilities.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
 			ElseIf GetFilterOption2().Checked Then
-				strFilter = StringTable.DecryptString(493813532) & TextFormatter.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
+				strFilter = StringTable.DecryptString(493813532) & Utilities.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
 			ElseIf GetFilterOption3().Checked Then
-				strFilter = StringTable.DecryptString(493813559) & TextFormatter.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
+				strFilter = StringTable.DecryptString(493813559) & Utilities.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
 			ElseIf GetFilterOption4().Checked Then
-				strFilter = StringTable.DecryptString(493813547) & TextFormatter.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
+				strFilter = StringTable.DecryptString(493813547) & Utilities.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
 			ElseIf GetFilterOption5().Checked Then
-				strFilter = StringTable.DecryptString(493813599) & TextFormatter.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
+				strFilter = StringTable.DecryptString(493813599) & Utilities.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
 			ElseIf GetFilterOption6().Checked Then
-				strFilter = StringTable.DecryptString(493813619) & TextFormatter.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
+				strFilter = StringTable.DecryptString(493813619) & Utilities.ReplaceEscapes(strFolder) & StringTable.DecryptString(493813525)
 			End If
 
 			GetBindingSource02().Filter = strFilter
@@ -299,10 +299,10 @@ Partial Public Class frmMainForm
 		For Each lrow As DataGridViewRow In GetSearchResultsGrid().SelectedRows
 
 
-			Dim efields() As LibraryStore.QueryParameter = Nothing
+			Dim efields() As SqliteDatabase.ColumnValue = Nothing
 
 			' One entry, index 0: each selected row only gets this flag column set to True.
-			efields = New LibraryStore.QueryParameter(0) {}
+			efields = New SqliteDatabase.ColumnValue(0) {}
 			efields(0).ColumnName = StringTable.DecryptString(493813074)
 			efields(0).Value = True
 
@@ -351,7 +351,7 @@ Partial Public Class frmMainForm
 			lstItem.Text = CStr(activeRow.Cells(StringTable.DecryptString(493800808)).Value)
 
 			lstItem.SubItems.Add(StringTable.DecryptString(493757798))
-			lstItem.SubItems.Add(TextFormatter.GetFileNameFromPath(CStr(activeRow.Cells(StringTable.DecryptString(493800808)).Value)))
+			lstItem.SubItems.Add(Utilities.GetFileNameFromPath(CStr(activeRow.Cells(StringTable.DecryptString(493800808)).Value)))
 
 			lstItem.SubItems.Add(String.Empty & activeRow.Cells(StringTable.DecryptString(493802125)).Value) 'Artist
 			lstItem.SubItems.Add(String.Empty & activeRow.Cells(StringTable.DecryptString(493802152)).Value) 'Album
@@ -450,7 +450,7 @@ Partial Public Class frmMainForm
 		lfrmEditTagMulti.Year = String.Empty & GetSearchResultsGrid().SelectedRows(intLastItemInList).Cells(StringTable.DecryptString(493802028)).Value
 		lfrmEditTagMulti.V1Genre = String.Empty & GetSearchResultsGrid().SelectedRows(intLastItemInList).Cells(StringTable.DecryptString(493802057)).Value
 		lfrmEditTagMulti.V2Genre = String.Empty & GetSearchResultsGrid().SelectedRows(intLastItemInList).Cells(StringTable.DecryptString(493802085)).Value
-		lfrmEditTagMulti.ParentFolder = TextFormatter.GetLastPathSegment(TextFormatter.GetDirectoryPath(CStr(GetSearchResultsGrid().SelectedRows(intLastItemInList).Cells(StringTable.DecryptString(493800808)).Value)))
+		lfrmEditTagMulti.ParentFolder = Utilities.GetLastPathSegment(Utilities.GetDirectoryPath(CStr(GetSearchResultsGrid().SelectedRows(intLastItemInList).Cells(StringTable.DecryptString(493800808)).Value)))
 
 		lfrmEditTagMulti.ShowDialog()
 
@@ -504,7 +504,7 @@ Partial Public Class frmMainForm
 
 
 				Dim lngAffectedCt As Integer = -1
-				Dim efields(5) As LibraryStore.QueryParameter
+				Dim efields(5) As SqliteDatabase.ColumnValue
 
 				efields(0).ColumnName = StringTable.DecryptString(493759477)
 				efields(0).Value = lfrmEditTagMulti.Artist

@@ -503,7 +503,7 @@ Partial Public Class frmMainForm
 
 			' Start playing the selected track.
 			If LoadTagsForItem(GetFileList().Items(_selectedIndex)) Then
-				GetTagSourceSecondary().PlayPause(True)
+				GetTagSourceSecondary().SetPlaying(True)
 			End If
 
 		End If
@@ -554,7 +554,7 @@ Partial Public Class frmMainForm
 				_selectedIndex = _selectedIndex + 1
 
 				If LoadTagsForItem(GetFileList().Items(_selectedIndex)) Then
-					GetTagSourceSecondary().PlayPause(True)
+					GetTagSourceSecondary().SetPlaying(True)
 				End If
 			Else
 				GetStatusLabel2().Text = StringDecryptor.DecryptString(493814287)
@@ -587,50 +587,50 @@ Partial Public Class frmMainForm
 	''' The slider argument is ignored; each band handler reads its gain from GetTagCommandSet.
 	''' </summary>
 	Private Sub OnSliderOneChanged(ByVal x As System.Windows.Forms.TrackBar)
-		GetSearchControl().SetBand0Gain(GetTagCommandSet().GetBand0Gain())
+		GetSearchControl().SetBand0Gain(GetTagCommandSet().GetBand1Value())
 	End Sub
 
 	Private Sub OnSliderTwoChanged(ByVal x As System.Windows.Forms.TrackBar)
-		GetSearchControl().SetBand1Gain(GetTagCommandSet().GetBand1Gain())
+		GetSearchControl().SetBand1Gain(GetTagCommandSet().GetBand2Value())
 	End Sub
 
 	Private Sub OnSliderThreeChanged(ByVal x As System.Windows.Forms.TrackBar)
-		GetSearchControl().SetBand2Gain(GetTagCommandSet().GetBand2Gain())
+		GetSearchControl().SetBand2Gain(GetTagCommandSet().GetBand3Value())
 	End Sub
 
 	Private Sub OnSliderFourChanged(ByVal x As System.Windows.Forms.TrackBar)
-		GetSearchControl().SetBand3Gain(GetTagCommandSet().GetBand3Gain())
+		GetSearchControl().SetBand3Gain(GetTagCommandSet().GetBand4Value())
 	End Sub
 
 	Private Sub OnSliderFiveChanged(ByVal x As System.Windows.Forms.TrackBar)
-		GetSearchControl().SetBand4Gain(GetTagCommandSet().GetBand4Gain())
+		GetSearchControl().SetBand4Gain(GetTagCommandSet().GetBand5Value())
 	End Sub
 
 	Private Sub OnSliderSixChanged(ByVal x As System.Windows.Forms.TrackBar)
-		GetSearchControl().SetBand5Gain(GetTagCommandSet().GetBand5Gain())
+		GetSearchControl().SetBand5Gain(GetTagCommandSet().GetBand6Value())
 	End Sub
 
 	Private Sub OnSliderSevenChanged(ByVal x As System.Windows.Forms.TrackBar)
-		GetSearchControl().SetBand6Gain(GetTagCommandSet().GetBand6Gain())
+		GetSearchControl().SetBand6Gain(GetTagCommandSet().GetBand7Value())
 	End Sub
 
 	Private Sub OnSliderEightChanged(ByVal x As System.Windows.Forms.TrackBar)
-		GetSearchControl().SetBand7Gain(GetTagCommandSet().GetBand7Gain())
+		GetSearchControl().SetBand7Gain(GetTagCommandSet().GetBand8Value())
 	End Sub
 
 	Private Sub OnSliderNineChanged(ByVal x As System.Windows.Forms.TrackBar)
-		GetSearchControl().SetBand8Gain(GetTagCommandSet().GetBand8Gain())
+		GetSearchControl().SetBand8Gain(GetTagCommandSet().GetBand9Value())
 	End Sub
 
 	Private Sub OnSliderTenChanged(ByVal x As System.Windows.Forms.TrackBar)
-		GetSearchControl().SetBand9Gain(GetTagCommandSet().GetBand9Gain())
+		GetSearchControl().SetBand9Gain(GetTagCommandSet().GetBand10Value())
 	End Sub
 
 	''' <summary>
 	''' The eleventh slider sets the preamp, not a band.
 	''' </summary>
 	Private Sub OnSliderElevenChanged(ByVal x As System.Windows.Forms.TrackBar)
-		GetSearchControl().SetPreamp(GetTagCommandSet().GetPreampGain())
+		GetSearchControl().SetPreamp(GetTagCommandSet().GetMasterGain())
 	End Sub
 
 	''' <summary>

@@ -16,14 +16,14 @@ Partial Public Class frmMainForm
     End Sub
 
     Private Sub TogglePlayback(ByVal sender As Button)
-        If GetTagSourceSecondary().GetIsPlaying() Then
-            GetSearchControl().PauseResume()
-            GetTagSourceSecondary().SetIsPlaying(False)
+        If GetTagSourceSecondary().IsPlaying() Then
+            GetSearchControl().TogglePause()
+            GetTagSourceSecondary().SetPlaying(False)
             GetFocusButton().Focus()
         Else
-            If GetSearchControl().GetIsPaused() AndAlso GetSearchControl().GetPosition() > 0 Then
-                GetSearchControl().PauseResume()
-                GetTagSourceSecondary().SetIsPlaying(True)
+            If GetSearchControl().IsPaused() AndAlso GetSearchControl().GetPositionSeconds() > 0 Then
+                GetSearchControl().TogglePause()
+                GetTagSourceSecondary().SetPlaying(True)
                 GetFocusButton().Focus()
             Else
                 If GetFileList().FocusedItem IsNot Nothing Then
@@ -33,7 +33,7 @@ Partial Public Class frmMainForm
                     _selectedIndex = 0
                 End If
                 If LoadTagsForItem(GetFileList().Items(_selectedIndex)) Then
-                    GetTagSourceSecondary().SetIsPlaying(True)
+                    GetTagSourceSecondary().SetPlaying(True)
                 End If
                 GetFocusButton().Focus()
             End If
@@ -42,11 +42,11 @@ Partial Public Class frmMainForm
 
     Private Sub ClearSelection(ByVal sender As Button)
         GetFileList().Items(_selectedIndex).BackColor = Color.DimGray
-        GetSearchControl().StopPlayback()
+        GetSearchControl().Stop()
         If GetFileList().FocusedItem IsNot Nothing Then
             GetFileList().FocusedItem.Focused = False
         End If
-        GetTagSourceSecondary().SetIsPlaying(False)
+        GetTagSourceSecondary().SetPlaying(False)
         ShowFileInfo(String.Empty)
         GetFocusButton().Focus()
     End Sub
@@ -59,7 +59,7 @@ Partial Public Class frmMainForm
             GetFileList().Items(_selectedIndex).BackColor = Color.DimGray
             _selectedIndex += 1
             If LoadTagsForItem(GetFileList().Items(_selectedIndex)) Then
-                GetTagSourceSecondary().SetIsPlaying(True)
+                GetTagSourceSecondary().SetPlaying(True)
             End If
             GetFocusButton().Focus()
         End If
@@ -73,7 +73,7 @@ Partial Public Class frmMainForm
             GetFileList().Items(_selectedIndex).BackColor = Color.DimGray
             _selectedIndex -= 1
             If LoadTagsForItem(GetFileList().Items(_selectedIndex)) Then
-                GetTagSourceSecondary().SetIsPlaying(True)
+                GetTagSourceSecondary().SetPlaying(True)
             End If
             GetFocusButton().Focus()
         End If
@@ -116,21 +116,21 @@ Partial Public Class frmMainForm
 
     Private Function LoadTagsForItem(ByVal item As ListViewItem) As Boolean
         Try
-            GetSearchControl().SetFileName(item.SubItems(GetArtistColumn().Index).Text)
-            GetSearchControl().PlayFrom(0)
-            If GetSearchControl().GetLength() > 0 Then
-                GetProgressBar().Maximum = GetSearchControl().GetLength()
-                GetElapsedLabel().Text = Utilities.FormatSeconds(GetSearchControl().GetLength(), StringDecryptor.DecryptString(493764554))
+            GetSearchControl().SetFilePath(item.SubItems(GetArtistColumn().Index).Text)
+            GetSearchControl().Play(0)
+            If GetSearchControl().GetLengthSeconds() > 0 Then
+                GetProgressBar().Maximum = GetSearchControl().GetLengthSeconds()
+                GetElapsedLabel().Text = Utilities.FormatSeconds(GetSearchControl().GetLengthSeconds(), StringDecryptor.DecryptString(493764554))
                 GetSearchControl().SetLoop(GetTagCommandSet().GetLoopMenuItem().Checked)
                 ApplyTagValues(item)
                 GetFileList().Items(_selectedIndex).BackColor = Color.DimGray
                 _selectedIndex = item.Index
                 GetFileList().Items(_selectedIndex).BackColor = Color.FromKnownColor(KnownColor.Highlight)
-                GetPathLabel().Text = GetSearchControl().GetFileName()
-                ShowFileInfo(GetSearchControl().GetFileName())
+                GetPathLabel().Text = GetSearchControl().GetFilePath()
+                ShowFileInfo(GetSearchControl().GetFilePath())
                 Return True
             End If
-            GetStatusLabel2().Text = StringDecryptor.DecryptString(493814310) & GetSearchControl().GetFileName()
+            GetStatusLabel2().Text = StringDecryptor.DecryptString(493814310) & GetSearchControl().GetFilePath()
             Return False
         Catch ex As Exception
             Return False
@@ -202,29 +202,29 @@ Partial Public Class frmMainForm
         Dim values As String = item.SubItems(GetEqualizerColumn().Index).Text
         If Len(values) > 0 Then
             Dim s() As String = Split(item.SubItems(GetEqualizerColumn().Index).Text, StringDecryptor.DecryptString(493749221))
-            GetSearchControl().SetBand0(CInt(s(0)))
-            GetSearchControl().SetBand1(CInt(s(1)))
-            GetSearchControl().SetBand2(CInt(s(2)))
-            GetSearchControl().SetBand3(CInt(s(3)))
-            GetSearchControl().SetBand4(CInt(s(4)))
-            GetSearchControl().SetBand5(CInt(s(5)))
-            GetSearchControl().SetBand6(CInt(s(6)))
-            GetSearchControl().SetBand7(CInt(s(7)))
-            GetSearchControl().SetBand8(CInt(s(8)))
-            GetSearchControl().SetBand9(CInt(s(9)))
+            GetSearchControl().SetBand0Gain(CInt(s(0)))
+            GetSearchControl().SetBand1Gain(CInt(s(1)))
+            GetSearchControl().SetBand2Gain(CInt(s(2)))
+            GetSearchControl().SetBand3Gain(CInt(s(3)))
+            GetSearchControl().SetBand4Gain(CInt(s(4)))
+            GetSearchControl().SetBand5Gain(CInt(s(5)))
+            GetSearchControl().SetBand6Gain(CInt(s(6)))
+            GetSearchControl().SetBand7Gain(CInt(s(7)))
+            GetSearchControl().SetBand8Gain(CInt(s(8)))
+            GetSearchControl().SetBand9Gain(CInt(s(9)))
             GetSearchControl().SetPreamp(CInt(s(10)))
             GetTagCommandSet().SetLoop(GetSearchControl().GetLoop())
-            GetTagCommandSet().SetPreamp(GetSearchControl().GetPreamp())
-            GetTagCommandSet().SetBand0(GetSearchControl().GetBand0())
-            GetTagCommandSet().SetBand1(GetSearchControl().GetBand1())
-            GetTagCommandSet().SetBand2(GetSearchControl().GetBand2())
-            GetTagCommandSet().SetBand3(GetSearchControl().GetBand3())
-            GetTagCommandSet().SetBand4(GetSearchControl().GetBand4())
-            GetTagCommandSet().SetBand5(GetSearchControl().GetBand5())
-            GetTagCommandSet().SetBand6(GetSearchControl().GetBand6())
-            GetTagCommandSet().SetBand7(GetSearchControl().GetBand7())
-            GetTagCommandSet().SetBand8(GetSearchControl().GetBand8())
-            GetTagCommandSet().SetBand9(GetSearchControl().GetBand9())
+            GetTagCommandSet().SetMasterGain(GetSearchControl().GetPreamp())
+            GetTagCommandSet().SetBand1Value(GetSearchControl().GetBand0Gain())
+            GetTagCommandSet().SetBand2Value(GetSearchControl().GetBand1Gain())
+            GetTagCommandSet().SetBand3Value(GetSearchControl().GetBand2Gain())
+            GetTagCommandSet().SetBand4Value(GetSearchControl().GetBand3Gain())
+            GetTagCommandSet().SetBand5Value(GetSearchControl().GetBand4Gain())
+            GetTagCommandSet().SetBand6Value(GetSearchControl().GetBand5Gain())
+            GetTagCommandSet().SetBand7Value(GetSearchControl().GetBand6Gain())
+            GetTagCommandSet().SetBand8Value(GetSearchControl().GetBand7Gain())
+            GetTagCommandSet().SetBand9Value(GetSearchControl().GetBand8Gain())
+            GetTagCommandSet().SetBand10Value(GetSearchControl().GetBand9Gain())
         End If
     End Sub
 

@@ -123,8 +123,8 @@ Partial Public Class frmMainForm
                 Dim fi As New FileInfo(strPath)
                 If fi.Exists Then
                     ' Playback stops before the delete so the player does not hold the file open.
-                    If GetListControl().GetCurrentFile() = strPath Then
-                        GetListControl().StopPlayback()
+                    If GetListControl().GetFilePath() = strPath Then
+                        GetListControl().Stop()
                     End If
                     Try
                         fi.Delete()
@@ -323,16 +323,16 @@ Partial Public Class frmMainForm
         ' The button caption doubles as the lookup state; a running lookup is closed only if the
         ' user answers OK.
         If GetFirstButton().Text = StringDecryptor.DecryptString(493770153) Then
-            GetNavigator().RequestSave()
+            GetNavigator().PauseLookup()
 
             Dim boo As Boolean = False
             If MsgBox(StringDecryptor.DecryptString(493757427), MsgBoxStyle.OkCancel, StringDecryptor.DecryptString(493757195)) = MsgBoxResult.Ok Then
                 boo = True
             End If
 
-            GetNavigator().RequestDiscard()
+            GetNavigator().ResumeLookup()
 
-            If boo Then GetNavigator().Close()
+            If boo Then GetNavigator().CancelLookup()
         Else
             Dim dialog As ConfirmDialog
             If SettingsHolder.Settings().AdvisoryAutoLookupResultsMethods Then
@@ -364,24 +364,24 @@ Partial Public Class frmMainForm
                 GetStatusLabel2().Text = StringDecryptor.DecryptString(493815676)
                 Exit Sub
             End If
-            SetNavigator(New PlaylistManager(al))
+            SetNavigator(New ItemLookupClient(StringDecryptor.DecryptString(493757217), String.Empty, String.Empty, String.Empty, String.Empty))
 
-            GetNavigator().SetFormat(ItemLookupClient.LookupMode.Automatic)
-            If AppGlobals.MainForm.GetThirdCheckBox().Checked Then GetNavigator().SetShuffle(True)
+            GetNavigator().SetLookupMode(ItemLookupClient.LookupMode.fingerprint)
+            If AppGlobals.MainForm.GetThirdCheckBox().Checked Then GetNavigator().SetVerbose(True)
             ' When neither radio button is checked, no quality or mode is set and the lookup keeps
             ' its own defaults.
             If AppGlobals.MainForm.GetThirdRadioButton().Checked Then
-                GetNavigator().SetQuality(ItemLookupClient.ResolveMode.Short)
+                GetNavigator().SetResolveMode(ItemLookupClient.ResolveMode.small)
             ElseIf AppGlobals.MainForm.GetFourthRadioButton().Checked Then
-                GetNavigator().SetQuality(ItemLookupClient.ResolveMode.Long)
+                GetNavigator().SetResolveMode(ItemLookupClient.ResolveMode.large)
             End If
 
             If AppGlobals.MainForm.GetFirstRadioButton().Checked Then
-                GetNavigator().SetMode(ItemLookupClient.SecondaryMode.Remove)
+                GetNavigator().SetSecondaryMode(ItemLookupClient.SecondaryMode.retrieve)
             ElseIf AppGlobals.MainForm.GetSecondRadioButton().Checked Then
-                GetNavigator().SetMode(ItemLookupClient.SecondaryMode.Rename)
+                GetNavigator().SetSecondaryMode(ItemLookupClient.SecondaryMode.dontretrieve)
             End If
-            GetNavigator().OpenNewPlaylist()
+            GetNavigator().StartLookup(al)
 
         End If
     End Sub

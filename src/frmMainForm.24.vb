@@ -30,7 +30,7 @@ Partial Public Class frmMainForm
 		GetStatusLabel2().Text = StringTable.DecryptString(493814798) & name & StringTable.DecryptString(493758948)
 	End Sub
 
-	Private Sub ApplyResultToItem(ByVal name As String, ByVal progress As Integer, ByVal result As TrackLookup.LookupResult)
+	Private Sub ApplyResultToItem(ByVal name As String, ByVal progress As Integer, ByVal result As ItemLookupClient.LookupResult)
 		Dim item As ListViewItem = GetResultsList().FindItemWithText(name)
 
 		If item IsNot Nothing Then
@@ -43,19 +43,13 @@ Partial Public Class frmMainForm
 				_isFiltered = False
 
 				Select Case result.Source
-					Case TrackLookup.ResultSource.Database
+					Case ItemLookupClient.ResultSource.fromConsole
 						item.SubItems(GetStatusColumn().Index).Text = StringTable.DecryptString(493814845)
-					Case TrackLookup.ResultSource.Web
+					Case ItemLookupClient.ResultSource.fromSearch
 						item.SubItems(GetStatusColumn().Index).Text = StringTable.DecryptString(493814845)
-					Case TrackLookup.ResultSource.Manual
+					Case ItemLookupClient.ResultSource.fromLastfm
 						item.SubItems(GetStatusColumn().Index).Text = StringTable.DecryptString(493814845)
-					Case TrackLookup.ResultSource.Import
-						item.SubItems(GetStatusColumn().Index).Text = StringTable.DecryptString(493814845)
-					Case TrackLookup.ResultSource.Cache
-						item.SubItems(GetStatusColumn().Index).Text = StringTable.DecryptString(493814845)
-					Case TrackLookup.ResultSource.Local
-						item.SubItems(GetStatusColumn().Index).Text = StringTable.DecryptString(493814845)
-					Case TrackLookup.ResultSource.None
+					Case ItemLookupClient.ResultSource.failed
 						item.SubItems(GetStatusColumn().Index).Text = StringTable.DecryptString(493815628)
 					Case Else
 						item.SubItems(GetStatusColumn().Index).Text = StringTable.DecryptString(493760198)
@@ -70,7 +64,7 @@ Partial Public Class frmMainForm
 				End If
 
 				If GetSeventhCheckBox().Checked Then
-					item.SubItems(GetColumnF().Index).Text = TextFormatter.ToStringOrEmpty(result.Number)
+					item.SubItems(GetColumnF().Index).Text = Utilities.ToStringOrEmpty(result.Number)
 				End If
 
 				If GetSixthCheckBox().Checked Then
@@ -101,7 +95,7 @@ Partial Public Class frmMainForm
 					' Large mode uses Icon first and then ImageLarge. Small mode uses
 					' ImageSmall first and then Icon. Each image is cloned so the row owns its
 					' own copy.
-					If GetNavigator().GetImageMode() = TrackLookup.SecondaryMode.Large Then
+					If GetNavigator().GetSecondaryMode() = ItemLookupClient.SecondaryMode.dontretrieve Then
 						If result.Icon IsNot Nothing Then
 							' The new art column text depends on the text the column had
 							' before.
@@ -121,7 +115,7 @@ Partial Public Class frmMainForm
 						Else
 							item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493814825)
 						End If
-					ElseIf GetNavigator().GetImageMode() = TrackLookup.SecondaryMode.Small Then
+					ElseIf GetNavigator().GetSecondaryMode() = ItemLookupClient.SecondaryMode.retrieve Then
 						If result.ImageSmall IsNot Nothing Then
 							If item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493759120) Then
 								item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493762370)
@@ -184,12 +178,12 @@ Partial Public Class frmMainForm
 				' check boxes. With it set, they are saved at once and the check boxes are
 				' hidden.
 				If Not GetFirstCheckBox().Checked Then
-					GetResultsList().ShowCheckBoxes(True)
+					GetResultsList().CheckBoxes = True
 				Else
 					SaveItemTags(item)
 
-					If GetResultsList().HasCheckBoxes() Then
-						GetResultsList().ShowCheckBoxes(False)
+					If GetResultsList().CheckBoxes Then
+						GetResultsList().CheckBoxes = False
 					End If
 				End If
 			Else
@@ -205,7 +199,7 @@ Partial Public Class frmMainForm
 	End Sub
 
 	Private Sub RunTagWorker()
-		Dim lookup As New LyricsFetcher(_lookupState.Key, _lookupState.Value)
+		Dim lookup As New GenreLookup(_lookupState.Key, _lookupState.Value)
 
 		Try
 			lookup.LookupGenre()
@@ -237,7 +231,7 @@ Partial Public Class frmMainForm
 		Me.GetFirstButton().Text = StringTable.DecryptString(493805713)
 
 		' The save and cancel buttons are shown only when rows wait for confirmation.
-		If Me.GetResultsList().HasCheckBoxes() AndAlso Not Me.GetFirstCheckBox().Checked Then
+		If Me.GetResultsList().CheckBoxes AndAlso Not Me.GetFirstCheckBox().Checked Then
 			GetSecondButton().Visible = True
 			GetThirdButton().Visible = True
 		End If
@@ -276,14 +270,14 @@ Partial Public Class frmMainForm
 
 		GetResultsList().EndUpdate()
 
-		' Once the list is empty, the buttons, the cover preview and the worker count are
+		' Once the list is empty, the buttons, the cover preview and the loaded item count are
 		' reset together.
 		If GetResultsList().Items.Count = 0 Then
 			GetSecondButton().Visible = False
 			GetThirdButton().Visible = False
 
 			GetFirstPictureBox().Image = Nothing
-			Call AppInfo.MainForm.GetResultsList().SetWorkerCount(0)
+			Call AppGlobals.MainForm.GetResultsList().SetItemCount(0)
 		End If
 
 		Application.DoEvents()
@@ -328,11 +322,11 @@ Partial Public Class frmMainForm
 		' The first selected row is used, which is not always the focused row.
 		Dim focusedListViewItem As ListViewItem = GetResultsList().SelectedItems(0)
 
-		GetTagEditor().SetArtist(focusedListViewItem.SubItems(GetColumnD().Index).Text)
-		GetTagEditor().SetTitle(focusedListViewItem.SubItems(GetColumnE().Index).Text)
-		GetTagEditor().SetSearchText(StringTable.DecryptString(493811468))
+		GetTagEditor().SetArtistName(focusedListViewItem.SubItems(GetColumnD().Index).Text)
+		GetTagEditor().SetAlbumTitle(focusedListViewItem.SubItems(GetColumnE().Index).Text)
+		GetTagEditor().SetSearchQuery(StringTable.DecryptString(493811468))
 
-		Call GetTagEditor().StartCopySearch()
+		Call GetTagEditor().RestoreFormState()
 	End Sub
 
 	Private Sub SelectAllItems2(ByVal sender As Object, ByVal e As EventArgs)
@@ -409,7 +403,7 @@ Partial Public Class frmMainForm
 		Next
 
 		If fResult Then
-			GetResultsList().ShowCheckBoxes(True)
+			GetResultsList().CheckBoxes = True
 
 			GetSecondButton().Visible = True
 			GetThirdButton().Visible = True
@@ -451,7 +445,7 @@ Partial Public Class frmMainForm
 		Next
 
 		If fResult Then
-			GetResultsList().ShowCheckBoxes(True)
+			GetResultsList().CheckBoxes = True
 
 			GetSecondButton().Visible = True
 			GetThirdButton().Visible = True

@@ -1,5 +1,4 @@
 Imports Bass.Net
-Imports taglib = TagLib
 Imports Core
 Imports NAudio
 Imports NAudio.Wave

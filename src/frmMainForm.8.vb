@@ -1,31 +1,5 @@
 Partial Public Class frmMainForm : Inherits System.Windows.Forms.Form
 
-    Friend WithEvents audioLibraryHashValueGridColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents audioLibraryCustomEqGridColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents musicLibraryFilterByMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents musicLibraryFilterByArtistMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents musicLibraryFilterByAlbumMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents musicLibraryFilterByFolderMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents audioLibraryLocationsComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents musicLibraryAddToTaggingMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents taggingListLoader As FileLoader
-    Private WithEvents autoLookupFileLoader As FileScanner2
-    Private WithEvents audioLibraryLoader As FileScanner
-    Friend WithEvents taggingUndoManager As ListViewHistory
-    Friend WithEvents genreCatalog As GenreCatalog
-    Friend WithEvents audioFilePlayer As AudioPlayer
-    Private WithEvents audioEngine As AudioPlayerHost
-    Friend WithEvents fileExplorerForm As FileExplorer
-    Friend WithEvents lyricsForm As frmLyrics
-    Friend WithEvents artworkViewerForm As frmArtworkViewer
-    Friend WithEvents editTagMultiForm As frmEditTagMulti
-    Friend WithEvents fileManipulator As FileTransfer
-    Friend WithEvents audioPlaylistPlayer As AudioPlayer
-    Private WithEvents discRipper As WindowStateKeeper
-    Private WithEvents albumLookupService As AlbumLookupPresenter
-    Private WithEvents musicLookupBroker As PlaylistManager
-    Private WithEvents mp3GainAdjuster As ResultsDialog
-    Private WithEvents appUpdater As UpdateChecker
 
     Private Sub OnFormLoad(sender As Object, e As EventArgs) Handles MyBase.Load
         StartupState.SetFlag(False)
@@ -55,13 +29,13 @@ Partial Public Class frmMainForm : Inherits System.Windows.Forms.Form
     Private Sub OnRefreshRequested(sender As Object, e As EventArgs) Handles Me.Shown
         ' Shown fires after the form is first displayed, so the engine warning appears over the
         ' visible window.
-        albumLookupService.ActivateForm()
-        If Not audioFilePlayer.IsBassInitialized() Then
+        _albumLookupService.ActivateForm()
+        If Not _audioFilePlayer.IsBassInitialized() Then
             MsgBox(StringDecryptor.DecryptString(493807081), MsgBoxStyle.OkOnly)
         End If
     End Sub
 
-    Private Sub OnFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub OnMainFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' When _closeRequested is already set, every confirmation is skipped, but explorer
             ' settings, window layout and the audio engine are still saved and released below.
@@ -105,33 +79,33 @@ Partial Public Class frmMainForm : Inherits System.Windows.Forms.Form
 
                 ' An active ripper window is brought forward and the user is asked. If they agree,
                 ' closing goes on without disposing it here.
-                If discRipper IsNot Nothing AndAlso discRipper.GetFormActive() Then
-                    discRipper.ActivateWindow()
+                If _discRipper IsNot Nothing AndAlso _discRipper.GetFormActive() Then
+                    _discRipper.ActivateWindow()
                     If MsgBox(StringDecryptor.DecryptString(493808138), MsgBoxStyle.YesNo, StringDecryptor.DecryptString(493808198)) = MsgBoxResult.No Then
                         e.Cancel = True
                         Return
                     End If
-                ElseIf discRipper IsNot Nothing AndAlso Not discRipper.GetDisposed() Then
+                ElseIf _discRipper IsNot Nothing AndAlso Not _discRipper.GetDisposed() Then
                     ' Disposal errors are ignored so that a broken ripper cannot block shutdown.
                     Try
-                        discRipper.CloseForm()
-                        discRipper.Dispose()
+                        _discRipper.CloseForm()
+                        _discRipper.Dispose()
                     Catch ex As Exception
                     End Try
                 End If
 
                 ' The question is only shown while the broker is running, because AndAlso stops at
                 ' the first False.
-                If musicLookupBroker IsNot Nothing AndAlso musicLookupBroker.IsRunning() AndAlso MsgBox(StringDecryptor.DecryptString(493808255), MsgBoxStyle.YesNo, StringDecryptor.DecryptString(493808198)) = MsgBoxResult.No Then
+                If _musicLookupBroker IsNot Nothing AndAlso _musicLookupBroker.IsRunning() AndAlso MsgBox(StringDecryptor.DecryptString(493808255), MsgBoxStyle.YesNo, StringDecryptor.DecryptString(493808198)) = MsgBoxResult.No Then
                     e.Cancel = True
                     Return
                 End If
             End If
 
             ' Explorer settings are only written while its window is visible.
-            If fileExplorerForm IsNot Nothing AndAlso fileExplorerForm.Visible Then
+            If _fileExplorerForm IsNot Nothing AndAlso _fileExplorerForm.Visible Then
                 Try
-                    fileExplorerForm.SaveSettings()
+                    _fileExplorerForm.SaveSettings()
                 Catch ex As Exception
                 End Try
             End If
@@ -144,19 +118,19 @@ Partial Public Class frmMainForm : Inherits System.Windows.Forms.Form
             End Try
 
             Try
-                audioFilePlayer.ReleaseBass()
-                audioPlaylistPlayer.ReleaseBass()
+                _audioFilePlayer.ReleaseBass()
+                _audioPlaylistPlayer.ReleaseBass()
             Catch ex As Exception
             End Try
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub OnKeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub OnMainFormKeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' These are the standard control characters for Ctrl+Z, Ctrl+S, Ctrl+A and Esc.
         If e.KeyChar = ChrW(26) Then
-            If taggingUndoManager.GetHasChanges() Then
-                taggingUndoManager.UndoLastChange(GetPlayListView)
+            If _taggingUndoManager.GetHasChanges() Then
+                _taggingUndoManager.UndoLastChange(GetPlayListView)
             End If
             ' The key is marked handled even when there is nothing to undo, so it does not reach
             ' the focused control.
@@ -176,7 +150,7 @@ Partial Public Class frmMainForm : Inherits System.Windows.Forms.Form
                 If _selectedIndex <> -1 Then
                     GetFileList.Items(_selectedIndex).BackColor = Color.DimGray
                 End If
-                audioPlaylistPlayer.[Stop]()
+                _audioPlaylistPlayer.[Stop]()
                 If GetFileList.FocusedItem IsNot Nothing Then
                     GetFileList.FocusedItem.Focused = False
                 End If
@@ -184,10 +158,10 @@ Partial Public Class frmMainForm : Inherits System.Windows.Forms.Form
                 GetTagSourceSecondary.SetPlaying(False)
             End If
         ElseIf e.KeyChar = " "c AndAlso GetMainTabControl.SelectedTab.Name = GetMainTab.Name Then
-            audioPlaylistPlayer.TogglePause()
+            _audioPlaylistPlayer.TogglePause()
             ' The indicator only switches off after a pause at a position past 0 seconds. A pause
             ' at the very start still shows as playing.
-            If audioPlaylistPlayer.IsPaused() AndAlso audioPlaylistPlayer.GetPositionSeconds() > 0 Then
+            If _audioPlaylistPlayer.IsPaused() AndAlso _audioPlaylistPlayer.GetPositionSeconds() > 0 Then
                 GetTagSourceSecondary.SetPlaying(False)
             Else
                 GetTagSourceSecondary.SetPlaying(True)
@@ -230,13 +204,13 @@ Partial Public Class frmMainForm : Inherits System.Windows.Forms.Form
         Dim volume As Integer
         ' If the audio engine failed to start, volume and playlist setup are skipped. The Shown
         ' handler tells the user about that failure.
-        If audioFilePlayer.IsBassInitialized() Then
-            GetVolumeTrackBar.Value = audioFilePlayer.GetVolume()
+        If _audioFilePlayer.IsBassInitialized() Then
+            GetVolumeTrackBar.Value = _audioFilePlayer.GetVolume()
             If AppGlobals.ShowTips Then
                 ' A TrackBar throws if Value falls outside its Minimum to Maximum range, so the
                 ' player volume must fit that range.
-                GetProgressTrackBar.Value = audioPlaylistPlayer.GetVolume()
-                volume = audioPlaylistPlayer.GetVolume()
+                GetProgressTrackBar.Value = _audioPlaylistPlayer.GetVolume()
+                volume = _audioPlaylistPlayer.GetVolume()
                 GetStatusLabel.Text = volume.ToString() & StringDecryptor.DecryptString(493808622)
                 LoadPlaylist(String.Empty)
                 ShowFileInfo(String.Empty)

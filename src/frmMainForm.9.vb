@@ -491,12 +491,12 @@ Partial Class frmMainForm
 
 
     Private Sub RunPendingTagWork()
-        GetViewController().ApplyPendingTags()
+        GetViewController().Search()
     End Sub
 
 
     Private Sub RunPendingRenameWork()
-        GetPlaylistController().ApplyPendingRenames()
+        GetPlaylistController().Start()
     End Sub
 
 

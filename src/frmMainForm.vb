@@ -720,7 +720,7 @@ Partial Public Class frmMainForm
     Private _selectedIndex As Integer
     Friend WithEvents _discRipper As WindowStateKeeper
     Friend WithEvents _albumLookupService As AlbumLookupPresenter
-    Friend WithEvents _musicLookupBroker As PlaylistManager
+    Friend WithEvents _musicLookupBroker As ItemLookupClient
     ''' <summary>
     ''' A ListViewItem can sit in only one ListView. Adding this same instance to another list
     ''' throws ArgumentException, so it has to be cloned or removed from its list first.

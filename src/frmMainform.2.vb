@@ -27,9 +27,9 @@ Partial Public Class frmMainForm
         ' Starts at -1, outside any valid list index, so no track is taken as recorded before one
         ' is set.
         _lastTrackIndex = -1
-        SetPlayerControl(New ComponentHost())
-        SetTreeControl(New ToolbarHost())
-        SetListControl(New DataProvider())
+        SetPlayerControl(New ListViewHistory())
+        SetTreeControl(New GenreCatalog())
+        SetListControl(New AudioPlayer())
         _statusReporter = New ListViewClipboard()
         SetLyricsWindow(New frmLyrics())
         SetArtworkWindow(New frmArtworkViewer())
@@ -38,8 +38,8 @@ Partial Public Class frmMainForm
         _currentArtist = String.Empty
         _currentAlbum = String.Empty
         _currentTitle = String.Empty
-        ' Search gets its own DataProvider, separate from the one given to the list control.
-        SetSearchControl(New DataProvider())
+        ' The playlist tab gets its own AudioPlayer, separate from the tagging tab's.
+        SetSearchControl(New AudioPlayer())
         ' -1 means nothing is selected; index 0 would name the first item.
         _selectedIndex = -1
         _isDragging = False

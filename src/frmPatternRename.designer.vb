@@ -44,10 +44,10 @@ Partial Class frmPatternRename
         'grdPnlBackground
         '
         Me.grdPnlBackground.BackColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.Backdrop = ""
-        Me.grdPnlBackground.BackdropColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.BackdropFont = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.grdPnlBackground.BackdropOpacity = 0
+        Me.grdPnlBackground.SetDisplayText("")
+        Me.grdPnlBackground.SetTextColor(System.Drawing.Color.Silver)
+        Me.grdPnlBackground.SetTextFont(New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.grdPnlBackground.SetTextOffsetY(0)
         Me.grdPnlBackground.Controls.Add(Me.chkUsePadding)
         Me.grdPnlBackground.Controls.Add(Me.cboSeparator)
         Me.grdPnlBackground.Controls.Add(Me.Label5)
@@ -65,8 +65,7 @@ Partial Class frmPatternRename
         Me.grdPnlBackground.Controls.Add(Me.btnOk)
         Me.grdPnlBackground.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grdPnlBackground.ForeColor = System.Drawing.Color.DarkGray
-        Me.grdPnlBackground.GradientAngle = 90.0!
-        Me.grdPnlBackground.GradientEnabled = False
+        Me.grdPnlBackground.SetGradientAngle(90.0!)
         Me.grdPnlBackground.Location = New System.Drawing.Point(0, 0)
         Me.grdPnlBackground.Name = "grdPnlBackground"
         Me.grdPnlBackground.Size = New System.Drawing.Size(476, 125)

@@ -54,54 +54,54 @@ Partial Class frmProgress
         '
         Me.prgBarPlusCurrentProgress.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.prgBarPlusCurrentProgress.BackColor_Border = System.Drawing.Color.LightGray
+        Me.prgBarPlusCurrentProgress.SetBaseColor(System.Drawing.Color.LightGray)
         grad.SetGradientColors(New System.Drawing.Color() {System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(100, Byte), Integer), CType(CType(100, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(25, Byte), Integer), CType(CType(25, Byte), Integer), CType(CType(255, Byte), Integer)), System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer))})
         grad.SetGradientOffsets(New Single() {0.0!, 4.968944E-02!, 0.9937888!, 0.9968944!, 1.0!})
-        Me.prgBarPlusCurrentProgress.BackColor_GradientFill = grad
-        Me.prgBarPlusCurrentProgress.BackColor_ProgressBar = System.Drawing.Color.White
-        Me.prgBarPlusCurrentProgress.BackColor_ProgressBar_GradientFill = System.Drawing.Color.RoyalBlue
-        Me.prgBarPlusCurrentProgress.BarBorderStyle = GradientProgressBar.FillExtent.Full
-        Me.prgBarPlusCurrentProgress.Border_BarBorderSize = 25
-        Me.prgBarPlusCurrentProgress.Border_BarBorderWidth = New System.Windows.Forms.Padding(0)
-        Me.prgBarPlusCurrentProgress.BrushStyle = GradientProgressBar.FillKind.GradientLinear
-        Me.prgBarPlusCurrentProgress.BrushStyle_HatchStyle = System.Drawing.Drawing2D.HatchStyle.SmallCheckerBoard
-        Me.prgBarPlusCurrentProgress.BrushStyle_LinearGradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
-        Me.prgBarPlusCurrentProgress.BrushStyle_Texture = Nothing
-        Me.prgBarPlusCurrentProgress.BrushStyle_WrapMode = System.Drawing.Drawing2D.WrapMode.Clamp
-        Me.prgBarPlusCurrentProgress.DrawingStyle = GradientProgressBar.ColorBarKind.Bar
-        Me.prgBarPlusCurrentProgress.DrawSolidBorder = True
-        Me.prgBarPlusCurrentProgress.DrawSolidBorder_Color = System.Drawing.Color.LightSteelBlue
-        Me.prgBarPlusCurrentProgress.DrawSolidBorder_Width = 1
-        Me.prgBarPlusCurrentProgress.DrawSubdivision_Margins.All = 3
-        Me.prgBarPlusCurrentProgress.DrawSubdivision_Margins.Bottom = 3
-        Me.prgBarPlusCurrentProgress.DrawSubdivision_Margins.Left = 3
-        Me.prgBarPlusCurrentProgress.DrawSubdivision_Margins.Right = 3
-        Me.prgBarPlusCurrentProgress.DrawSubdivision_Margins.Top = 3
-        Me.prgBarPlusCurrentProgress.DrawSubdivision_SeparatorColumns = GradientProgressBar.AxisSelection.Both
-        Me.prgBarPlusCurrentProgress.DrawSubdivision_SeparatorSize = 1
-        Me.prgBarPlusCurrentProgress.FloatingPen_OuterWidth = 5.0!
-        Me.prgBarPlusCurrentProgress.FontShadow_Current_OffsetMode = GradientProgressBar.GradientDirection.Up_Right
+        Me.prgBarPlusCurrentProgress.SetGradient(grad)
+        Me.prgBarPlusCurrentProgress.SetStartColor(System.Drawing.Color.White)
+        Me.prgBarPlusCurrentProgress.SetEndColor(System.Drawing.Color.RoyalBlue)
+        Me.prgBarPlusCurrentProgress.SetFillExtent(GradientProgressBar.FillExtent.Full)
+        Me.prgBarPlusCurrentProgress.SetBarPadding(25)
+        Me.prgBarPlusCurrentProgress.SetBarMargin(New System.Windows.Forms.Padding(0))
+        Me.prgBarPlusCurrentProgress.SetFillKind(GradientProgressBar.FillKind.GradientLinear)
+        Me.prgBarPlusCurrentProgress.SetHatchStyle(System.Drawing.Drawing2D.HatchStyle.SmallCheckerBoard)
+        Me.prgBarPlusCurrentProgress.SetGradientMode(System.Drawing.Drawing2D.LinearGradientMode.Vertical)
+        Me.prgBarPlusCurrentProgress.SetBlend(Nothing)
+        Me.prgBarPlusCurrentProgress.SetWrapMode(System.Drawing.Drawing2D.WrapMode.Clamp)
+        Me.prgBarPlusCurrentProgress.SetColorBarKind(GradientProgressBar.ColorBarKind.Bar)
+        Me.prgBarPlusCurrentProgress.SetShowBorder(True)
+        Me.prgBarPlusCurrentProgress.SetBorderColor(System.Drawing.Color.LightSteelBlue)
+        Me.prgBarPlusCurrentProgress.SetBorderWidth(1)
+        Me.prgBarPlusCurrentProgress.GetBorderPadding().SetAll(3)
+        Me.prgBarPlusCurrentProgress.GetBorderPadding().SetBottom(3)
+        Me.prgBarPlusCurrentProgress.GetBorderPadding().SetLeft(3)
+        Me.prgBarPlusCurrentProgress.GetBorderPadding().SetRight(3)
+        Me.prgBarPlusCurrentProgress.GetBorderPadding().SetTop(3)
+        Me.prgBarPlusCurrentProgress.SetAxisSelection(GradientProgressBar.AxisSelection.Both)
+        Me.prgBarPlusCurrentProgress.SetShadowDepth(1)
+        Me.prgBarPlusCurrentProgress.SetCornerRadius(5.0!)
+        Me.prgBarPlusCurrentProgress.SetGradientDirection(GradientProgressBar.GradientDirection.Up_Right)
         grad2.SetStartPoint(CType(resources.GetObject("resource.FontShadow_Current_GradientFill.FocusCente" & _
                 "rPoint"), System.Drawing.PointF))
         grad2.SetEndPoint(CType(resources.GetObject("resource.FontShadow_Current_GradientFill.Rectangle"), System.Drawing.PointF))
-        Me.prgBarPlusCurrentProgress.FontShadow_Current_GradientFill = grad2
+        Me.prgBarPlusCurrentProgress.SetGradientPoints(grad2)
         Me.prgBarPlusCurrentProgress.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.prgBarPlusCurrentProgress.ForeColor = System.Drawing.SystemColors.ControlText
         Me.prgBarPlusCurrentProgress.Location = New System.Drawing.Point(7, 44)
         Me.prgBarPlusCurrentProgress.Name = "prgBarPlusCurrentProgress"
-        Me.prgBarPlusCurrentProgress.Orientation = GradientProgressBar.LayoutOrientation.Horizontal
-        Me.prgBarPlusCurrentProgress.ShapeStyle = GradientProgressBar.ShapeKind.Rectangle
-        Me.prgBarPlusCurrentProgress.ShowFloatingNumeric_Font = New System.Drawing.Font("Tahoma", 30.0!)
-        Me.prgBarPlusCurrentProgress.ShowFloatingNumeric_MeasurementUnit = GradientProgressBar.EdgeKind.None
-        Me.prgBarPlusCurrentProgress.ShowFloatingNumeric_Visible = False
+        Me.prgBarPlusCurrentProgress.SetLayoutOrientation(GradientProgressBar.LayoutOrientation.Horizontal)
+        Me.prgBarPlusCurrentProgress.SetShapeKind(GradientProgressBar.ShapeKind.Rectangle)
+        Me.prgBarPlusCurrentProgress.SetPatternFont(New System.Drawing.Font("Tahoma", 30.0!))
+        Me.prgBarPlusCurrentProgress.SetEdgeKind(GradientProgressBar.EdgeKind.None)
+        Me.prgBarPlusCurrentProgress.SetEdgeVisible(False)
         Me.prgBarPlusCurrentProgress.Size = New System.Drawing.Size(460, 20)
         Me.prgBarPlusCurrentProgress.TabIndex = 57
-        Me.prgBarPlusCurrentProgress.TextAlignment_HorizAlignment = System.Drawing.StringAlignment.Center
-        Me.prgBarPlusCurrentProgress.TextAlignment_VirticalAlignment = System.Drawing.StringAlignment.Center
-        Me.prgBarPlusCurrentProgress.TextContent = "TextContent"
-        Me.prgBarPlusCurrentProgress.TextRenderingHint = GradientProgressBar.TextPlacement.OverBar
-        Me.prgBarPlusCurrentProgress.TextShadowStyle = GradientProgressBar.EdgeKind.None
-        Me.prgBarPlusCurrentProgress.UserPrintMsg = GradientProgressBar.MarkerKind.FormatStrPercent
+        Me.prgBarPlusCurrentProgress.SetTextAlignment(System.Drawing.StringAlignment.Center)
+        Me.prgBarPlusCurrentProgress.SetLineAlignment(System.Drawing.StringAlignment.Center)
+        Me.prgBarPlusCurrentProgress.SetTitle("TextContent")
+        Me.prgBarPlusCurrentProgress.SetTextPlacement(GradientProgressBar.TextPlacement.OverBar)
+        Me.prgBarPlusCurrentProgress.SetTitleEdgeKind(GradientProgressBar.EdgeKind.None)
+        Me.prgBarPlusCurrentProgress.SetMarkerKind(GradientProgressBar.MarkerKind.FormatStrPercent)
         Me.prgBarPlusCurrentProgress.Value = 50
         '
         'frmProgress

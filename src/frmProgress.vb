@@ -69,6 +69,14 @@ Public Class frmProgress
             Return _isCancelled
         End Get
     End Property
+
+    Friend Function GetProgressBar() As GradientProgressBar
+        Return prgBarPlusCurrentProgress
+    End Function
+
+    Public Function GetCurrentActionLabel() As Label
+        Return lblCurrentAction
+    End Function
 #Region "Event Handlers"
 
     Private Sub frmProgress_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -7,6 +7,7 @@ Public Class frmRenameFilesWithNumber
         [Nothing]
         Ok
         Cancel
+        ReNameResults = Ok
     End Enum
 
     Private PrFormResult As RenameDialogResult

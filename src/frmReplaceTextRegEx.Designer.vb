@@ -44,10 +44,10 @@ Partial Class frmReplaceTextRegEx
         'grdPnlBackground
         '
         Me.grdPnlBackground.BackColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.Caption = ""
-        Me.grdPnlBackground.CaptionColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.CaptionFont = New System.Drawing.Font(FontCollector.ArenaRoundedSC, 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.grdPnlBackground.CaptionHeight = 0
+        Me.grdPnlBackground.SetDisplayText("")
+        Me.grdPnlBackground.SetTextColor(System.Drawing.Color.Silver)
+        Me.grdPnlBackground.SetTextFont(New System.Drawing.Font("Tahoma", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.grdPnlBackground.SetTextOffsetY(0)
         Me.grdPnlBackground.Controls.Add(Me.btnPasteToReplaceValue)
         Me.grdPnlBackground.Controls.Add(Me.btnPasteToRegExText)
         Me.grdPnlBackground.Controls.Add(Me.chkReplaceInFileName)
@@ -63,8 +63,7 @@ Partial Class frmReplaceTextRegEx
         Me.grdPnlBackground.Controls.Add(Me.btnOk)
         Me.grdPnlBackground.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grdPnlBackground.ForeColor = System.Drawing.Color.DarkGray
-        Me.grdPnlBackground.GradientAngle = 90.0!
-        Me.grdPnlBackground.HighlightCaption = False
+        Me.grdPnlBackground.SetGradientAngle(90.0!)
         Me.grdPnlBackground.Location = New System.Drawing.Point(0, 0)
         Me.grdPnlBackground.Name = "grdPnlBackground"
         Me.grdPnlBackground.Size = New System.Drawing.Size(502, 172)

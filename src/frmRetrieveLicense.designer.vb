@@ -35,10 +35,9 @@ Partial Class frmRetrieveLicense
         'grdPnlBackground
         '
         Me.grdPnlBackground.BackColor = System.Drawing.Color.Silver
-        Me.grdPnlBackground.bmp = DrawingResources.gradback()
-        Me.grdPnlBackground.colr = System.Drawing.Color.Silver
-        Me.grdPnlBackground.textfont = New System.Drawing.Font(LocalizedStrings.GetString(1479170882), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.grdPnlBackground.textalign = 0
+        Me.grdPnlBackground.BackgroundImage = DrawingResources.gradback()
+        Me.grdPnlBackground.SetTextColor(System.Drawing.Color.Silver)
+        Me.grdPnlBackground.SetTextFont(New System.Drawing.Font(LocalizedStrings.GetString(1479170882), 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
         Me.grdPnlBackground.Controls.Add(Me.btnCopyToClipboard)
         Me.grdPnlBackground.Controls.Add(Me.txtLicenseDetails)
         Me.grdPnlBackground.Controls.Add(Me.txtEmailAddress)
@@ -47,8 +46,7 @@ Partial Class frmRetrieveLicense
         Me.grdPnlBackground.Controls.Add(Me.btnRetrieveLicense)
         Me.grdPnlBackground.Dock = System.Windows.Forms.DockStyle.Fill
         Me.grdPnlBackground.ForeColor = System.Drawing.Color.DarkGray
-        Me.grdPnlBackground.gradientangle = 90.0!
-        Me.grdPnlBackground.gradientdisplay = False
+        Me.grdPnlBackground.SetGradientAngle(90.0!)
         Me.grdPnlBackground.Location = New System.Drawing.Point(0, 0)
         Me.grdPnlBackground.Name = "grdPnlBackground"
         Me.grdPnlBackground.Size = New System.Drawing.Size(457, 271)

@@ -136,7 +136,7 @@ Public Class frmRetrieveLicense
         Dim MSSqlConnection As New MySql.Data.MySqlClient.MySqlConnection
         With MSSqlConnection
             'Central server connection
-            connectionstr = New String() {DirectCast(AppContext.Connection.ServerSettings(1), String), ";", DirectCast(AppContext.Connection.ServerSettings(2), String), ";", DirectCast(AppContext.Connection.ServerSettings(3), String), ";", DirectCast(AppContext.Connection.ServerSettings(4), String), ";", DirectCast(AppContext.Connection.ServerSettings(5), String), ";"}
+            connectionstr = New String() {DirectCast(AppGlobals._paths.MySqlSettings(1), String), ";", DirectCast(AppGlobals._paths.MySqlSettings(2), String), ";", DirectCast(AppGlobals._paths.MySqlSettings(3), String), ";", DirectCast(AppGlobals._paths.MySqlSettings(4), String), ";", DirectCast(AppGlobals._paths.MySqlSettings(5), String), ";"}
             .ConnectionString = String.Concat(connectionstr)
             Dim uppercaseString As String = MSSqlConnection.ConnectionString.Replace("server", "SERVER")
             MSSqlConnection.ConnectionString = uppercaseString

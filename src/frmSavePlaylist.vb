@@ -46,7 +46,7 @@ Public Class frmSavePlaylist
 
             Dim b As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
             Dim w As New System.IO.FileStream(AppGlobals._paths.GetPlaylistFolder() & StringDecryptor.DecryptString(493748849) & _playlistName, System.IO.FileMode.Create)
-            b.Serialize(w, New System.Collections.ArrayList(AppGlobals.MainForm.lstPlaylist.Items))
+            b.Serialize(w, New System.Collections.ArrayList(AppGlobals.MainForm._audioPlaylistListView.Items))
             w.Close()
         Catch ex As Exception
             MsgBox(StringDecryptor.DecryptString(493819411) & _playlistName & StringDecryptor.DecryptString(493756708) & ex.Message)

@@ -32,7 +32,7 @@ Partial Class frmSetListViewColors
 		Dim TreeViewItem8 As String() = {"Genre", "Rating", "Genre"}
 		Dim TreeViewItem9 As String() = {"Genre", "Play count", "Genre"}
 		Dim TreeViewItem10 As String() = {"Genre", "Last played", "Genre"}
-		Me.grdPnlBackground = New Mp3TagExpress.AudioLibraryPanel()
+		Me.grdPnlBackground = New GradientLabelPanel()
 		Me.btnSetBackgroundColor = New System.Windows.Forms.Button()
 		Me.chkShowGridLines = New System.Windows.Forms.CheckBox()
 		Me.lvSampleList = New System.Windows.Forms.ListView()
@@ -183,7 +183,7 @@ Partial Class frmSetListViewColors
 
 	End Sub
 
-	Friend WithEvents grdPnlBackground As AudioLibraryPanel
+	Friend WithEvents grdPnlBackground As GradientLabelPanel
 	Friend WithEvents btnCancel As System.Windows.Forms.Button
 	Friend WithEvents btnOk As Button
 	Friend WithEvents btnSetBackgroundColor As Button

@@ -57,9 +57,6 @@ Public Class frmSetListViewColors
 	Private Sub btnDefaults_Click(sender As Object, e As EventArgs) Handles btnDefaults.Click
 		lvSampleList.ForeColor = Color.FromKnownColor(KnownColor.WindowText)
 		lvSampleList.BackColor = Color.FromKnownColor(KnownColor.Window)
-		' This raises CheckedChanged, which clears the sample's grid lines; nothing is saved until
-		' Ok.
-		chkShowGridLines.Checked = False
 	End Sub
 
 	''' <summary>

@@ -17,7 +17,7 @@ Namespace My
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
     Private Shared Sub AutoSaveSettings(ByVal sender As Global.System.Object, ByVal e As Global.System.EventArgs)
         If My.Application.SaveMySettingsOnExit Then
-            Global.SettingsAccessor.GetSettings().Save()
+            Global.Mp3TagExpress.SettingsAccessor.GetSettings().Save()
         End If
     End Sub
 #End If

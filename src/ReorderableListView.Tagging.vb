@@ -1,0 +1,55 @@
+' What the tagging list (_fileTaggingListView) is asked by FileLoader, FileScanner2, TrackListEditor and the main
+' form: the count of file rows loaded (the trial cap reads it) and whether edits wait to be saved.
+Partial Public NotInheritable Class ReorderableListView
+
+    Private _fileCount As Integer = 0
+    Private _hasSavedBatch As Boolean = False
+
+    ''' <summary>
+    ''' File rows added by the loaders; folder marker rows are not counted.
+    ''' </summary>
+    Public Property FileCount() As Integer
+        Get
+            Return _fileCount
+        End Get
+        Set(ByVal value As Integer)
+            _fileCount = value
+        End Set
+    End Property
+
+    Public Function GetItemCount() As Integer
+        Return _fileCount
+    End Function
+
+    Public Sub SetItemCount(ByVal value As Integer)
+        _fileCount = value
+    End Sub
+
+    Public Function baw() As Integer
+        Return _fileCount
+    End Function
+
+    Public Sub bax(ByVal value As Integer)
+        _fileCount = value
+    End Sub
+
+    Public Sub UpdateItemsMenu(ByVal value As Integer)
+        _fileCount = value
+    End Sub
+
+    ''' <summary>
+    ''' True while rows hold edits not yet written to their files.
+    ''' </summary>
+    Public Function HasSavedBatch() As Boolean
+        Return _hasSavedBatch
+    End Function
+
+    Public Sub UpdateSavedBatch(ByVal value As Boolean)
+        _hasSavedBatch = value
+    End Sub
+
+    Public Sub SetModified(ByVal value As Boolean)
+        _hasSavedBatch = value
+    End Sub
+
+End Class
