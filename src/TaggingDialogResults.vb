@@ -2,6 +2,15 @@
 ' callers in the main form spell some members differently (Accepted, resOK ...), so those names
 ' stand beside the dialog's own as aliases of the same value.
 
+''' <summary>
+''' The result of a dialog that has no enum of its own (frmLibraryRefreshLocations and its caller).
+''' </summary>
+Public Enum DialogOutcome
+    None
+    OK
+    Cancel
+End Enum
+
 Partial Class frmEditTagMulti
     Public Enum EditResult
         None

@@ -98,16 +98,16 @@ Public Class frmEditTagArtist
     Private Sub InitializeFormPosition()
         ' Point (0, 0) counts as never saved, so a window saved exactly at the top-left corner
         ' reopens centered.
-        If AppSettings.Settings.frmEditTagArtistLocation.IsEmpty Then
+        If SettingsHolder.Settings().frmEditTagArtistLocation.IsEmpty Then
             Me.CenterToScreen()
         Else
-            Me.Location = AppSettings.Settings.frmEditTagArtistLocation
+            Me.Location = SettingsHolder.Settings().frmEditTagArtistLocation
         End If
     End Sub
 
     Private Sub SaveFormPosition()
-        AppSettings.Settings.frmEditTagArtistLocation = Me.Location
-        AppSettings.Settings.Save()
+        SettingsHolder.Settings().frmEditTagArtistLocation = Me.Location
+        SettingsHolder.Settings().Save()
     End Sub
 #End Region
 

@@ -22,3 +22,13 @@ Public NotInheritable Class ResourceStrings
         Return StringDecryptor.DecryptString(id)
     End Function
 End Class
+
+Namespace My
+    ' The same stand-in for the texts TagEditor hides as hexadecimal codes: no decoding, a token
+    ' made only from the code, so equal codes agree.
+    Friend Module EncodingDecoding
+        Public Function TextDecode(ByVal hexText As String) As String
+            Return "h" & hexText
+        End Function
+    End Module
+End Namespace
