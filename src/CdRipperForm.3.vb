@@ -137,7 +137,15 @@ Partial Friend NotInheritable Class CdRipperForm
 
         GetArtworkViewer().SetCheckedNum(sCountChecked)
         Dim di As DirectoryInfo = New DirectoryInfo(_discTitleCache)
-        If di.Exists = False Then di.Create()
+        Try
+            If di.Exists = False Then di.Create()
+        Catch ex As Exception
+            ' A target folder that cannot be created is reported and the rip does not start.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            GetRipButton().Image = ImageResources.LoadImage11()
+            GetRipButton().Text = StringDecryptor.DecryptString(493838811)
+            Exit Sub
+        End Try
         GetCoverGroup().Visible = True
 
         SetRipTask(New TrackRipper(GetCurrentDrive()))

@@ -236,8 +236,8 @@ Public NotInheritable Class FileScanner
                                                     Call AddTrack(editor)
                                                 Else
                                                     ' With skipIncomplete set, a track is added only
-                                                    ' when HasNoTags returns True.
-                                                    If editor.HasNoTags = True Then
+                                                    ' when it has a tag.
+                                                    If editor.HasNoTags = False Then
                                                         Call AddTrack(editor)
                                                     End If
                                                 End If
@@ -270,7 +270,7 @@ Public NotInheritable Class FileScanner
                                                 If Me.m_IgnoreIncomplete = False Then
                                                     Call AddTrack(editor)
                                                 Else
-                                                    If editor.HasNoTags = True Then
+                                                    If editor.HasNoTags = False Then
                                                         Call AddTrack(editor)
                                                     End If
                                                 End If
@@ -419,7 +419,7 @@ Public NotInheritable Class FileScanner
                                                     If Me.m_IgnoreIncomplete = False Then
                                                         Call AddTrack(editor)
                                                     Else
-                                                        If editor.HasNoTags = True Then
+                                                        If editor.HasNoTags = False Then
                                                             Call AddTrack(editor)
                                                         End If
                                                     End If
@@ -450,7 +450,7 @@ Public NotInheritable Class FileScanner
                                                     If Me.m_IgnoreIncomplete = False Then
                                                         Call AddTrack(editor)
                                                     Else
-                                                        If editor.HasNoTags = True Then
+                                                        If editor.HasNoTags = False Then
                                                             Call AddTrack(editor)
                                                         End If
                                                     End If

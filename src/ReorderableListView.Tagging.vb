@@ -2,39 +2,39 @@
 ' form: the count of file rows loaded (the trial cap reads it) and whether edits wait to be saved.
 Partial Public NotInheritable Class ReorderableListView
 
-    Private _fileCount As Integer = 0
     Private _hasSavedBatch As Boolean = False
 
     ''' <summary>
-    ''' File rows added by the loaders; folder marker rows are not counted.
+    ''' File rows added by the loaders; folder marker rows are not counted. The count is the
+    ''' class's anchorIndex, which the clear-list paths reset with SetAnchorIndex(0).
     ''' </summary>
     Public Property FileCount() As Integer
         Get
-            Return _fileCount
+            Return anchorIndex
         End Get
         Set(ByVal value As Integer)
-            _fileCount = value
+            anchorIndex = value
         End Set
     End Property
 
     Public Function GetItemCount() As Integer
-        Return _fileCount
+        Return anchorIndex
     End Function
 
     Public Sub SetItemCount(ByVal value As Integer)
-        _fileCount = value
+        anchorIndex = value
     End Sub
 
     Public Function baw() As Integer
-        Return _fileCount
+        Return anchorIndex
     End Function
 
     Public Sub bax(ByVal value As Integer)
-        _fileCount = value
+        anchorIndex = value
     End Sub
 
     Public Sub UpdateItemsMenu(ByVal value As Integer)
-        _fileCount = value
+        anchorIndex = value
     End Sub
 
     ''' <summary>

@@ -90,7 +90,7 @@ CREATE TABLE IF NOT EXISTS [s493783027] (
             CloseConnection()
             Return True
         Catch ex As Exception
-            Throw ex
+            Return False
         End Try
 
     End Function

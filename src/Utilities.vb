@@ -319,14 +319,14 @@ Module Utilities
         Return retString
     End Function
     ''' <summary>
-    ''' Returns everything before the last backslash, so "C:\a\b.mp3" gives "C:\a". Without a
-    ''' backslash the result is empty.
+    ''' Returns everything before the last backslash (or the platform's directory separator), so
+    ''' "C:\a\b.mp3" gives "C:\a". Without one the result is empty.
     ''' </summary>
     Public Function GetDirectoryPath(ByVal incomingString As String) As String
         'this returns the folder of a path
         Dim tempString As String = String.Empty
         For I As Integer = Len(incomingString) To 1 Step -1
-            If Mid(incomingString, I, 1) = Convert.ToChar(92) Then
+            If Mid(incomingString, I, 1) = Convert.ToChar(92) OrElse Mid(incomingString, I, 1) = System.IO.Path.DirectorySeparatorChar Then
                 tempString = Left(incomingString, I - 1)
                 Exit For
             End If
@@ -335,8 +335,8 @@ Module Utilities
         Return tempString
     End Function
     ''' <summary>
-    ''' Returns the text after the last backslash. It is empty when there is no backslash or the
-    ''' path ends with one.
+    ''' Returns the text after the last backslash (or the platform's directory separator). It is
+    ''' empty when there is none or the path ends with one.
     ''' </summary>
     Public Function GetFileNameFromPath(ByVal incomingString As String) As String
         'this returns just the filename 
@@ -345,7 +345,7 @@ Module Utilities
 
         i = Len(incomingString)
         For tempInteger As Integer = i To 1 Step -1
-            If Mid(incomingString, tempInteger, 1) = Convert.ToChar(92) Then
+            If Mid(incomingString, tempInteger, 1) = Convert.ToChar(92) OrElse Mid(incomingString, tempInteger, 1) = System.IO.Path.DirectorySeparatorChar Then
                 tempString = Right(incomingString, i - tempInteger)
                 Exit For
             End If
@@ -380,7 +380,7 @@ Module Utilities
         Dim stringLength As Integer = 0
         stringLength = incomingString.Length
         For i = stringLength To 1 Step -1
-            If Mid(incomingString, i, 1) = Convert.ToChar(92) Then
+            If Mid(incomingString, i, 1) = Convert.ToChar(92) OrElse Mid(incomingString, i, 1) = System.IO.Path.DirectorySeparatorChar Then
                 tempString = Right(incomingString, stringLength - i)
                 Exit For
             End If

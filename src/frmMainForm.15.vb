@@ -34,7 +34,7 @@ Partial Public Class frmMainForm
             lsiTrackToUpdate.SubItems(GetColumnHeaderTwo.Index).Text = row.Album.ArtistName
             lsiTrackToUpdate.SubItems(GetColumnHeaderSixteen.Index).Text = row.Album.AlbumTitle
             lsiTrackToUpdate.SubItems(GetColumnHeaderThree.Index).Text = row.Album.ReleaseDate
-            ' Keeps the first four characters, e.g. a description starting "1999 remaster" gives
+            ' Keeps the first four characters, e.g. a release date "1999-05-01" in Description gives
             ' "1999"; a shorter or Nothing description yields the whole or an empty string.
             lsiTrackToUpdate.SubItems(GetColumnHeaderFourteen.Index).Text = Strings.Left(row.Album.Description, 4)
             lsiTrackToUpdate.SubItems(GetColumnHeaderSix.Index).Text = row.Album.Copyright

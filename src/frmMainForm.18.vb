@@ -140,7 +140,8 @@ Partial Public Class frmMainForm
     End Sub
 
     Private Sub PreviewSelectedFile(ByVal a As System.Object, ByVal e As System.EventArgs)
-        ' Needs at least one selected row; only the first selected row is previewed.
+        ' Only the first selected row is previewed; with none the user is told so.
+        If Not IsDataGridViewSelection(GetFileGrid()) Then Exit Sub
         Dim row As DataGridViewRow = GetFileGrid().SelectedRows(0)
         Dim fileName As String = CStr(row.Cells(StringDecryptor.DecryptString(493800808)).Value)
         ' A missing file stops here, before a new player is created.

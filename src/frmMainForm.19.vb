@@ -42,10 +42,11 @@ Partial Public Class frmMainForm
 
             'sai se a biblioteca não estiver acessivel
             If Not (_library.TestConnection()) Then
-                ' End stops the whole application, not just this handler, so an unreachable
-                ' library closes the program.
+                ' An unreachable library leaves the tab disconnected; the program goes on.
                 MsgBox(StringDecryptor.DecryptString(493811834))
-                End
+                _library = Nothing
+                Me.Cursor = Cursors.Arrow
+                Exit Sub
             End If
 
             'carregando as listas de generos
@@ -447,6 +448,7 @@ Partial Public Class frmMainForm
 
     Private Sub OnImportFromLastFileClick(ByVal sender As Object, _
                                           ByVal e As System.EventArgs)
+        If Not IsDataGridViewSelection(_audioLibraryDataGridView) Then Exit Sub
         'obtem o diretório selecionado
         Dim audioDirectory As String = String.Empty
 
@@ -492,7 +494,7 @@ Partial Public Class frmMainForm
 
             Dim lastRowFromGrid As String = String.Empty
 
-            ' This needs at least one selected row. With none, the index is -1 and Item throws.
+            ' At least one row is selected (checked on entry), so the index is 0 or more.
             Dim lastRowSelectedFromGrid As Integer = _audioLibraryDataGridView.SelectedRows.Count - 1
 
             ' Prefixing String.Empty turns a Nothing cell value into an empty string, so Length
@@ -515,6 +517,7 @@ Partial Public Class frmMainForm
 
     Private Sub OnImportTagsClick2(ByVal sender As Object, _
                                    ByVal e As System.EventArgs)
+        If Not IsDataGridViewSelection(_audioLibraryDataGridView) Then Exit Sub
         'obtem o diretório selecionado
         Dim audioDirectory As String = String.Empty
 

@@ -119,7 +119,7 @@ Partial Public Class frmMainForm
             GetSearchControl().SetFilePath(item.SubItems(GetArtistColumn().Index).Text)
             GetSearchControl().Play(0)
             If GetSearchControl().GetLengthSeconds() > 0 Then
-                GetProgressBar().Maximum = GetSearchControl().GetLengthSeconds()
+                GetPositionSlider().Maximum = GetSearchControl().GetLengthSeconds()
                 GetElapsedLabel().Text = Utilities.FormatSeconds(GetSearchControl().GetLengthSeconds(), StringDecryptor.DecryptString(493764554))
                 GetSearchControl().SetLoop(GetTagCommandSet().GetLoopMenuItem().Checked)
                 ApplyTagValues(item)

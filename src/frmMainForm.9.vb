@@ -108,8 +108,8 @@ Partial Class frmMainForm
         End If
 
         GetPlayListView().Items.Clear()
-        ' The anchor is reset together with the cleared items so that a range selection never
-        ' starts from an index that no longer exists.
+        ' The list's file count (anchorIndex, read by the trial cap) is reset together with the
+        ' cleared items.
         AppGlobals.MainForm.GetPlayListView().SetAnchorIndex(0)
 
         ClearTagFields(False)
@@ -133,7 +133,7 @@ Partial Class frmMainForm
         GetMainFileList().EndUpdate()
 
         ' After the last item is removed, the list-dependent buttons and the picture are hidden,
-        ' and the anchor returns to 0 so the next range selection starts at the top.
+        ' and the list's file count (anchorIndex, read by the trial cap) returns to 0.
         If GetMainFileList().Items.Count = 0 Then
             GetSecondButton().Visible = False
             GetMultiPanelButton().Visible = False

@@ -4458,7 +4458,7 @@ Partial Class frmMainForm
         Me.KeyPreview = True
         Me.MainMenuStrip = Me._mainMenuStrip
         Me.Name = "frmMainForm"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Mp3TagExpress"
         CType(Me._autoLookupArtworkPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me._taggingSecondPictureBox, System.ComponentModel.ISupportInitialize).EndInit()

@@ -325,6 +325,8 @@ Partial Class frmMainForm
         ' Audio Library tab (frmMainForm.18 / .19 / .20)
         AddHandler Me._audioLibraryOpenButton.Click, AddressOf OnLoadLibraryClick
         AddHandler Me._audioLibraryAddButton.Click, AddressOf OnNoOpClick
+        AddHandler Me._audioLibraryAddFolderMenuItem.Click, AddressOf OnLibraryAddFolderClick
+        AddHandler Me._audioLibraryRefreshButton.Click, AddressOf OnRefreshLibraryLocationsClick
         AddHandler Me._audioLibraryRemoveButton.Click, AddressOf OnEditSelectedClick
         AddHandler Me._audioLibraryRemoveFilesMenuItem.Click, AddressOf OnSaveAllClick
         AddHandler Me._audioLibraryPlaylistAddButton.Click, AddressOf OnSaveSelectedClick
