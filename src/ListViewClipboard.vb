@@ -231,6 +231,8 @@ Public NotInheritable Class ListViewClipboard
             ' A clipboard read that throws, for example while another process holds it, is treated
             ' as empty.
             myClipboard = CStr(Clipboard.GetData(DataFormats.Text))
+            ' GetData gives Nothing when the clipboard holds no text.
+            If myClipboard Is Nothing Then myClipboard = String.Empty
         Catch ex As Exception
             myClipboard = String.Empty
         End Try
@@ -347,6 +349,8 @@ Public NotInheritable Class ListViewClipboard
         Dim myClipboard As String = String.Empty
         Try
             myClipboard = CStr(Clipboard.GetData(DataFormats.Text))
+            ' GetData gives Nothing when the clipboard holds no text.
+            If myClipboard Is Nothing Then myClipboard = String.Empty
         Catch ex As Exception
             myClipboard = String.Empty
         End Try
@@ -396,6 +400,8 @@ Public NotInheritable Class ListViewClipboard
 
         Try
             myClipboard = CStr(Clipboard.GetData(DataFormats.Text))
+            ' GetData gives Nothing when the clipboard holds no text.
+            If myClipboard Is Nothing Then myClipboard = String.Empty
         Catch ex As Exception
             myClipboard = String.Empty
         End Try

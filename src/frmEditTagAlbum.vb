@@ -12,6 +12,12 @@ Public Class frmEditTagAlbum
     Private _discNumber As UInteger            ' Disc Number
 
     ''' <summary>
+    ''' The form property that the designer binds to a setting; both names are hidden ids
+    ''' (StringDecryptor 493776696 and 493776681), so the binding needs a property of that name.
+    ''' </summary>
+    Public Property s493776696 As String
+
+    ''' <summary>
     ''' Properties set before the form is shown are copied into the boxes by Load.
     ''' </summary>
     Public Sub New()

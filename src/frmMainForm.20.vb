@@ -283,6 +283,7 @@ Partial Public Class frmMainForm
 
 	Private Sub ClearSelectedTags()
 
+		If Not IsDataGridViewSelection(GetSearchResultsGrid()) Then Exit Sub
 		Dim eintMsgBoxResult As MsgBoxResult = MsgBox(StringTable.DecryptString(493813178), vbYesNo, StringTable.DecryptString(493813220))
 
 

@@ -665,6 +665,20 @@ Namespace My
             End Set
         End Property
         
+        ' Named by a hidden id: frmEditTagAlbum's designer binds a form property to the setting
+        ' StringDecryptor.DecryptString(493776681).
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property s493776681() As String
+            Get
+                Return CType(Me("s493776681"),String)
+            End Get
+            Set
+                Me("s493776681") = value
+            End Set
+        End Property
+        
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0, 0")>  _

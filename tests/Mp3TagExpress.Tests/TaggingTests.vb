@@ -1,0 +1,193 @@
+' The tagging tab's jobs through the program's own classes, on real MP3 files made at run time
+' with Debian's sox and lame in a temporary folder. Needs a display (xvfb-run) and MONO_IOMAP=all
+' for the code's backslash paths.
+Imports System.Diagnostics
+Imports System.Reflection
+
+Public Class TaggingTests
+
+    Private Shared Sub Run(ByVal exe As String, ByVal args As String)
+        Dim p As Process = Process.Start(New ProcessStartInfo(exe, args) With {.UseShellExecute = False, .CreateNoWindow = True})
+        p.WaitForExit()
+        Assert.Equal(0, p.ExitCode)
+    End Sub
+
+    ''' <summary>
+    ''' Makes a half-second MP3 at path; lameTags are lame's tag options ("" for a file without tags).
+    ''' </summary>
+    Private Shared Function MakeMp3(ByVal path As String, ByVal lameTags As String) As String
+        Dim wav As String = path & ".wav"
+        Run("sox", "-n -r 22050 -c 1 """ & wav & """ synth 0.5 sine 440")
+        Run("lame", "--quiet " & lameTags & " """ & wav & """ """ & path & """")
+        File.Delete(wav)
+        Return path
+    End Function
+
+    Private Shared Function NewFolder() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "mp3te_tagging_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
+    ''' <summary>
+    ''' A main form as the program makes it, its tagging list filled from dir the way AddFolderToList
+    ''' does (FileLoader, subfolders included). Returns the rows that are files, not folder headers.
+    ''' </summary>
+    Private Shared Function LoadFolder(ByVal dir As String) As List(Of ListViewItem)
+        AppGlobals._paths = New AppPaths()
+        AppGlobals._licenseChecker = New TrialLicense()
+        AppGlobals._sharedState = New FileLoadErrorLog()
+        AppGlobals.MainForm = New frmMainForm()
+        Dim f As frmMainForm = AppGlobals.MainForm
+        Dim lv As ListView = f._fileTaggingListView
+        Dim handle As IntPtr = lv.Handle
+        ' The undo depth the main form's start sets from the settings.
+        f._taggingUndoManager.SetMaxUndoLevels(SettingsHolder.Settings.OptionsMaxUndoLevels)
+        Dim loader As New FileLoader(lv, dir, "*.mp3", True, False, False)
+        loader.Search()
+        lv.Items.AddRange(CType(loader.GetItems().ToArray(GetType(ListViewItem)), ListViewItem()))
+        Return lv.Items.Cast(Of ListViewItem)().Where(Function(r) Not f.IsRowHeader(r)).ToList()
+    End Function
+
+    ''' <summary>
+    ''' Runs action while a timer hands each dialog it opens to onDialog (which must close it).
+    ''' </summary>
+    Private Shared Sub WithDialogs(ByVal action As Action, ByVal onDialog As Action(Of Form))
+        Dim busy As Boolean = False
+        Dim tmr As New Timer() With {.Interval = 150}
+        AddHandler tmr.Tick, Sub()
+                                 If busy Then Exit Sub
+                                 busy = True
+                                 For Each frm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                     If frm IsNot AppGlobals.MainForm AndAlso frm.Visible AndAlso frm.Modal Then onDialog(frm)
+                                 Next
+                                 busy = False
+                             End Sub
+        tmr.Start()
+        Try
+            action()
+        Finally
+            tmr.Stop()
+            tmr.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The text of a message box (Mono's MessageBoxForm keeps it in msgbox_text).
+    ''' </summary>
+    Private Shared Function MessageText(ByVal frm As Form) As String
+        Dim fi As FieldInfo = frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return If(fi Is Nothing, Nothing, CStr(fi.GetValue(frm)))
+    End Function
+
+    <Fact>
+    Public Sub AddFolderLoadsSubfoldersWithTheirTagsAndFileNames()
+        Dim dir As String = NewFolder()
+        Directory.CreateDirectory(Path.Combine(dir, "sub"))
+        MakeMp3(Path.Combine(dir, "top.mp3"), "--ta ""Top Artist""")
+        MakeMp3(Path.Combine(dir, "sub", "inner.mp3"), "--ta ""Inner Artist""")
+        Dim rows As List(Of ListViewItem) = LoadFolder(dir)
+        Dim f As frmMainForm = AppGlobals.MainForm
+        Assert.Equal({"Inner Artist", "Top Artist"}, rows.Select(Function(r) r.SubItems(f._taggingArtistColumn.Index).Text).OrderBy(Function(s) s).ToArray())
+        Assert.Equal({"inner.mp3", "top.mp3"}, rows.Select(Function(r) r.SubItems(f._taggingFileNameColumn.Index).Text).OrderBy(Function(s) s).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub EditingTheArtistOfTwoRowsAndSavingWritesBothFiles()
+        Dim dir As String = NewFolder()
+        MakeMp3(Path.Combine(dir, "a.mp3"), "--ta ""Old A""")
+        MakeMp3(Path.Combine(dir, "b.mp3"), "--ta ""Old B""")
+        Dim rows As List(Of ListViewItem) = LoadFolder(dir)
+        Dim f As frmMainForm = AppGlobals.MainForm
+        rows.ForEach(Sub(r) r.Selected = True)
+        Dim editor As New TrackListEditor(f._fileTaggingListView.SelectedItems)
+        editor.SetArtist("New Artist")
+        editor.ApplyPendingEdits()
+        Assert.Equal(2, f.SaveAllTags())
+        For Each row As ListViewItem In rows
+            Assert.Equal("New Artist", TagLib.File.Create(row.SubItems(f._taggingFullFileNameColumn.Index).Text).Tag.FirstPerformer)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RenameSelectedFileMovesTheFileAndItsRow()
+        Dim dir As String = NewFolder()
+        MakeMp3(Path.Combine(dir, "old.mp3"), "--ta X")
+        Dim rows As List(Of ListViewItem) = LoadFolder(dir)
+        Dim f As frmMainForm = AppGlobals.MainForm
+        rows(0).Selected = True
+        WithDialogs(Sub() f._taggingRenameSelectedFileMenuItem.PerformClick(),
+                    Sub(dlg)
+                        Dim frm As frmRenameFile = CType(dlg, frmRenameFile)
+                        frm.txtFileName.Text = "new.mp3"
+                        frm.btnApply.PerformClick()
+                        frm.Close()
+                    End Sub)
+        Assert.True(File.Exists(Path.Combine(dir, "new.mp3")))
+        Assert.False(File.Exists(Path.Combine(dir, "old.mp3")))
+        Assert.Equal("new.mp3", rows(0).SubItems(f._taggingFileNameColumn.Index).Text)
+    End Sub
+
+    <Fact>
+    Public Sub AppendDialogRefusesAnEmptyTextWithItsMessage()
+        Dim messages As New List(Of String)
+        Using dlg As New AppendTextForm(AppendTextForm.AppendMode.Artist)
+            dlg.Show()
+            dlg.txtValueToAppend.Text = String.Empty
+            WithDialogs(Sub() dlg.btnOk.PerformClick(),
+                        Sub(box)
+                            messages.Add(MessageText(box))
+                            box.Close()
+                        End Sub)
+            Assert.Equal({"Please insert text to append."}, messages.ToArray())
+            Assert.True(dlg.Visible)
+            Assert.NotEqual(AppendTextForm.DialogOutcome.Append, dlg.GetOutcome())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PasteWithAnEmptyClipboardChangesNothing()
+        Dim dir As String = NewFolder()
+        MakeMp3(Path.Combine(dir, "a.mp3"), "--ta ""Keep Me""")
+        Dim rows As List(Of ListViewItem) = LoadFolder(dir)
+        Dim f As frmMainForm = AppGlobals.MainForm
+        rows(0).Selected = True
+        Clipboard.Clear()
+        Dim shown As Integer = 0
+        WithDialogs(Sub() f._taggingPasteArtistMenuItem.PerformClick(),
+                    Sub(box)
+                        shown += 1
+                        box.Close()
+                    End Sub)
+        Assert.Equal(1, shown)
+        Assert.Equal("Keep Me", rows(0).SubItems(f._taggingArtistColumn.Index).Text)
+    End Sub
+
+    <Fact>
+    Public Sub Mp3WithoutId3v2LoadsAndOnlyAnUntaggedFileHasNoTags()
+        Dim dir As String = NewFolder()
+        Dim v1 As New TagEditor(MakeMp3(Path.Combine(dir, "v1.mp3"), "--id3v1-only --ta ""Only V1"""), ".mp3")
+        v1.ReadTags()
+        Assert.Equal(String.Empty, v1.GetErrorMessage())
+        Assert.Equal("Only V1", v1.GetArtist())
+        Assert.False(v1.HasNoTags())
+        Dim bare As New TagEditor(MakeMp3(Path.Combine(dir, "bare.mp3"), ""), ".mp3")
+        bare.ReadTags()
+        Assert.True(bare.HasNoTags())
+    End Sub
+
+    <Fact>
+    Public Sub FileSearcherEntersSubfoldersOnlyWhenAsked()
+        Dim dir As String = NewFolder()
+        Directory.CreateDirectory(Path.Combine(dir, "sub"))
+        File.WriteAllText(Path.Combine(dir, "top.mp3"), "x")
+        File.WriteAllText(Path.Combine(dir, "sub", "inner.mp3"), "x")
+        Dim all As New FileSearcher()
+        all.StartSearch(dir, "*.mp3", Nothing, True)
+        Assert.Equal(2, all.GetFiles().Count)
+        Dim topOnly As New FileSearcher()
+        topOnly.StartSearch(dir, "*.mp3", Nothing, False)
+        Assert.Equal(1, topOnly.GetFiles().Count)
+    End Sub
+
+End Class
