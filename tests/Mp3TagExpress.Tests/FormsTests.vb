@@ -1,0 +1,54 @@
+Public Class FormsTests
+
+    <Fact>
+    Public Sub ResourcesReadThroughImageResourcesAndUiResourcesAsTheFormsDo()
+        ' TextPrintForm / CdRipperForm / the main form read these at InitializeComponent or Load.
+        Assert.IsType(Of System.Drawing.Bitmap)(ImageResources.LoadImage1())
+        Assert.Equal(New System.Drawing.Size(120, 118), DirectCast(ImageResources.LoadImage9(), System.Drawing.Image).Size)
+        Assert.IsType(Of System.Drawing.Bitmap)(UiResources.GetBitmap11())
+        Assert.NotNull(UiResources.GetIcon2())
+        ' A text resource holds the stand-in token of its hidden key, never a hidden text.
+        Assert.Equal(StringDecryptor.DecryptString(493831866), UiResources.GetText1())
+    End Sub
+
+    <Fact>
+    Public Sub SeparatorCharsDialogStoresItsValueAndItSurvivesReload()
+        Dim settings As Global.Mp3TagExpress.My.MySettings = Global.Mp3TagExpress.My.MySettings.Default
+        Dim old As String = settings.OptionsGlobalSeperatorChars
+        Dim oldSize As System.Drawing.Size = settings.frmLyricsSize
+        Try
+            settings.frmLyricsSize = New System.Drawing.Size(701, 502)
+            Using frm As New frmGlobalSeparatorChars()
+                frm.Show()
+                Assert.Equal(old, frm.txtSeparatorChars.Text)
+                frm.txtSeparatorChars.Text = "+"
+                frm.btnSave.PerformClick()     ' stores the setting, saves, and hands it to the tag jobs
+            End Using
+            Assert.Equal("+", SharedState.SharedValue)
+            settings.Reload()
+            Assert.Equal("+", settings.OptionsGlobalSeperatorChars)
+            Assert.Equal(New System.Drawing.Size(701, 502), settings.frmLyricsSize)
+            Assert.False(settings.OptionsListViewFgColor.IsEmpty)   ' an untouched setting keeps its value after Save
+        Finally
+            settings.OptionsGlobalSeperatorChars = old
+            settings.frmLyricsSize = oldSize
+            settings.Save()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EditAlbumDialogBindsItsHiddenNamedSetting()
+        ' The designer binds a property and a setting both named by hidden ids.
+        Using frm As New frmEditTagAlbum()
+            Assert.Equal(1, frm.DataBindings.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ErrorReportMailFailsWithNothingListening()
+        ' The exception dialog then copies the report to the clipboard and offers the log.
+        Assert.Equal("127.0.0.1", SettingsHolder.Settings.ErrorReportSmtpServer)
+        Assert.False(ErrorReporter.SendExceptionEmailReport(New SystemInfo(), New InvalidOperationException("test")))
+    End Sub
+
+End Class
