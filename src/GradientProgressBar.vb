@@ -183,10 +183,6 @@ Public Class GradientProgressBar
     ''' <summary>
     ''' The number of items the run will handle (the ripper's checked tracks).
     ''' </summary>
-    Public Function GetCheckedNum() As Integer
-        Return m_CheckedNum
-    End Function
-
     Public Sub SetCheckedNum(ByVal value As Integer)
         m_CheckedNum = value
     End Sub

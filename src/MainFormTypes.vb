@@ -19,10 +19,6 @@ Public Class ProgressBarXp
         Me.Size = New Size(100, 8)
     End Sub
 
-    Public Function GetLevel() As Integer
-        Return _level
-    End Function
-
     Public Sub SetLevel(ByVal value As Integer)
         _level = Math.Max(0, Math.Min(_maximum, value))
         Me.Invalidate()
