@@ -259,20 +259,4 @@ Partial Friend NotInheritable Class CdRipperForm
         printForm.ShowDialog(Me)
     End Sub
 
-    ''' <summary>
-    ''' The advanced button opens the MP3 settings; a bit rate applied there becomes the ripper's.
-    ''' </summary>
-    Private Sub ShowMp3Settings(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click
-        Using dialog As New Mp3SettingsDialog()
-            Dim bitRate As UInteger
-            If UInteger.TryParse(GenreBox.Text, bitRate) Then
-                Dim format As New WaveLib.WaveFormat(44100, 16, 2)
-                dialog.EditMp3Writer1.Config = New Yeti.MMedia.Mp3.Mp3WriterConfig(format, New Yeti.Lame.BE_CONFIG(format, bitRate))
-            End If
-            dialog.ShowDialog(Me)
-            Dim config As Yeti.MMedia.Mp3.Mp3WriterConfig = dialog.GetConfig()
-            If config IsNot Nothing Then GenreBox.Text = config.Mp3Config.dwBitrate.ToString()
-        End Using
-    End Sub
-
 End Class

@@ -456,9 +456,9 @@ Partial Friend NotInheritable Class CdRipperForm
         Me.CloseButton.Name = "btnTimerRemove"
         Me.CloseButton.Size = New System.Drawing.Size(70, 25)
         Me.CloseButton.TabIndex = 4
-        Me.CloseButton.Text = "Advanced..."
+        Me.CloseButton.Text = "Remove"
         Me.CloseButton.UseVisualStyleBackColor = True
-        Me.CloseButton.Visible = True
+        Me.CloseButton.Visible = False
         '
         'bassVisual1
         '

@@ -18,10 +18,6 @@ Friend NotInheritable Class WindowStateKeeper
         AddHandler StateLoaded, handler
     End Sub
 
-    Public Sub RemoveStateLoadedHandler(ByVal handler As StateLoadedHandler)
-        RemoveHandler StateLoaded, handler
-    End Sub
-
     Private isDisposed As Boolean
     ''' <summary>
     ''' Reports whether the form has been activated and has not yet started closing.

@@ -178,7 +178,7 @@ Partial Class frmDictionaryReplace
         '
         'btnEditTerm
         '
-        Me.btnEditTerm.Image = CType(Global.Mp3TagExpress.DrawingResources.TagArtworkArrowDownGrey, System.Drawing.Image)
+        Me.btnEditTerm.Image = CType(Global.DrawingResources.TagArtworkArrowDownGrey, System.Drawing.Image)
         Me.btnEditTerm.Location = New System.Drawing.Point(8, 57)
         Me.btnEditTerm.Name = Global.Mp3TagExpress.LocalizedStrings.GetString(1479174287)
         Me.btnEditTerm.Size = New System.Drawing.Size(36, 32)
@@ -187,7 +187,7 @@ Partial Class frmDictionaryReplace
         '
         'btnAddTerm
         '
-        Me.btnAddTerm.Image = CType(Global.Mp3TagExpress.DrawingResources.TagArtworkArrowUpGrey, System.Drawing.Image)
+        Me.btnAddTerm.Image = CType(Global.DrawingResources.TagArtworkArrowUpGrey, System.Drawing.Image)
         Me.btnAddTerm.Location = New System.Drawing.Point(8, 19)
         Me.btnAddTerm.Name = Global.Mp3TagExpress.LocalizedStrings.GetString(1479174333)
         Me.btnAddTerm.Size = New System.Drawing.Size(36, 32)

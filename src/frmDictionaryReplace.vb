@@ -253,10 +253,10 @@ Public Class frmDictionaryReplace
 
         _formResult = FormResultType.OK
 
-        My.Settings.frmReplaceTextApplyToArtist = _applyToArtist
-        My.Settings.frmReplaceTextApplyToAlbum = _applyToAlbum
-        My.Settings.frmReplaceTextApplyToTitle = Me._applyToTitle
-        My.Settings.frmReplaceTextApplyToFileName = Me._applyToFileName
+        AppContext2.appSettings.frmReplaceTextApplyToArtist = _applyToArtist
+        AppContext2.appSettings.frmReplaceTextApplyToAlbum = _applyToAlbum
+        AppContext2.appSettings.frmReplaceTextApplyToTitle = Me._applyToTitle
+        AppContext2.appSettings.frmReplaceTextApplyToFileName = Me._applyToFileName
 
         Me.Close()
 
@@ -323,22 +323,22 @@ Public Class frmDictionaryReplace
 
         ' Get values from app settings
         ' --------------------------------------------------------------------------------
-        _applyToArtist = My.Settings.frmDictionaryReplaceApplyToArtist
-        _applyToAlbum = My.Settings.frmDictionaryReplaceApplyToAlbum
-        _applyToTitle = My.Settings.frmDictionaryReplaceApplyToTitle
-        _applyToFileName = My.Settings.frmDictionaryReplaceApplyToFileName
+        _applyToArtist = AppContext2.appSettings.frmDictionaryReplaceApplyToArtist
+        _applyToAlbum = AppContext2.appSettings.frmDictionaryReplaceApplyToAlbum
+        _applyToTitle = AppContext2.appSettings.frmDictionaryReplaceApplyToTitle
+        _applyToFileName = AppContext2.appSettings.frmDictionaryReplaceApplyToFileName
 
         ' Set form location
         ' --------------------------------------------------------------------------------
-        If My.Settings.frmDictionaryReplaceLocation.IsEmpty Then
+        If AppContext2.appSettings.frmDictionaryReplaceLocation.IsEmpty Then
             Me.CenterToScreen()
         Else
-            Me.Location = My.Settings.frmDictionaryReplaceLocation
+            Me.Location = AppContext2.appSettings.frmDictionaryReplaceLocation
         End If
 
         ' Set Previous Replacement Terms
         ' --------------------------------------------------------------------------------
-        If My.Settings.frmDictionaryReplaceReplacementTerms IsNot Nothing Then
+        If AppContext2.appSettings.frmDictionaryReplaceReplacementTerms IsNot Nothing Then
 
             Dim structAddOneReplacementTerm As New ReplaceTermsStructure
 
@@ -346,7 +346,7 @@ Public Class frmDictionaryReplace
             ' and the encoded replacement. Count must be a multiple of 3, because a trailing
             ' partial triple makes Item(i + 1) or Item(i + 2) go out of range. Six entries load as
             ' two terms.
-            For i As Integer = 0 To My.Settings.frmDictionaryReplaceReplacementTerms.Count - 1 Step 3
+            For i As Integer = 0 To AppContext2.appSettings.frmDictionaryReplaceReplacementTerms.Count - 1 Step 3
 
                 If i Mod 3 = 0 Then
                     structAddOneReplacementTerm = New ReplaceTermsStructure
@@ -354,14 +354,14 @@ Public Class frmDictionaryReplace
 
                 ' Only the exact string that SaveFormValues writes for an active term marks it
                 ' active. Any other text loads the term as switched off.
-                If My.Settings.frmDictionaryReplaceReplacementTerms.Item(i + 0) = LocalizedStrings.GetString(1479161385) Then
+                If AppContext2.appSettings.frmDictionaryReplaceReplacementTerms.Item(i + 0) = LocalizedStrings.GetString(1479161385) Then
                     structAddOneReplacementTerm.booReplaceValueActive = True
                 Else
                     structAddOneReplacementTerm.booReplaceValueActive = False
                 End If
 
-                structAddOneReplacementTerm.strValueToReplace = Formatter.WrapperDecode(My.Settings.frmDictionaryReplaceReplacementTerms.Item(i + 1))
-                structAddOneReplacementTerm.strReplacementValue = Formatter.WrapperDecode(My.Settings.frmDictionaryReplaceReplacementTerms.Item(i + 2))
+                structAddOneReplacementTerm.strValueToReplace = Formatter.WrapperDecode(AppContext2.appSettings.frmDictionaryReplaceReplacementTerms.Item(i + 1))
+                structAddOneReplacementTerm.strReplacementValue = Formatter.WrapperDecode(AppContext2.appSettings.frmDictionaryReplaceReplacementTerms.Item(i + 2))
 
                 Me.frm_ReplacementTerms.Add(structAddOneReplacementTerm)
 
@@ -375,45 +375,45 @@ Public Class frmDictionaryReplace
 
         ' Save form location to app settings
         ' --------------------------------------------------------------------------------
-        My.Settings.frmDictionaryReplaceLocation = Me.Location
+        AppContext2.appSettings.frmDictionaryReplaceLocation = Me.Location
 
         ' Save form values to app settings
         ' --------------------------------------------------------------------------------
-        My.Settings.frmDictionaryReplaceApplyToArtist = _applyToArtist
-        My.Settings.frmDictionaryReplaceApplyToAlbum = _applyToAlbum
-        My.Settings.frmDictionaryReplaceApplyToTitle = _applyToTitle
-        My.Settings.frmDictionaryReplaceApplyToFileName = _applyToFileName
+        AppContext2.appSettings.frmDictionaryReplaceApplyToArtist = _applyToArtist
+        AppContext2.appSettings.frmDictionaryReplaceApplyToAlbum = _applyToAlbum
+        AppContext2.appSettings.frmDictionaryReplaceApplyToTitle = _applyToTitle
+        AppContext2.appSettings.frmDictionaryReplaceApplyToFileName = _applyToFileName
 
         ' Save replace terms to app settings
         ' --------------------------------------------------------------------------------
         If Me.frm_ReplacementTerms.Count > 0 Then
 
-            If My.Settings.frmDictionaryReplaceReplacementTerms Is Nothing Then My.Settings.frmDictionaryReplaceReplacementTerms = New Specialized.StringCollection
-            My.Settings.frmDictionaryReplaceReplacementTerms.Clear()
+            If AppContext2.appSettings.frmDictionaryReplaceReplacementTerms Is Nothing Then AppContext2.appSettings.frmDictionaryReplaceReplacementTerms = New Specialized.StringCollection
+            AppContext2.appSettings.frmDictionaryReplaceReplacementTerms.Clear()
 
             For Each structReplacementText As ReplaceTermsStructure In Me.frm_ReplacementTerms
 
                 ' Inactive terms are stored with a different flag string. SetFormValues reads
                 ' anything other than the active string as inactive.
                 If structReplacementText.booReplaceValueActive Then
-                    My.Settings.frmDictionaryReplaceReplacementTerms.Add(LocalizedStrings.GetString(1479161385))
+                    AppContext2.appSettings.frmDictionaryReplaceReplacementTerms.Add(LocalizedStrings.GetString(1479161385))
                 Else
-                    My.Settings.frmDictionaryReplaceReplacementTerms.Add(LocalizedStrings.GetString(1479173998))
+                    AppContext2.appSettings.frmDictionaryReplaceReplacementTerms.Add(LocalizedStrings.GetString(1479173998))
                 End If
 
-                My.Settings.frmDictionaryReplaceReplacementTerms.Add(Formatter.WrapperEncode(structReplacementText.strValueToReplace))
-                My.Settings.frmDictionaryReplaceReplacementTerms.Add(Formatter.WrapperEncode(structReplacementText.strReplacementValue))
+                AppContext2.appSettings.frmDictionaryReplaceReplacementTerms.Add(Formatter.WrapperEncode(structReplacementText.strValueToReplace))
+                AppContext2.appSettings.frmDictionaryReplaceReplacementTerms.Add(Formatter.WrapperEncode(structReplacementText.strReplacementValue))
 
             Next
 
         Else
 
-            If My.Settings.frmDictionaryReplaceReplacementTerms Is Nothing Then My.Settings.frmDictionaryReplaceReplacementTerms = New Specialized.StringCollection
-            My.Settings.frmDictionaryReplaceReplacementTerms.Clear()
+            If AppContext2.appSettings.frmDictionaryReplaceReplacementTerms Is Nothing Then AppContext2.appSettings.frmDictionaryReplaceReplacementTerms = New Specialized.StringCollection
+            AppContext2.appSettings.frmDictionaryReplaceReplacementTerms.Clear()
 
         End If
 
-        My.Settings.Save()
+        AppContext2.appSettings.Save()
 
     End Sub
 

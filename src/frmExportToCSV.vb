@@ -14,7 +14,7 @@ Public Class frmExportToCSV
 
     Private Sub frmExportToCSV_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        If Len(Dir$(AppGlobals._paths.GetDataFolder() & "\csvexportview.xml", FileAttribute.Normal)) = 0 Then Exit Sub
+        If Len(Dir$(AppContext.Connection.CentralAppFolder & "\csvexportview.xml", FileAttribute.Normal)) = 0 Then Exit Sub
 
         Try
             Me.ListViewCSVColumns.Items.Clear()
@@ -26,7 +26,7 @@ Public Class frmExportToCSV
         Try
 
             Dim bin As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-            Dim fs As System.IO.FileStream = New System.IO.FileStream(AppGlobals._paths.GetDataFolder() & "\csvexportview.xml", IO.FileMode.Open)
+            Dim fs As System.IO.FileStream = New System.IO.FileStream(AppContext.Connection.CentralAppFolder & "\csvexportview.xml", IO.FileMode.Open)
 
             'Load listviewitems from serialized arraylist.
             Me.ListViewCSVColumns.Items.AddRange(bin.Deserialize(fs).ToArray(GetType(System.Windows.Forms.ListViewItem)))
@@ -44,7 +44,7 @@ Public Class frmExportToCSV
 
         Try
             Dim bin As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-            Dim fs As System.IO.FileStream = New System.IO.FileStream(AppGlobals._paths.GetDataFolder() & "\csvexportview.xml", IO.FileMode.Create)
+            Dim fs As System.IO.FileStream = New System.IO.FileStream(AppContext.Connection.CentralAppFolder & "\csvexportview.xml", IO.FileMode.Create)
             bin.Serialize(fs, New Collections.ArrayList(Me.ListViewCSVColumns.Items))
             fs.Close()
 
@@ -78,8 +78,8 @@ Public Class frmExportToCSV
         End If
 
         'Enter directory
-        If My.Settings.LastCSVExportTargetPath.Length > 0 Then
-            Me.FolderBrowserDialog1.SelectedPath = My.Settings.LastCSVExportTargetPath
+        If AppContext2.UserSettings.LastCSVExportTargetPath.Length > 0 Then
+            Me.FolderBrowserDialog1.SelectedPath = AppContext2.UserSettings.LastCSVExportTargetPath
         Else
             Me.FolderBrowserDialog1.SelectedPath = Environment.SpecialFolder.MyComputer
         End If
@@ -87,14 +87,14 @@ Public Class frmExportToCSV
         Dim result As DialogResult = Me.FolderBrowserDialog1.ShowDialog
 
         If result = Windows.Forms.DialogResult.OK Then
-            My.Settings.LastCSVExportTargetPath = Me.FolderBrowserDialog1.SelectedPath
+            AppContext2.UserSettings.LastCSVExportTargetPath = Me.FolderBrowserDialog1.SelectedPath
         Else
             MsgBox("Select a path to save ...")
             Exit Sub
         End If
 
         'Set static clsFileLoadException data for logging
-        AppGlobals._sharedState.Clear()
+        AppContext.clsFileLoadException.ClearStaticExceptionList()
 
         Dim StatCounter As Integer = 0
         Dim FileToWriteTo As String = String.Empty
@@ -122,9 +122,9 @@ Public Class frmExportToCSV
         Me.tspbExportProgress.Visible = True
 
         'Update status to reflect number of files to be converted
-        Me.tsslStat.Text = "Converting " & AppGlobals.MainForm.ListOfMp3s.FileCount & " files"
+        Me.tsslStat.Text = "Converting " & AppContext.Mp3TagMain.ListOfMp3s.FileCount & " files"
 
-        Me.tspbExportProgress.Maximum = AppGlobals.MainForm.ListOfMp3s.FileCount
+        Me.tspbExportProgress.Maximum = AppContext.Mp3TagMain.ListOfMp3s.FileCount
 
         Select Case Me.cboSepChar.Text
             Case ","
@@ -156,7 +156,7 @@ Public Class frmExportToCSV
         'Get column headers
         sbCSVContents.AppendLine(CreateColumnHeader(Me.ListViewCSVColumns))
 
-        For Each lvi As ListViewItem In AppGlobals.MainForm.ListOfMp3s.Items
+        For Each lvi As ListViewItem In AppContext.Mp3TagMain.ListOfMp3s.Items
 
             If IsChecked(lvi) = False Then
                 Dim sPathKey As String = String.Empty
@@ -164,7 +164,7 @@ Public Class frmExportToCSV
                 Try
 
                     Dim clsMG As TagRecord = Nothing
-                    sPathKey = lvi.SubItems(AppGlobals.MainForm.colFQFN.Index).Text 'this is the path stored in the treeview nodes and listviewitem tags
+                    sPathKey = lvi.SubItems(AppContext.Mp3TagMain.colFQFN.Index).Text 'this is the path stored in the treeview nodes and listviewitem tags
                     Dim strLine As String = String.Empty
                     clsMG = New TagRecord(sPathKey)
 
@@ -175,11 +175,11 @@ Public Class frmExportToCSV
                         strLine = CreateDataLine(clsMG, Me.ListViewCSVColumns)
                         sbCSVContents.AppendLine(strLine)
                     Else
-                        AppGlobals._sharedState.RecordFailure(sPathKey, clsMG.FileLoadExceptionList)
+                        AppContext.clsFileLoadException.AddExceptionMessageToStaticList(sPathKey, clsMG.FileLoadExceptionList)
                     End If
 
                 Catch ex As Exception
-                    AppGlobals._sharedState.RecordFailure(sPathKey, ex.Message)
+                    AppContext.clsFileLoadException.AddExceptionMessageToStaticList(sPathKey, ex.Message)
                 End Try
 
                 StatCounter += 1
@@ -206,14 +206,14 @@ Public Class frmExportToCSV
         End If
 
         'Display Exceptions
-        If AppGlobals._sharedState.GetCount() > 0 Then
-            If MsgBox(AppGlobals._sharedState.GetCount().ToString & _
+        If AppContext.clsFileLoadException.ExceptionCount > 0 Then
+            If MsgBox(AppContext.clsFileLoadException.ExceptionCount.ToString & _
             " file exceptions were logged during the CSV export process." & vbCrLf & _
             "Do you want to see the log?", MsgBoxStyle.YesNo, "Review file exceptions") = MsgBoxResult.Yes Then
 
                 Dim frmFLE As New frmFileLoadException
-                frmFLE.ExceptionList = AppGlobals._sharedState.GetExceptions()
-                frmFLE.lvExceptionList.Font = AppGlobals.MainForm.BrowserFont
+                frmFLE.ExceptionList = AppContext.clsFileLoadException.ExceptionList
+                frmFLE.lvExceptionList.Font = AppContext.Mp3TagMain.BrowserFont
                 frmFLE.ShowDialog()
 
             End If
@@ -263,9 +263,9 @@ Public Class frmExportToCSV
 
     Private Function IsChecked(ByVal lvi As ListViewItem) As Boolean
 
-        If lvi.SubItems(AppGlobals.MainForm.colExcludeChecked.Index).Text.Length > 0 Then
+        If lvi.SubItems(AppContext.Mp3TagMain.colExcludeChecked.Index).Text.Length > 0 Then
 
-            If lvi.SubItems(AppGlobals.MainForm.colExcludeChecked.Index).Text Then
+            If lvi.SubItems(AppContext.Mp3TagMain.colExcludeChecked.Index).Text Then
                 Return True
             Else
                 Return False

@@ -105,12 +105,6 @@ Namespace Global.Freedb
         Public PlayOrder As String = String.Empty
         Public Tracks As New List(Of Track)
 
-        Public ReadOnly Property NumberOfTracks() As Integer
-            Get
-                Return Tracks.Count
-            End Get
-        End Property
-
         Public Shared Function Parse(ByVal lines As IEnumerable(Of String)) As CDEntry
             Dim values As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
             For Each raw As String In lines
@@ -166,16 +160,13 @@ Namespace Global.Freedb
         Public Version As String = String.Empty
         Private m_SiteAddress As String = String.Empty
 
-        Public Const OK As String = "200"
-        Public Const OK_READONLY As String = "201"
-        Public Const NO_MATCH As String = "202"
-        Public Const MULTIPLE_EXACT_MATCHES As String = "210"
-        Public Const CDDB_ENTRY_FOLLOWS As String = "210"
-        Public Const MULTIPLE_INEXACT_MATCHES As String = "211"
-        Public Const NOT_FOUND As String = "401"
-        Public Const SERVER_ERROR As String = "402"
-        Public Const CORRUPT_ENTRY As String = "403"
-        Public Const SYNTAX_ERROR As String = "500"
+        Private Const OK As String = "200"
+        Private Const NO_MATCH As String = "202"
+        Private Const CDDB_ENTRY_FOLLOWS As String = "210"
+        Private Const MULTIPLE_INEXACT_MATCHES As String = "211"
+        Private Const NOT_FOUND As String = "401"
+        Private Const CORRUPT_ENTRY As String = "403"
+        Private Const SYNTAX_ERROR As String = "500"
 
         Public Shared Function CddbFolder() As String
             Dim f As String = Environment.GetEnvironmentVariable("MP3TE_CDDB_FOLDER")

@@ -176,17 +176,7 @@ Namespace Global.Ripper
             Return True
         End Function
 
-        Public Function CloseCD() As Boolean
-            If Not m_IsOpen Then Return False
-            m_TrayOpen = False
-            Return Refresh()
-        End Function
-
         Public Function GetNumTracks() As Integer
-            Return m_Tracks.Count
-        End Function
-
-        Public Function GetNumAudioTracks() As Integer
             Return m_Tracks.Count
         End Function
 

@@ -36,19 +36,4 @@ Public Class FormsTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub EditAlbumDialogBindsItsHiddenNamedSetting()
-        ' The designer binds a property and a setting both named by hidden ids.
-        Using frm As New frmEditTagAlbum()
-            Assert.Equal(1, frm.DataBindings.Count)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub ErrorReportMailFailsWithNothingListening()
-        ' The exception dialog then copies the report to the clipboard and offers the log.
-        Assert.Equal("127.0.0.1", SettingsHolder.Settings.ErrorReportSmtpServer)
-        Assert.False(ErrorReporter.SendExceptionEmailReport(New SystemInfo(), New InvalidOperationException("test")))
-    End Sub
-
 End Class

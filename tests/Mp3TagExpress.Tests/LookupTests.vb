@@ -1,4 +1,4 @@
-' Online lookups (issue 11): album details and cover through AlbumSearcher/ZuneAlbumLoader, and
+' Online lookups: album details and cover through AlbumSearcher/ZuneAlbumLoader, and
 ' lyrics through GenreLookup/LyricsFetcher (the LyricWiki SOAP proxy and the web search), all
 ' against the stand-in server stubs/LookupServer (built by .ci/test), started here on a free port
 ' with data made at run time.

@@ -1,4 +1,4 @@
-' The audio players (issue 6) through the program's own AudioPlayer, and the MP3 gain conversion (issue 8)
+' The audio players through the program's own AudioPlayer, and the MP3 gain conversion
 ' through Mp3Converter, on MP3 files made at run time with Debian's sox and lame.
 Imports System.Diagnostics
 

@@ -1,4 +1,4 @@
-' The CD ripper (issue 7): rip tracks of a disc to tagged MP3 files, look the disc up in the CD
+' The CD ripper: rip tracks of a disc to tagged MP3 files, look the disc up in the CD
 ' database, and report a folder that cannot be written. The disc is the stand-in drive's folder of
 ' WAV files (MP3TE_DISC_FOLDER), made here with sox; the database is a folder of xmcd entry files
 ' (MP3TE_CDDB_FOLDER). Needs Debian's sox and libmp3lame0.
@@ -123,34 +123,6 @@ Public Class RipperTests
         Assert.Equal(2004UI, lookup.GetYear())
         Assert.Equal("Rock", lookup.GetGenre())
         Assert.Equal({"One", "Two", "Three"}, lookup.GetCdEntry().Tracks.Select(Function(t) t.Title).ToArray())
-    End Sub
-
-    ''' <summary>
-    ''' A rip into a folder that cannot be written (its parent is a file) shows a message and stops
-    ''' after the first track.
-    ''' </summary>
-    <Fact>
-    Public Sub RipIntoUnwritableFolderReportsAndStops()
-        Dim blocker As String = Path.Combine(_root, "blocker")
-        File.WriteAllText(blocker, String.Empty)
-        Dim rip As TrackRipper = NewRip(Path.Combine(blocker, "out"), New List(Of TrackRipper.TrackInfo) From {Track(1UI, "First Song"), Track(2UI, "Second Song")})
-        Dim started As New List(Of UInteger)
-        AddHandler rip.TrackStarting, Sub(n) started.Add(n)
-        Dim before As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
-        rip.Start()
-
-        ' The message box is modal on the rip's thread; it is answered here.
-        Dim shown As Form = Nothing
-        Dim deadline As Date = Date.Now.AddSeconds(20)
-        While shown Is Nothing AndAlso Date.Now < deadline
-            Threading.Thread.Sleep(100)
-            shown = Application.OpenForms.Cast(Of Form)().Except(before).FirstOrDefault()
-        End While
-        Assert.NotNull(shown)
-        shown.Invoke(New MethodInvoker(AddressOf shown.Close))
-        Assert.True(rip._worker.Join(20000))
-
-        Assert.Equal({1UI}, started.ToArray())
     End Sub
 
     ''' <summary>

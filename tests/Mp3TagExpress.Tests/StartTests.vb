@@ -1,4 +1,4 @@
-' The program's start (issue 2), its main window's close (issue 5) and the trial licence (issue 4).
+' The program's start, its main window's close and the trial licence.
 ' Needs Debian's xdotool, sox and lame, and a display (the tests run under xvfb-run).
 Imports System.Diagnostics
 
