@@ -459,6 +459,7 @@ Public NotInheritable Class AudioPlayer
 
             End If
             ChannelVolume()
+            If _Paused Then enableEQ(m_lngChannel)
             ' Set only once a channel was created.
             _isStream = True
         End If

@@ -461,6 +461,7 @@ Partial Public Class frmMainForm
 
 	Private Sub ClearPlaylist(ByVal sender As Object, ByVal e As System.EventArgs)
 		GetFileList().Items.Clear()
+		_selectedIndex = -1
 	End Sub
 
 	Private Sub OnEmptyClickThree(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -482,8 +483,10 @@ Partial Public Class frmMainForm
 			GetFileList().BeginUpdate()
 			Dim itemDelete As ListViewItem
 			For Each itemDelete In GetFileList().SelectedItems
+				If itemDelete.Index < _selectedIndex Then _selectedIndex -= 1
 				itemDelete.Remove()
 			Next
+			_selectedIndex = Math.Min(_selectedIndex, GetFileList().Items.Count - 1)
 			GetFileList().EndUpdate()
 			' Marks the Delete key as handled so it is not processed further.
 			e.Handled = True

@@ -29,10 +29,10 @@ Partial Public Class frmMainForm
                 If GetFileList().FocusedItem IsNot Nothing Then
                     _selectedIndex = GetFileList().FocusedItem.Index
                 End If
-                If _selectedIndex = -1 Then
+                If _selectedIndex = -1 AndAlso GetFileList().Items.Count > 0 Then
                     _selectedIndex = 0
                 End If
-                If LoadTagsForItem(GetFileList().Items(_selectedIndex)) Then
+                If _selectedIndex <> -1 AndAlso LoadTagsForItem(GetFileList().Items(_selectedIndex)) Then
                     GetTagSourceSecondary().SetPlaying(True)
                 End If
                 GetFocusButton().Focus()
@@ -41,7 +41,9 @@ Partial Public Class frmMainForm
     End Sub
 
     Private Sub ClearSelection(ByVal sender As Button)
-        GetFileList().Items(_selectedIndex).BackColor = Color.DimGray
+        If _selectedIndex <> -1 Then
+            GetFileList().Items(_selectedIndex).BackColor = Color.DimGray
+        End If
         GetSearchControl().Stop()
         If GetFileList().FocusedItem IsNot Nothing Then
             GetFileList().FocusedItem.Focused = False
@@ -106,8 +108,10 @@ Partial Public Class frmMainForm
     Private Sub RemoveSelectedItems2(ByVal sender As Object, ByVal e As EventArgs)
 
         For Each item As ListViewItem In GetFileList().SelectedItems
+            If item.Index < _selectedIndex Then _selectedIndex -= 1
             item.Remove()
         Next item
+        _selectedIndex = Math.Min(_selectedIndex, GetFileList().Items.Count - 1)
     End Sub
 
     Private Sub HandleReloadEvent(ByVal sender As Object, ByVal e As EventArgs)

@@ -1,6 +1,7 @@
 ' The audio players (issue 6) through the program's own AudioPlayer, and the MP3 gain conversion (issue 8)
 ' through Mp3Converter, on MP3 files made at run time with Debian's sox and lame.
 Imports System.Diagnostics
+Imports System.Reflection
 
 Public Class PlayerTests
 
@@ -43,6 +44,11 @@ Public Class PlayerTests
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         End While
+    End Sub
+
+    ''' <summary>A button's click as the mouse raises it (PerformClick needs the form on screen).</summary>
+    Private Shared Sub Click(ByVal b As Button)
+        GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b, New Object() {EventArgs.Empty})
     End Sub
 
     ''' <summary>
@@ -153,6 +159,61 @@ Public Class PlayerTests
         File.Delete(saved)
         Assert.Equal(New String() {"/music/b.mp3", "/music/a.mp3"}, rows.Cast(Of ListViewItem)().Select(Function(r) r.SubItems(1).Text).ToArray())
         Assert.Equal("Artist A", CType(rows(1), ListViewItem).SubItems(2).Text)
+    End Sub
+
+    ''' <summary>
+    ''' The equalizer switched on before any track is open (as the settings do at start): each track Play
+    ''' opens carries the ten EQ effects with the bands' gains scaled by the preamp.
+    ''' </summary>
+    <Fact>
+    Public Sub EqualizerSwitchedOnBeforePlayReachesEachNewTrack()
+        Dim player As New AudioPlayer()
+        player.SetEqualizerEnabled(True)
+        player.SetPreamp(5)
+        player.SetBand0Gain(6)
+        player.SetBand9Gain(-4)
+        Dim channelField As FieldInfo = GetType(AudioPlayer).GetField("m_lngChannel", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each mp3 As String In {MakeMp3(2), MakeMp3(2)}
+            player.SetFilePath(mp3)
+            player.Play(0)
+            Dim effects = Un4seen.Bass.Bass.GetChannel(CInt(channelField.GetValue(player))).Effects.Values.Cast(Of Un4seen.BassLib21.Bass.BASS_FXPARAMEQ)()
+            Assert.Equal(New Single() {3, 0, 0, 0, 0, 0, 0, 0, 0, -2}, effects.OrderBy(Function(fx) fx.fCenter).Select(Function(fx) fx.fGain).ToArray())
+        Next
+        player.Stop()
+    End Sub
+
+    ''' <summary>
+    ''' The playlist tab: while a track plays, Remove tracks on an earlier row and then Stop and Play raise
+    ''' nothing and play the same track again; after Clear, Stop and Play raise nothing either.
+    ''' </summary>
+    <Fact>
+    Public Sub PlaylistStopAndPlayAfterRowsAreRemovedOrCleared()
+        AppGlobals._paths = New AppPaths()
+        AppGlobals.MainForm = New frmMainForm()
+        Dim f As frmMainForm = AppGlobals.MainForm
+        ' The playback buttons are wired when the form loads.
+        GetType(frmMainForm).GetMethod("WireAudioPanels", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {f, EventArgs.Empty})
+        Dim lv As ListView = f._audioPlaylistListView
+        Dim handle As IntPtr = lv.Handle
+        Dim files As String() = {MakeMp3(3), MakeMp3(3), MakeMp3(3)}
+        For Each mp3 As String In files
+            lv.Items.Add(New ListViewItem(New String() {"1", mp3, "", "", "", "", "", "", "", ""}))
+        Next
+        lv.Items(2).Focused = True
+        Click(f._playlistControls.btnPlay)
+        Assert.Equal(files(2), f.GetSearchControl().GetFilePath())
+
+        lv.Items(0).Selected = True
+        f._playlistRemoveTracksButton.PerformClick()
+        Click(f._playlistControls.btnStop)
+        Click(f._playlistControls.btnPlay)
+        Assert.Equal(files(2), f.GetSearchControl().GetFilePath())
+        Assert.True(f.GetSearchControl().IsPlaying())
+
+        f._playlistClearButton.PerformClick()
+        Click(f._playlistControls.btnStop)
+        Click(f._playlistControls.btnPlay)
+        Assert.False(f.GetSearchControl().IsPlaying())
     End Sub
 
 End Class
