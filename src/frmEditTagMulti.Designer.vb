@@ -153,7 +153,7 @@ Partial Class frmEditTagMulti
         Me.ComposersLabel.Name = "Label11"
         Me.ComposersLabel.Size = New System.Drawing.Size(64, 13)
         Me.ComposersLabel.TabIndex = 30
-        Me.ComposersLabel.Text = "Grouping"
+        Me.ComposersLabel.Text = "Composers"
         '
         'PasteGroupingButton
         '
@@ -184,7 +184,7 @@ Partial Class frmEditTagMulti
         Me.GroupingLabel.Name = "Label10"
         Me.GroupingLabel.Size = New System.Drawing.Size(57, 13)
         Me.GroupingLabel.TabIndex = 27
-        Me.GroupingLabel.Text = "Year"
+        Me.GroupingLabel.Text = "Grouping"
         '
         'UseFileNameButton
         '
@@ -386,7 +386,7 @@ Partial Class frmEditTagMulti
         Me.AlbumLabel.Name = "Label1"
         Me.AlbumLabel.Size = New System.Drawing.Size(72, 13)
         Me.AlbumLabel.TabIndex = 11
-        Me.AlbumLabel.Text = "Artist"
+        Me.AlbumLabel.Text = "Album"
         '
         'DiscNumberTextBox
         '
@@ -406,7 +406,7 @@ Partial Class frmEditTagMulti
         Me.DiscNumberLabel.Name = "Label4"
         Me.DiscNumberLabel.Size = New System.Drawing.Size(28, 13)
         Me.DiscNumberLabel.TabIndex = 9
-        Me.DiscNumberLabel.Text = "Album"
+        Me.DiscNumberLabel.Text = "Disc"
         '
         'YearTextBox
         '
@@ -426,7 +426,7 @@ Partial Class frmEditTagMulti
         Me.YearLabel.Name = "Label3"
         Me.YearLabel.Size = New System.Drawing.Size(28, 13)
         Me.YearLabel.TabIndex = 7
-        Me.YearLabel.Text = "Disc Number"
+        Me.YearLabel.Text = "Year"
         '
         'ArtistTextBox
         '
@@ -457,7 +457,7 @@ Partial Class frmEditTagMulti
         Me.ArtistLabel.Name = "Label2"
         Me.ArtistLabel.Size = New System.Drawing.Size(34, 13)
         Me.ArtistLabel.TabIndex = 4
-        Me.ArtistLabel.Text = "Parent Folder"
+        Me.ArtistLabel.Text = "Artist"
         '
         'OkButton
         '

@@ -378,6 +378,7 @@ Partial Public Class frmMainForm
 
     Friend Sub SetMultiEditWindow(ByVal value As frmEditTagMulti)
         _editTagMultiForm = value
+        AddHandler value.CommitChangesToListViewItem, AddressOf ApplyEditedTags
     End Sub
 
     Friend Function GetAudioLibrary02() As dsAudioLibrary

@@ -127,7 +127,7 @@ Partial Class frmTrimSpecialChars
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(28, 13)
         Me.Label6.TabIndex = 27
-        Me.Label6.Text = "With"
+        Me.Label6.Text = "Count"
         '
         'Label5
         '
@@ -139,7 +139,7 @@ Partial Class frmTrimSpecialChars
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(35, 13)
         Me.Label5.TabIndex = 26
-        Me.Label5.Text = "Count"
+        Me.Label5.Text = "With"
         '
         'Label4
         '
