@@ -295,47 +295,50 @@ Partial Public Class frmMainForm
             Exit Sub
         End If
 
-        Dim lstItem As ListViewItem = GetPlayListView().SelectedItems.Item(0)
-        Dim strFilePath As String = Utilities.GetDirectoryPath(GetPlayListView().SelectedItems.Item(0).SubItems(GetColumnHeaderTwelve().Index).Text)
-        Dim strName As String = Utilities.GetFileNameFromPath(GetPlayListView().SelectedItems.Item(0).SubItems(GetColumnHeaderTwelve().Index).Text)
-
         Dim frm As New frmRenameFile()
         frm.FileName = Utilities.GetFileNameFromPath(GetPlayListView().SelectedItems.Item(0).SubItems(GetColumnHeaderTwelve().Index).Text)
 
+        ' Apply (or a confirmed move or close) renames the file of the row the dialog shows.
+        AddHandler frm.CommitFileRenameToListViewItem, Sub(index As Integer) RenameRowFile(GetPlayListView().Items(index), frm.FileName)
+
         frm.ShowDialog()
 
-        If frm.FormResult = frmRenameFile.NavigationResult.Forward Then
+    End Sub
 
-            Dim strNewFileName As String = frm.FileName
+    ''' <summary>
+    ''' Renames the row's file on disk to strNewFileName and points the row at it.
+    ''' </summary>
+    Private Sub RenameRowFile(ByVal lstItem As ListViewItem, ByVal strNewFileName As String)
 
-            GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        Dim strFilePath As String = Utilities.GetDirectoryPath(lstItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+        Dim strName As String = Utilities.GetFileNameFromPath(lstItem.SubItems(GetColumnHeaderTwelve().Index).Text)
 
-            Try
+        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
 
-                ' This check compares bss() with the bare file name, not the full path, and buf()
-                ' must run before MoveTo below.
-                If GetListControl().GetFilePath() = strName Then
-                    GetListControl().Stop()
-                End If
+        Try
 
-                Dim fiOrg As New FileInfo(strFilePath & "\" & strName)
-                ' FileInfo.MoveTo throws if the target name already exists, and the Catch then
-                ' records the error in column eleven.
-                fiOrg.MoveTo(strFilePath & "\" & frm.FileName)
+            ' This check compares bss() with the bare file name, not the full path, and buf()
+            ' must run before MoveTo below.
+            If GetListControl().GetFilePath() = strName Then
+                GetListControl().Stop()
+            End If
 
-                ' The list columns change only after the move succeeds, so a failed rename keeps
-                ' the old path and name on screen.
-                lstItem.SubItems(GetColumnHeaderTwelve().Index).Text = strFilePath & "\" & Trim(frm.FileName)
-                lstItem.SubItems(GetColumnHeaderOne().Index).Text = Trim(frm.FileName)
-                lstItem.SubItems(GetColumnHeaderEleven().Index).Text = "Renamed"
+            Dim fiOrg As New FileInfo(strFilePath & "\" & strName)
+            ' FileInfo.MoveTo throws if the target name already exists, and the Catch then
+            ' records the error in column eleven.
+            fiOrg.MoveTo(strFilePath & "\" & strNewFileName)
 
-            Catch ex As Exception
+            ' The list columns change only after the move succeeds, so a failed rename keeps
+            ' the old path and name on screen.
+            lstItem.SubItems(GetColumnHeaderTwelve().Index).Text = strFilePath & "\" & Trim(strNewFileName)
+            lstItem.SubItems(GetColumnHeaderOne().Index).Text = Trim(strNewFileName)
+            lstItem.SubItems(GetColumnHeaderEleven().Index).Text = "Renamed"
 
-                lstItem.SubItems(GetColumnHeaderEleven().Index).Text = "Error: " & ex.Message
+        Catch ex As Exception
 
-            End Try
+            lstItem.SubItems(GetColumnHeaderEleven().Index).Text = "Error: " & ex.Message
 
-        End If
+        End Try
 
     End Sub
 
