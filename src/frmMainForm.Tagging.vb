@@ -28,19 +28,14 @@ Partial Public Class frmMainForm
         Dim strFolder As String = _folderBrowserDialog.SelectedPath
         If strFolder.Length = 0 OrElse Not Directory.Exists(strFolder) Then Exit Sub
 
-        Dim loader As FileLoader = Nothing
         Try
             SetStatus("Loading " & strFolder & " ...", True)
-            loader = New FileLoader(_fileTaggingListView, strFolder, "*.mp3", True, False, False)
-            loader.Search()
-            _fileTaggingListView.BeginUpdate()
-            _fileTaggingListView.Items.AddRange(CType(loader.GetItems().ToArray(GetType(ListViewItem)), ListViewItem()))
-            _fileTaggingListView.EndUpdate()
-            SetStatus(loader.GetItems().Count.ToString() & " files loaded", False)
+            ' The loader reports to the form as the other loads do; OnPlaylistLoaded adds its rows,
+            ' shows the count or the trial cap text and disposes it.
+            SetViewController(New FileLoader(_fileTaggingListView, strFolder, "*.mp3", True, False, False))
+            GetViewController().Search()
         Catch ex As Exception
             SetStatus(ex.Message, False)
-        Finally
-            If loader IsNot Nothing Then loader.Dispose()
         End Try
 
         If AppGlobals._sharedState.GetCount() > 0 Then
