@@ -110,12 +110,40 @@ Public Class TaggingTests
     End Sub
 
     <Fact>
-    Public Sub RenameSelectedFileMovesTheFileAndItsRow()
+    Public Sub MultiEditOfOneRowCommitsTrackTitleAndComposersToTheFile()
         Dim dir As String = NewFolder()
-        MakeMp3(Path.Combine(dir, "old.mp3"), "--ta X")
+        MakeMp3(Path.Combine(dir, "a.mp3"), "--ta X --tt Old --tn 1")
         Dim rows As List(Of ListViewItem) = LoadFolder(dir)
         Dim f As frmMainForm = AppGlobals.MainForm
         rows(0).Selected = True
+        WithDialogs(Sub() f._taggingMultiEditCommonTagsMenuItem.PerformClick(),
+                    Sub(dlg)
+                        Dim frm As frmEditTagMulti = CType(dlg, frmEditTagMulti)
+                        frm.TrackNumberTextBox.Text = "7"
+                        frm.TrackTitleTextBox.Text = "New Title"
+                        frm.ComposersTextBox.Text = "New Composer"
+                        frm.OkButton.PerformClick()
+                        frm.CancelButton.PerformClick()
+                    End Sub)
+        Assert.Equal(1, f.SaveAllTags())
+        Dim tag As TagLib.Tag = TagLib.File.Create(Path.Combine(dir, "a.mp3")).Tag
+        Assert.Equal(7UI, tag.Track)
+        Assert.Equal("New Title", tag.Title)
+        Assert.Equal("New Composer", tag.FirstComposer)
+    End Sub
+
+    <Fact>
+    Public Sub RenameSelectedFileMovesTheFileAndItsRow()
+        Dim dir As String = NewFolder()
+        MakeMp3(Path.Combine(dir, "x.mp3"), "--ta X")
+        MakeMp3(Path.Combine(dir, "y.mp3"), "--ta X")
+        Dim rows As List(Of ListViewItem) = LoadFolder(dir)
+        Dim f As frmMainForm = AppGlobals.MainForm
+        Dim other As String = rows(1).SubItems(f._taggingFileNameColumn.Index).Text
+        rows(0).Selected = True
+        rows(0).Focused = True
+        ' Apply renames the shown row's file and moves the dialog to the next row; closing then
+        ' renames nothing more.
         WithDialogs(Sub() f._taggingRenameSelectedFileMenuItem.PerformClick(),
                     Sub(dlg)
                         Dim frm As frmRenameFile = CType(dlg, frmRenameFile)
@@ -123,8 +151,7 @@ Public Class TaggingTests
                         frm.btnApply.PerformClick()
                         frm.Close()
                     End Sub)
-        Assert.True(File.Exists(Path.Combine(dir, "new.mp3")))
-        Assert.False(File.Exists(Path.Combine(dir, "old.mp3")))
+        Assert.Equal({"new.mp3", other}, Directory.GetFiles(dir).Select(Function(p) Path.GetFileName(p)).OrderBy(Function(s) s).ToArray())
         Assert.Equal("new.mp3", rows(0).SubItems(f._taggingFileNameColumn.Index).Text)
     End Sub
 
