@@ -128,6 +128,26 @@ Public Class TaggingTests
         Assert.Equal("new.mp3", rows(0).SubItems(f._taggingFileNameColumn.Index).Text)
     End Sub
 
+    ''' <summary>
+    ''' Open in explorer hands the selected track's folder to Explorer, whose stand-in (stubs/ on
+    ''' the PATH) adds each call as a line to ~/opened.log.
+    ''' </summary>
+    <Fact>
+    Public Sub OpenInExplorerHandsTheTracksFolderToExplorer()
+        Dim dir As String = NewFolder()
+        MakeMp3(Path.Combine(dir, "a.mp3"), "--ta X")
+        Dim rows As List(Of ListViewItem) = LoadFolder(dir)
+        rows(0).Selected = True
+        Dim log As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "opened.log")
+        Dim before As Integer = If(File.Exists(log), File.ReadAllLines(log).Length, 0)
+        AppGlobals.MainForm._taggingListOpenInExplorerMenuItem.PerformClick()
+        Dim deadline As Date = Date.Now.AddSeconds(10)
+        While (Not File.Exists(log) OrElse File.ReadAllLines(log).Length = before) AndAlso Date.Now < deadline
+            Threading.Thread.Sleep(200)
+        End While
+        Assert.Equal({"explorer /sw=0 " & dir}, File.ReadAllLines(log).Skip(before).ToArray())
+    End Sub
+
     <Fact>
     Public Sub AppendDialogRefusesAnEmptyTextWithItsMessage()
         Dim messages As New List(Of String)
