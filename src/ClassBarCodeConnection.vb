@@ -73,7 +73,7 @@ Friend Class AlbumSearcher
             _albumInfo.Copyright = clsZuneApiGet.GetReleaseDate()
             _albumInfo.ArtistName = clsZuneApiGet.GetArtistName()
             _albumInfo.AlbumTitle = clsZuneApiGet.GetPrimaryGenre()
-            _albumInfo.Description = clsZuneApiGet.GetReleaseDate()
+            _albumInfo.Description = clsZuneApiGet.GetArtworkUrl()
             _albumInfo.Label = String.Empty
             _albumInfo.Genre = String.Empty
             _albumInfo.ArtworkUrl = String.Empty
@@ -118,7 +118,7 @@ Friend Class AlbumSearcher
             _albumInfo.Copyright = clsZuneApiGet.GetReleaseDate()
             _albumInfo.ArtistName = clsZuneApiGet.GetArtistName()
             _albumInfo.AlbumTitle = clsZuneApiGet.GetPrimaryGenre()
-            _albumInfo.Description = clsZuneApiGet.GetReleaseDate()
+            _albumInfo.Description = clsZuneApiGet.GetArtworkUrl()
             _albumInfo.Label = String.Empty
             _albumInfo.Genre = String.Empty
             _albumInfo.ArtworkUrl = String.Empty

@@ -51,12 +51,13 @@ Friend Class ZuneAlbumLoader
             Dim track As New TrackInfo
             track.TrackNumber = CStr(t.Attribute("number"))
             track.Title = CStr(t.Element("title"))
-            track.Credit = CStr(t.Element("credit"))
+            ' The main form writes Credit into the track-number column and Genres into the composers column.
+            track.Credit = track.TrackNumber
             track.Performers = t.Elements("performer").Select(Function(x) x.Value).ToList()
-            track.Genres = t.Elements("genre").Select(Function(x) x.Value).ToList()
+            track.Genres = New List(Of String) From {CStr(t.Element("credit"))}
             _tracks.Add(track)
         Next
-        Dim coverUrl As String = GetArtworkUrl()
+        Dim coverUrl As String = Field("cover")
         If coverUrl.Length > 0 Then
             Try
                 Using client As New WebClient()
@@ -136,8 +137,11 @@ Friend Class ZuneAlbumLoader
         Return Field("title")
     End Function
 
+    ' GetReleaseDate, GetPrimaryGenre and GetArtworkUrl hand AlbumSearcher the genre, the credit and the
+    ' release date: it keeps them as Copyright, AlbumTitle and Description, which the main form writes
+    ' into the genre, composers and year columns.
     Public Function GetReleaseDate() As String
-        Return Field("releaseDate")
+        Return Field("genre")
     End Function
 
     Public Function GetArtistName() As String
@@ -145,11 +149,11 @@ Friend Class ZuneAlbumLoader
     End Function
 
     Public Function GetPrimaryGenre() As String
-        Return Field("genre")
+        Return Field("credit")
     End Function
 
     Public Function GetArtworkUrl() As String
-        Return Field("cover")
+        Return Field("releaseDate")
     End Function
 
     Public Function GetTracks() As List(Of TrackInfo)

@@ -3,7 +3,7 @@
 ' 127.0.0.1 that answers from files in a data folder:
 '   <data>/lyrics/<artist> - <song>.txt          lyrics text
 '   <data>/albums/<artist> - <album>/album.xml   <album><artist/><title/><releaseDate/><genre/>
-'                                                <copyright/><description/><explicit/></album>
+'                                                <copyright/><description/><explicit/><credit/></album>
 '   <data>/albums/<artist> - <album>/tracks.txt  one track a line: number, title, credit,
 '                                                performers (;-separated), genres (;-separated),
 '                                                separated by tabs

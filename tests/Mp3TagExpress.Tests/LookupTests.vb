@@ -1,4 +1,4 @@
-' Online lookups (issue 11): album details and cover through AlbumSearcher/ZuneAlbumLoader, and
+' Online lookups: album details and cover through AlbumSearcher/ZuneAlbumLoader, and
 ' lyrics through GenreLookup/LyricsFetcher (the LyricWiki SOAP proxy and the web search), all
 ' against the stand-in server stubs/LookupServer (built by .ci/test), started here on a free port
 ' with data made at run time.
@@ -25,8 +25,8 @@ Public Class LookupServerFixture
         Dim album As String = Path.Combine(Data, "albums", "Alpha Singer - First Album")
         Directory.CreateDirectory(album)
         File.WriteAllText(Path.Combine(album, "album.xml"), "<album><artist>Alpha Singer</artist><title>First Album</title><releaseDate>2001-05-01</releaseDate><genre>Pop</genre><copyright>2001 Alpha</copyright><description>d</description><explicit>false</explicit></album>")
-        File.WriteAllText(Path.Combine(album, "tracks.txt"), "1" & vbTab & "Song One" & vbTab & "Alpha Singer" & vbTab & "Alpha Singer" & vbTab & "Pop" & vbLf &
-                                                          "2" & vbTab & "Song Two" & vbTab & "Alpha Singer" & vbTab & "Alpha Singer" & vbTab & "Pop" & vbLf)
+        File.WriteAllText(Path.Combine(album, "tracks.txt"), "1" & vbTab & "Song One" & vbTab & "Writer One" & vbTab & "Alpha Singer" & vbTab & "Pop" & vbLf &
+                                                          "2" & vbTab & "Song Two" & vbTab & "Writer Two" & vbTab & "Alpha Singer" & vbTab & "Pop" & vbLf)
         Using cover As New Bitmap(40, 30)
             cover.Save(Path.Combine(album, "cover.jpg"), Drawing.Imaging.ImageFormat.Jpeg)
         End Using
@@ -74,28 +74,46 @@ Public Class LookupTests
     End Sub
 
     ''' <summary>
-    ''' Batch artwork and the album lookup window search by artist and album: the album is found with
-    ''' its tracks and the served cover, its fields stored as AlbumSearcher stores them (title in
-    ''' ReleaseDate, genre in AlbumTitle, the release date in Description, whose first four
-    ''' characters the main form writes into the year column). An album the catalog lacks is not found.
+    ''' The tagging list's album lookup: the window searches the catalog by artist and album, and
+    ''' Apply with track matching gives each selected row the album's artist, album, year and genre,
+    ''' its own track's number, title and credit (composers; the hidden separator's token follows it
+    ''' here) and the served cover. An album the catalog lacks is not found. Closed, the window opens
+    ''' again from the same command.
     ''' </summary>
     <Fact>
-    Public Sub AlbumSearchLoadsDetailsTracksAndCover()
-        Dim searcher As New AlbumSearcher()
-        Assert.True(searcher.SearchAlbums("Alpha Singer", "First Album"))
-        Dim album As ZuneAlbumLoader.AlbumInfo = searcher.GetSearchParams()
-        Assert.True(album.IsAvailable)
-        Assert.Equal("Alpha Singer", album.ArtistName)
-        Assert.Equal("First Album", album.ReleaseDate)
-        Assert.Equal("Pop", album.AlbumTitle)
-        Assert.Equal("2001", Strings.Left(album.Description, 4))
-        Assert.Equal(New String() {"Song One", "Song Two"}, album.Tracks.Select(Function(t) t.Title).ToArray())
-        Assert.Equal("Pop", album.Tracks(1).Genres(0))
-        Assert.Equal(New Size(40, 30), album.CoverImage.Size)
+    Public Sub AlbumLookupApplyFillsEachColumnOfTheSelectedRows()
+        AppGlobals.MainForm = New frmMainForm()
+        Dim f As frmMainForm = AppGlobals.MainForm
+        Dim lv As ListView = f._fileTaggingListView
+        Dim handle As IntPtr = lv.Handle
+        f._taggingUndoManager.SetMaxUndoLevels(SettingsHolder.Settings.OptionsMaxUndoLevels)   ' as the main form's start does
+        For i As Integer = 1 To 2
+            lv.Items.Add(New ListViewItem(Enumerable.Repeat("0", lv.Columns.Count).ToArray())).Selected = True
+        Next
+        f.SetBrowser(New AlbumLookupPresenter(StringDecryptor.DecryptString(493757217)))
+        f._internetLookupAlbumMenuItem.PerformClick()
+        Dim window As SelectionState = f.GetBrowser().GetForm()
+        window.ArtistName = "Alpha Singer"
+        window.AlbumTitle = "First Album"
+        window.chkMatchTracks.Checked = True
+        window.btnSearch.PerformClick()
+        window.btnApply.PerformClick()
+        For i As Integer = 0 To 1
+            Dim row As ListViewItem = lv.Items(i)
+            Dim cell = Function(col As ColumnHeader) row.SubItems(col.Index).Text
+            Assert.Equal({"Alpha Singer", "First Album", "2001", "Pop", CStr(i + 1), {"Song One", "Song Two"}(i)},
+                         {cell(f._taggingArtistColumn), cell(f._taggingAlbumColumn), cell(f._taggingYearColumn), cell(f._taggingV1GenreColumn), cell(f._taggingTrackNumberColumn), cell(f._taggingTitleColumn)})
+            Assert.StartsWith({"Writer One", "Writer Two"}(i), cell(f._taggingComposersColumn))
+            Assert.Equal(New Size(40, 30), CType(row.Tag, Image).Size)
+        Next
 
-        Assert.False(searcher.SearchAlbums("Alpha Singer", "No Such Album"))
-        Assert.False(searcher.GetSearchParams().IsAvailable)
-        Assert.Null(searcher.GetSearchParams().CoverImage)
+        window.AlbumTitle = "No Such Album"
+        window.btnSearch.PerformClick()
+        Assert.False(window.HasAlbumInfo)
+        window.Close()
+        f._internetLookupAlbumMenuItem.PerformClick()
+        Assert.True(f.GetBrowser().GetForm().Visible)
+        f.GetBrowser().CloseForm()
     End Sub
 
     ''' <summary>
