@@ -589,6 +589,8 @@ Partial Public Class frmMainForm
     Private Sub ApplyTagsFromSelection()
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
+        ' A closed window has disposed its presenter, so a new one is made from the stored settings.
+        If GetBrowser().IsDisposed() Then LoadAlbumLookupSettings()
 
         ' Only the first selected item is used, and columns two and three are passed to the album lookup
         ' (artist, album) before its window is shown.

@@ -18,22 +18,6 @@ Partial Public Class frmMainForm
         End Get
     End Property
 
-    ''' <summary>
-    ''' Shows the album lookup window for the focused row's artist and album. A closed window has
-    ''' disposed its presenter, so a new one is made from the stored settings first.
-    ''' </summary>
-    Private Sub OnLookupAlbumClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        If _albumLookupService Is Nothing OrElse _albumLookupService.IsDisposed() Then
-            LoadAlbumLookupSettings()
-        End If
-        If IsListViewSelection(GetPlayListView) Then
-            Dim row As ListViewItem = GetPlayListView.SelectedItems(0)
-            _albumLookupService.SetArtistName(row.SubItems(GetColumnHeaderTwo.Index).Text)
-            _albumLookupService.SetAlbumTitle(row.SubItems(GetColumnHeaderThree.Index).Text)
-        End If
-        _albumLookupService.RestoreFormState()
-    End Sub
-
 #End Region
 
 #Region "Auto Lookup"
