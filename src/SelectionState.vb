@@ -9,23 +9,6 @@ Friend Class SelectionState
     Public Event FormReady_CB(ByVal sender As SelectionState)
     Public Event FormStart_CB(ByVal sender As SelectionState)
 
-    Friend WithEvents tabMain As New TabControl()
-    Friend WithEvents tpAlbum As New TabPage("Album")
-    Friend WithEvents tpOptions As New TabPage("Options")
-    Friend WithEvents lblArtist As New Label()
-    Friend WithEvents txtArtist As New TextBox()
-    Friend WithEvents lblAlbum As New Label()
-    Friend WithEvents txtAlbum As New TextBox()
-    Friend WithEvents btnSearch As New Button()
-    Friend WithEvents splitMain As New SplitContainer()
-    Friend WithEvents lvTracks As New ListView()
-    Friend WithEvents picCover As New PictureBox()
-    Friend WithEvents chkMatchTracks As New CheckBox()
-    Friend WithEvents chkSetTagsToFiles As New CheckBox()
-    Friend WithEvents btnApply As New Button()
-    Friend WithEvents btnClose As New Button()
-    Friend WithEvents lblStatus As New Label()
-
     Private _album As ZuneAlbumLoader.AlbumInfo
     Private _hasAlbumInfo As Boolean
     Private _selectedTrack As Integer
@@ -33,61 +16,7 @@ Friend Class SelectionState
     Private _isStoringState As Boolean
 
     Public Sub New()
-        Me.Text = "Album Lookup"
-        Me.StartPosition = FormStartPosition.Manual
-        Me.Size = New Size(560, 460)
-        Me.MinimumSize = New Size(420, 360)
-
-        lblArtist.Text = "Artist:" : lblArtist.SetBounds(4, 8, 50, 20)
-        txtArtist.SetBounds(56, 4, 170, 22)
-        lblAlbum.Text = "Album:" : lblAlbum.SetBounds(234, 8, 50, 20)
-        txtAlbum.SetBounds(286, 4, 150, 22)
-        btnSearch.Text = "Search" : btnSearch.SetBounds(444, 3, 75, 24)
-        Dim searchPanel As New Panel()
-        searchPanel.Height = 32
-        searchPanel.Dock = DockStyle.Top
-        searchPanel.Controls.AddRange(New Control() {lblArtist, txtArtist, lblAlbum, txtAlbum, btnSearch})
-
-        splitMain.Dock = DockStyle.Fill
-        splitMain.Orientation = Orientation.Vertical
-        lvTracks.View = View.Details
-        lvTracks.FullRowSelect = True
-        lvTracks.HideSelection = False
-        lvTracks.Dock = DockStyle.Fill
-        lvTracks.Columns.Add("#", 35)
-        lvTracks.Columns.Add("Title", 200)
-        lvTracks.Columns.Add("Credit", 120)
-        picCover.Dock = DockStyle.Fill
-        picCover.SizeMode = PictureBoxSizeMode.Zoom
-        splitMain.Panel1.Controls.Add(lvTracks)
-        splitMain.Panel2.Controls.Add(picCover)
-        ' The filling control goes in first so the docked search row keeps its place above it.
-        tpAlbum.Controls.Add(splitMain)
-        tpAlbum.Controls.Add(searchPanel)
-
-        chkMatchTracks.Text = "Match album tracks to the selected rows in order" : chkMatchTracks.SetBounds(12, 12, 400, 22)
-        chkSetTagsToFiles.Text = "Set tags to files" : chkSetTagsToFiles.SetBounds(12, 40, 400, 22)
-        tpOptions.Controls.AddRange(New Control() {chkMatchTracks, chkSetTagsToFiles})
-
-        tabMain.TabPages.AddRange(New TabPage() {tpAlbum, tpOptions})
-        tabMain.Dock = DockStyle.Fill
-
-        Dim buttonPanel As New Panel()
-        buttonPanel.Height = 36
-        buttonPanel.Dock = DockStyle.Bottom
-        lblStatus.SetBounds(8, 10, 300, 20)
-        btnApply.Text = "Apply" : btnApply.SetBounds(360, 5, 80, 26)
-        btnApply.Enabled = False
-        btnClose.Text = "Close" : btnClose.SetBounds(448, 5, 80, 26)
-        buttonPanel.Controls.AddRange(New Control() {lblStatus, btnApply, btnClose})
-        AddHandler buttonPanel.Resize, Sub()
-                                           btnClose.Left = buttonPanel.Width - btnClose.Width - 8
-                                           btnApply.Left = btnClose.Left - btnApply.Width - 8
-                                       End Sub
-
-        Me.Controls.Add(tabMain)
-        Me.Controls.Add(buttonPanel)
-        Me.AcceptButton = btnSearch
+        InitializeComponent()
     End Sub
 
 #Region "State read and set by the presenter and the main form"
@@ -213,7 +142,7 @@ Friend Class SelectionState
             _album = searcher.GetSearchParams()
             _hasAlbumInfo = True
             For Each track As ZuneAlbumLoader.TrackInfo In _album.Tracks
-                lvTracks.Items.Add(New ListViewItem(New String() {track.TrackNumber, track.Title, track.Credit}))
+                lvTracks.Items.Add(New ListViewItem(New String() {track.TrackNumber, track.Title, track.Genres(0)}))
             Next
             picCover.Image = _album.CoverImage
             lblStatus.Text = _album.ArtistName & ": " & _album.Tracks.Count & " tracks"
