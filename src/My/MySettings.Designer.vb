@@ -3357,30 +3357,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
-        Public Property FreedbCddbFolder() As String
-            Get
-                Return CType(Me("FreedbCddbFolder"),String)
-            End Get
-            Set
-                Me("FreedbCddbFolder") = value
-            End Set
-        End Property
-        
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
-        Public Property DiscRipperStandInDiscFolder() As String
-            Get
-                Return CType(Me("DiscRipperStandInDiscFolder"),String)
-            End Get
-            Set
-                Me("DiscRipperStandInDiscFolder") = value
-            End Set
-        End Property
-        
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8765/albums/")>  _
         Public Property AlbumCatalogServiceUrl() As String
             Get
