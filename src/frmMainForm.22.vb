@@ -54,7 +54,7 @@ Partial Public Class frmMainForm
     End Sub
 
     Private Sub SelectNextItem(ByVal sender As Button)
-        If _selectedIndex = -1 Then
+        If _selectedIndex = -1 AndAlso GetFileList().Items.Count > 0 Then
             _selectedIndex = 0
         End If
         If _selectedIndex + 1 < GetFileList().Items.Count Then
@@ -68,7 +68,7 @@ Partial Public Class frmMainForm
     End Sub
 
     Private Sub SelectPreviousItem(ByVal sender As Button)
-        If _selectedIndex = -1 Then
+        If _selectedIndex = -1 AndAlso GetFileList().Items.Count > 0 Then
             _selectedIndex = 0
         End If
         If _selectedIndex > 0 Then

@@ -184,7 +184,7 @@ Public Class PlayerTests
 
     ''' <summary>
     ''' The playlist tab: while a track plays, Remove tracks on an earlier row and then Stop and Play raise
-    ''' nothing and play the same track again; after Clear, Stop and Play raise nothing either.
+    ''' nothing and play the same track again; after Clear, Next, Stop and Play raise nothing either.
     ''' </summary>
     <Fact>
     Public Sub PlaylistStopAndPlayAfterRowsAreRemovedOrCleared()
@@ -211,6 +211,7 @@ Public Class PlayerTests
         Assert.True(f.GetSearchControl().IsPlaying())
 
         f._playlistClearButton.PerformClick()
+        Click(f._playlistControls.btnNext)
         Click(f._playlistControls.btnStop)
         Click(f._playlistControls.btnPlay)
         Assert.False(f.GetSearchControl().IsPlaying())
