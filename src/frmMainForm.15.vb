@@ -38,14 +38,14 @@ Partial Public Class frmMainForm
             ' "1999"; a shorter or Nothing description yields the whole or an empty string.
             lsiTrackToUpdate.SubItems(GetColumnHeaderFourteen.Index).Text = Strings.Left(row.Album.Description, 4)
             lsiTrackToUpdate.SubItems(GetColumnHeaderSix.Index).Text = row.Album.Copyright
-            lsiTrackToUpdate.SubItems(GetColumnHeaderFive.Index).Text = row.Album.Copyright
+            lsiTrackToUpdate.SubItems(GetColumnHeaderSeven.Index).Text = row.Album.Copyright
           Else
             lsiTrackToUpdate.SubItems(GetColumnHeaderTwo.Index).Text = row.Album.ArtistName
             lsiTrackToUpdate.SubItems(GetColumnHeaderSixteen.Index).Text = row.Album.AlbumTitle
             lsiTrackToUpdate.SubItems(GetColumnHeaderThree.Index).Text = row.Album.ReleaseDate
             lsiTrackToUpdate.SubItems(GetColumnHeaderFourteen.Index).Text = Strings.Left(row.Album.Description, 4)
             lsiTrackToUpdate.SubItems(GetColumnHeaderSix.Index).Text = row.Album.Copyright
-            lsiTrackToUpdate.SubItems(GetColumnHeaderFive.Index).Text = row.Album.Copyright
+            lsiTrackToUpdate.SubItems(GetColumnHeaderSeven.Index).Text = row.Album.Copyright
 
             ' intImageRowIndex pairs rows with tracks by position: the first selected row gets
             ' Tracks(0), the second Tracks(1), and so on; it advances only in this branch.

@@ -75,9 +75,9 @@ Public Class LookupTests
 
     ''' <summary>
     ''' The tagging list's album lookup: the window searches the catalog by artist and album, and
-    ''' Apply with track matching gives each selected row the album's artist, album, year and genre,
-    ''' its own track's number, title and credit (composers; the hidden separator's token follows it
-    ''' here) and the served cover. An album the catalog lacks is not found. Closed, the window opens
+    ''' Apply with track matching gives each selected row the album's artist, album, year and genre
+    ''' (both genre columns; the time stays), its own track's number, title and credit (composers;
+    ''' the hidden separator's token follows it here) and the served cover. An album the catalog lacks is not found. Closed, the window opens
     ''' again from the same command.
     ''' </summary>
     <Fact>
@@ -101,8 +101,8 @@ Public Class LookupTests
         For i As Integer = 0 To 1
             Dim row As ListViewItem = lv.Items(i)
             Dim cell = Function(col As ColumnHeader) row.SubItems(col.Index).Text
-            Assert.Equal({"Alpha Singer", "First Album", "2001", "Pop", CStr(i + 1), {"Song One", "Song Two"}(i)},
-                         {cell(f._taggingArtistColumn), cell(f._taggingAlbumColumn), cell(f._taggingYearColumn), cell(f._taggingV1GenreColumn), cell(f._taggingTrackNumberColumn), cell(f._taggingTitleColumn)})
+            Assert.Equal({"Alpha Singer", "First Album", "2001", "Pop", "Pop", "0", CStr(i + 1), {"Song One", "Song Two"}(i)},
+                         {cell(f._taggingArtistColumn), cell(f._taggingAlbumColumn), cell(f._taggingYearColumn), cell(f._taggingV1GenreColumn), cell(f._taggingV2GenreColumn), cell(f._taggingTimeColumn), cell(f._taggingTrackNumberColumn), cell(f._taggingTitleColumn)})
             Assert.StartsWith({"Writer One", "Writer Two"}(i), cell(f._taggingComposersColumn))
             Assert.Equal(New Size(40, 30), CType(row.Tag, Image).Size)
         Next
