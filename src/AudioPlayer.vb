@@ -451,6 +451,7 @@ Public NotInheritable Class AudioPlayer
             If DurationT > 0 Then
                 Dim newDuration As Single = DurationT
                 Bass.BASS_ChannelSetPosition(m_lngChannel, newDuration)
+                m_tmrPlayBack.Enabled = True
                 Bass.BASS_ChannelPlay(m_lngChannel, False)
             Else
                 m_tmrPlayBack.Enabled = True
@@ -594,6 +595,7 @@ Public NotInheritable Class AudioPlayer
         Dim eq As BassLib.BASS_FXPARAMEQ
 
         eq.fBandwidth = Band
+        RemoveEqualizer(channel)
         For index As Integer = 0 To 9
 
             ' Every call adds ten new FX to the channel. The handles are stored so that
@@ -685,7 +687,7 @@ Public NotInheritable Class AudioPlayer
             Case 1 : Return StringDecryptor.DecryptString(493756349)
             Case 2 : Return "Bass Start Error"
             Case 3 : Return "Bass Set Format Error"
-            Case 4 : Return "File has no EXIF information, or the EXIF tags contain no IPTC record"
+            Case 4 : Return "Bass sample buffer was lost"
             Case 5 : Return "Bass unable to strream given Filename"
             Case 6 : Return "Bass unable to find free sound channel"
             Case 7 : Return "Unsupported sample format"
@@ -746,8 +748,8 @@ Public NotInheritable Class AudioPlayer
                     Dim dwLevel As Integer = Bass.BASS_ChannelGetLevel(m_lngChannel)
                     ' Each level word runs from 0 to 32768, so dividing by 4 gives a range of 0 to
                     ' 8192.
-                    _Level1 = CInt(Utils.HighWord(dwLevel) / 4)
-                    _Level2 = CInt(Utils.LowWord(dwLevel) / 4)
+                    _Level1 = CInt(Utils.LowWord(dwLevel) / 4)
+                    _Level2 = CInt(Utils.HighWord(dwLevel) / 4)
                 End If
 
                 ' For example, length 186 and position 60 give 126 seconds remaining.
