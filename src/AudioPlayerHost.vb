@@ -93,7 +93,8 @@ Friend NotInheritable Class AudioPlayerHost
         AudioPlayerUI.BringToFront()
     End Sub
     Public Sub CloseWindow()
-        AudioPlayerUI.Close() : RaiseEvent CloseRequested(Me)
+        Dim wasOpen As Boolean = AudioPlayerUI.IsHandleCreated
+        AudioPlayerUI.Close() : If Not wasOpen Then RaiseEvent CloseRequested(Me)
     End Sub
     Public Sub BringWindowToFront()
         AudioPlayerUI.BringToFront()
