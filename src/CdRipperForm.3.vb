@@ -131,6 +131,8 @@ Partial Friend NotInheritable Class CdRipperForm
         If sCountChecked = 0 Then
 
             MsgBox("Sorry you need to check at least one track!")
+            GetRipButton().Image = ImageResources.LoadImage11()
+            GetRipButton().Text = StringDecryptor.DecryptString(493838811)
             Exit Sub
         End If
 
@@ -278,7 +280,7 @@ Partial Friend NotInheritable Class CdRipperForm
             ' takes 3, so the title gets 47; for track 10 it gets 46. Longer titles are cut off by
             ' LSet.
             s = s & i + 1 & ". " & LSet(GetTrackList().Items(i).SubItems(1).Text, 50 - ((i + 1).ToString & ". ").Length)
-            s = s & RSet(GetTrackList().Items(i).SubItems(2).Text, 10) & vbTab
+            s = s & RSet(GetTrackList().Items(i).SubItems(2).Text, 10) & vbNewLine
         Next
 
         Try
@@ -498,8 +500,11 @@ Partial Friend NotInheritable Class CdRipperForm
                 Application.DoEvents()
                 ' The disc is locked during Refresh and unlocked right after.
                 GetCurrentDrive().LockCD()
-                GetCurrentDrive().Refresh()
-                GetCurrentDrive().UnLockCD()
+                Try
+                    GetCurrentDrive().Refresh()
+                Finally
+                    GetCurrentDrive().UnLockCD()
+                End Try
 
                 Dim sQuery As String = String.Empty
                 Try
