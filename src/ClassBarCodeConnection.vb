@@ -99,6 +99,7 @@ Friend Class AlbumSearcher
         Else
             RaiseEvent eAlertMessage("Zune Search artist not found")
         End If
+        Return Results IsNot Nothing
     End Function
 
     Public Function SearchAlbums(ByVal stoArtistName As String, ByVal stoAlbumname As String) As Boolean
