@@ -17,14 +17,15 @@ Public NotInheritable Class DateColumnComparer
         Dim itemX As ListViewItem = CType(x, ListViewItem)
         Dim itemY As ListViewItem = CType(y, ListViewItem)
 
-        ' Or evaluates both sides, so the column must exist on both items. A blank on either side
-        ' counts as equal, so blank rows keep no fixed place.
-        If itemX.SubItems(_column).Text = String.Empty Or itemY.SubItems(_column).Text = String.Empty Then
-            Return 0
-        End If
+        ' Or evaluates both sides, so the column must exist on both items. Blank rows are equal to
+        ' each other and sort after dated rows in ascending order.
+        Dim blankX As Boolean = itemX.SubItems(_column).Text = String.Empty
+        Dim blankY As Boolean = itemY.SubItems(_column).Text = String.Empty
 
         Dim result As Integer
-        If _column = 0 Then
+        If blankX Or blankY Then
+            result = blankX.CompareTo(blankY)
+        ElseIf _column = 0 Then
             ' The item text is column 0's text. CDate parses it with the current culture.
             result = DateTime.Compare(CDate(itemX.Text), CDate(itemY.Text))
         Else
