@@ -44,6 +44,8 @@ Public NotInheritable Class FileDownloader
 
     Public Sub Download()
         Dim aResponse As System.Net.HttpWebResponse = Nothing
+        Dim aResponseStream As System.IO.Stream = Nothing
+        Dim aFile As System.IO.FileStream = Nothing
 
         Try
             Me.SetDownloadPosition(DownloadState.Connecting)
@@ -62,6 +64,7 @@ Public NotInheritable Class FileDownloader
                     Me.SetDownloadPosition(DownloadState.Error)
                     Exit Sub
                 End If
+                Throw
             End Try
 
             If aResponse.StatusCode <> Net.HttpStatusCode.OK Then
@@ -85,8 +88,8 @@ Public NotInheritable Class FileDownloader
             ' Connecting until the download ends.
             RaiseEvent StatusChanged(Me, DownloadState.ConnectedDownloading)
 
-            Dim aResponseStream As System.IO.Stream = aResponse.GetResponseStream()
-            Dim aFile As New System.IO.FileStream(_fileName, IO.FileMode.Create)
+            aResponseStream = aResponse.GetResponseStream()
+            aFile = New System.IO.FileStream(_fileName, IO.FileMode.Create)
             Dim aBuffer As Byte() = New Byte(4096 - 1) {}
 
             RaiseEvent StatusChanged(Me, DownloadState.ReadingBuffer)
@@ -150,6 +153,16 @@ Public NotInheritable Class FileDownloader
         Catch ex As Exception
             Me._errorMessage = StringDecryptor.DecryptString(493757690) & ex.Message.ToString()
             Me.SetDownloadPosition(DownloadState.Error)
+        Finally
+            If aResponseStream IsNot Nothing Then
+                aResponseStream.Close()
+            End If
+            If aFile IsNot Nothing Then
+                aFile.Close()
+            End If
+            If aResponse IsNot Nothing Then
+                aResponse.Close()
+            End If
         End Try
     End Sub
 
