@@ -170,6 +170,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
         If Me.m_FileSearch.GetFiles().Count > 0 Then
 
             Dim PreviousDir As String = String.Empty
+            Dim SignedDir As String = String.Empty
 
             For Each objFoundFile As Object In Me.m_FileSearch.GetFiles()
 
@@ -180,8 +181,9 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                     Dim sFileType As String = CType(objFoundFile, System.IO.FileInfo).Extension
                     Dim objMusicFile As TagEditor = Nothing
 
-                    ' The first file of each folder takes this branch, and only here is a marker
-                    ' row or FileProcessed produced. Files are expected to come grouped by folder;
+                    ' The first file of each folder takes this branch, and only here is
+                    ' FileProcessed produced; a marker row goes ahead of the folder's first loaded
+                    ' file. Files are expected to come grouped by folder;
                     ' if a folder reappears later, it gets a second marker.
                     If PreviousDir <> sFilePath Then
 
@@ -207,6 +209,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                                         ' The marker row comes before the file's row, so it takes
                                         ' the lower ID.
                                         Me.AddPlaylistSignature(sFilePath)
+                                        SignedDir = sFilePath
                                     End If
 
                                     Me.AddListViewItem(objMusicFile)
@@ -223,6 +226,7 @@ Public NotInheritable Class FileLoader : Implements IDisposable
 
                                         If Me.m_LoadLimit Then
                                             Me.AddPlaylistSignature(sFilePath)
+                                            SignedDir = sFilePath
                                         End If
 
                                         Me.AddListViewItem(objMusicFile)
@@ -242,8 +246,8 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                         End Try
 
                         FilesFound += 1
-                        ' PreviousDir moves on even when the file failed, so the folder gets no
-                        ' second marker from its next file.
+                        ' PreviousDir moves on even when the file failed; the folder's marker then
+                        ' comes from its first loaded file.
                         PreviousDir = sFilePath
 
                         ' FilesFound already includes this file, e.g. the third file read,
@@ -266,6 +270,11 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                                         Exit For
                                     End If
 
+                                    If Me.m_LoadLimit AndAlso SignedDir <> sFilePath Then
+                                        Me.AddPlaylistSignature(sFilePath)
+                                        SignedDir = sFilePath
+                                    End If
+
                                     Me.AddListViewItem(objMusicFile)
 
                                 Else
@@ -274,6 +283,11 @@ Public NotInheritable Class FileLoader : Implements IDisposable
                                         If AppGlobals._appState Is Nothing AndAlso AppGlobals._licenseChecker.GetTrialMode() = TrialLicense.TrialModes.FileLoadLimitation AndAlso AppGlobals.MainForm._fileTaggingListView.FileCount >= AppGlobals._paths.FileLoadLimits(1) Then
                                             'load limit exceeded
                                             Exit For
+                                        End If
+
+                                        If Me.m_LoadLimit AndAlso SignedDir <> sFilePath Then
+                                            Me.AddPlaylistSignature(sFilePath)
+                                            SignedDir = sFilePath
                                         End If
 
                                         Me.AddListViewItem(objMusicFile)
