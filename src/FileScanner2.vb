@@ -214,6 +214,9 @@ Public NotInheritable Class FileScanner2
                             Catch ex As Exception
                                 AppGlobals._sharedState.RecordFailure(strf, ex.Message)
                             Finally
+                                If n IsNot Nothing Then
+                                    n.Dispose()
+                                End If
                                 n = Nothing
                             End Try
 
@@ -250,6 +253,9 @@ Public NotInheritable Class FileScanner2
                             Catch ex As Exception
                                 AppGlobals._sharedState.RecordFailure(strf, ex.Message)
                             Finally
+                                If n IsNot Nothing Then
+                                    n.Dispose()
+                                End If
                                 n = Nothing
                             End Try
 
