@@ -116,10 +116,9 @@ Public NotInheritable Class FileTransfer
                         ''don't overwrite, just move on, do not copy file
                         Skipped = True
                     ElseIf AlwaysOverwrite = True Then
-                        ' FileInfo.CopyTo without the overwrite flag throws when the target
-                        ' exists, so the old file is deleted first.
-                        FileIO.FileSystem.DeleteFile(_DestinationRoot & "\" & t.Name)
-                        t.CopyTo(_DestinationRoot & "\" & t.Name)
+                        ' FileInfo.CopyTo with the overwrite flag replaces the existing target
+                        ' in one step, so the old file stays if the copy fails.
+                        t.CopyTo(_DestinationRoot & "\" & t.Name, True)
                         CopyReplacedFile = True
                     ElseIf AlwaysCreateNewFile = True Then
                         ' The result is appended after the folder, so it is used as a bare file
@@ -130,7 +129,7 @@ Public NotInheritable Class FileTransfer
 
 
                         Dim DestFile As New System.IO.FileInfo(_DestinationRoot & "\" & t.Name)
-                        Dim dlgFileOverwrite As New Mp3TagExpress.dlgFileOverwriteConfirm
+                        Using dlgFileOverwrite As New Mp3TagExpress.dlgFileOverwriteConfirm
                         dlgFileOverwrite.GetFileToCopyLabel().Text = "File EXISTS! Overwrite existing?"
                         dlgFileOverwrite.FullFileName = t.FullName
                         dlgFileOverwrite.CopySize = t.Length.ToString & " Bytes"
@@ -148,8 +147,7 @@ Public NotInheritable Class FileTransfer
                             Skipped = True
                         ElseIf dlgFileOverwrite.dlgResult = 2 Then
                             'replace file only this time
-                            FileIO.FileSystem.DeleteFile(_DestinationRoot & "\" & t.Name)
-                            t.CopyTo(_DestinationRoot & "\" & t.Name)
+                            t.CopyTo(_DestinationRoot & "\" & t.Name, True)
                             CopyReplacedFile = True
                         ElseIf dlgFileOverwrite.dlgResult = 8 Then
                             AlwaysSkip = True
@@ -157,8 +155,7 @@ Public NotInheritable Class FileTransfer
                         ElseIf dlgFileOverwrite.dlgResult = 6 Then
                             AlwaysOverwrite = True
                             ''replace file always
-                            FileIO.FileSystem.DeleteFile(_DestinationRoot & "\" & t.Name)
-                            t.CopyTo(_DestinationRoot & "\" & t.Name)
+                            t.CopyTo(_DestinationRoot & "\" & t.Name, True)
                             CopyReplacedFile = True
                         ElseIf dlgFileOverwrite.dlgResult = 10 Then
                             ' This result sets the flag for every remaining conflict. There is no
@@ -171,12 +168,14 @@ Public NotInheritable Class FileTransfer
 
                             CopiedWithNewName = True
                         End If
+                        End Using
 
                     End If
 
 
                 Else
                     ''file is not already copied here
+                    Directory.CreateDirectory(_DestinationRoot)
                     t.CopyTo(_DestinationRoot & "\" & t.Name)
                     WasCopied = True
 
@@ -253,8 +252,10 @@ Public NotInheritable Class FileTransfer
                         ' The path is recorded before the delete and move. If either throws,
                         ' FileMoved still sees this destination with _moved False.
                         NextTaglibTrack._destinationPath = destination
-                        FileIO.FileSystem.DeleteFile(destination)
-                        t.MoveTo(destination)
+                        If Not IsSameFile(t.FullName, destination) Then
+                            FileIO.FileSystem.DeleteFile(destination)
+                            t.MoveTo(destination)
+                        End If
 
                         ' TransferItem is a structure and the loop variable is a copy. These field
                         ' changes reach FileMoved listeners but do not change the entries in
@@ -275,7 +276,7 @@ Public NotInheritable Class FileTransfer
 
 
                         Dim DestFile As New System.IO.FileInfo(_DestinationRoot & "\" & t.Name)
-                        Dim dlgFileOverwrite As New Mp3TagExpress.dlgFileOverwriteConfirm
+                        Using dlgFileOverwrite As New Mp3TagExpress.dlgFileOverwriteConfirm
                         dlgFileOverwrite.GetFileToCopyLabel().Text = "File EXISTS! Overwrite existing?"
                         dlgFileOverwrite.FullFileName = t.FullName
                         dlgFileOverwrite.CopySize = t.Length.ToString & " Bytes"
@@ -293,8 +294,10 @@ Public NotInheritable Class FileTransfer
                             'replace file only this time
                             Dim destination As String = _DestinationRoot & "\" & t.Name
 
-                            FileIO.FileSystem.DeleteFile(destination)
-                            t.MoveTo(destination)
+                            If Not IsSameFile(t.FullName, destination) Then
+                                FileIO.FileSystem.DeleteFile(destination)
+                                t.MoveTo(destination)
+                            End If
 
                             ' Unlike the always-overwrite branch, here the path is recorded only
                             ' after a successful move.
@@ -310,8 +313,10 @@ Public NotInheritable Class FileTransfer
                             ''replace file always
                             Dim destination As String = _DestinationRoot & "\" & t.Name
 
-                            FileIO.FileSystem.DeleteFile(destination)
-                            t.MoveTo(destination)
+                            If Not IsSameFile(t.FullName, destination) Then
+                                FileIO.FileSystem.DeleteFile(destination)
+                                t.MoveTo(destination)
+                            End If
 
                             NextTaglibTrack._destinationPath = destination
                             NextTaglibTrack._moved = True
@@ -331,6 +336,7 @@ Public NotInheritable Class FileTransfer
 
                             MovedToNewName = True
                         End If
+                        End Using
 
                     End If
 
@@ -376,6 +382,10 @@ Public NotInheritable Class FileTransfer
         RaiseEvent MoveCompleted(MovedCount)
 
     End Sub
+
+    Private Shared Function IsSameFile(a As String, b As String) As Boolean
+        Return String.Equals(Path.GetFullPath(a), Path.GetFullPath(b), StringComparison.OrdinalIgnoreCase)
+    End Function
 
     ''' <summary>
     ''' Writes each item's artist (_displayName), album (_comment), ID3v1 genre (_tag) and genre

@@ -95,4 +95,24 @@ Public Class LibraryTests
         Assert.False(library.TestConnection())
     End Sub
 
+    ''' <summary>
+    ''' Move files (frmMainForm.19) into the folder a file already lives in, the overwrite prompt
+    ''' answered Replace: the file stays where it was.
+    ''' </summary>
+    <Fact>
+    Public Sub MoveIntoTheFilesOwnFolderAnsweredReplaceKeepsTheFile()
+        Dim dir As String = NewFolder()
+        Dim song As String = Path.Combine(dir, "a.mp3")
+        File.WriteAllText(song, "audio")
+        Dim mover As New FileTransfer()
+        mover.SetFolder(dir)
+        mover.SetItems(New List(Of FileTransfer.TransferItem) From {New FileTransfer.TransferItem() With {._sourcePath = song}})
+        Dim tmr As New Timer() With {.Interval = 150}
+        AddHandler tmr.Tick, Sub() Application.OpenForms.OfType(Of dlgFileOverwriteConfirm)().ToList().ForEach(Sub(dlg) dlg.btnYes.PerformClick())
+        tmr.Start()
+        mover.MoveFiles()
+        tmr.Stop()
+        Assert.Equal("audio", File.ReadAllText(song))
+    End Sub
+
 End Class
