@@ -23,7 +23,10 @@ Friend NotInheritable Class FocalPointDialog
 
     Private Sub FocalPointDialog_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         'Exit current dialog in case of user pressing Escape:
-        If e.KeyCode = Keys.Escape Then DialogResult = Windows.Forms.DialogResult.Cancel
+        If e.KeyCode = Keys.Escape Then
+            butCancel_Click(sender, EventArgs.Empty)
+            DialogResult = Windows.Forms.DialogResult.Cancel
+        End If
         If e.KeyCode = Keys.Enter Then DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
@@ -31,7 +34,7 @@ Friend NotInheritable Class FocalPointDialog
         If e.Button = Windows.Forms.MouseButtons.Right Then
             ' Setting Value from code raises no Scroll event, so the shape is updated explicitly
             ' here.
-            DirectCast(sender, TrackBar).Value = 0
+            DirectCast(sender, TrackBar).Value = 500
             Me.UpdateFocalFromTrackBars()
         End If
     End Sub
