@@ -126,7 +126,7 @@ Friend NotInheritable Class FreedbClient
         End Try
 
         If code = "211" OrElse code = "210" Then
-            Dim resultsForm As New QueryResultsForm(_queryResults)
+            Using resultsForm As New QueryResultsForm(_queryResults)
             Dim dialogAnswer As DialogResult = resultsForm.ShowDialog()
             If dialogAnswer = DialogResult.Cancel Then
                 handler = _errorOccurred
@@ -136,6 +136,7 @@ Friend NotInheritable Class FreedbClient
                 Return
             End If
             result = resultsForm.GetSelectedResult()
+            End Using
         ElseIf code <> "200" Then
             If code = "202" Then
                 handler = _errorOccurred
