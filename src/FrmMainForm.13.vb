@@ -60,7 +60,7 @@ Partial Public Class frmMainForm
         vFrmInsertText.ShowDialog()
 
         ' A cancel, or a close with no item selected, leaves _isDirty and every tag unchanged.
-        If vFrmInsertText.GetResult() = InsertTextDialog.CloseAction.Cancel Or vFrmInsertText.GetResult() = InsertTextDialog.CloseAction.NoItemSelected Then Exit Sub
+        If vFrmInsertText.GetResult() = InsertTextDialog.CloseAction.Cancel Or vFrmInsertText.GetResult() = InsertTextDialog.CloseAction.NoItemSelected Then vFrmInsertText.Dispose() : Exit Sub
         ' The choice is stored only once the dialog has been accepted, before any item is edited.
         _isDirty = vFrmInsertText.GetSavedRadioChoice()
 
@@ -93,7 +93,7 @@ Partial Public Class frmMainForm
         Dim vFrmInsertText As New InsertTextDialog(InsertTextDialog.InsertMode.EncodedBy)
         vFrmInsertText.ShowDialog()
 
-        If vFrmInsertText.GetResult() = InsertTextDialog.CloseAction.Cancel Or vFrmInsertText.GetResult() = InsertTextDialog.CloseAction.NoItemSelected Then Exit Sub
+        If vFrmInsertText.GetResult() = InsertTextDialog.CloseAction.Cancel Or vFrmInsertText.GetResult() = InsertTextDialog.CloseAction.NoItemSelected Then vFrmInsertText.Dispose() : Exit Sub
 
         GetPlayerControl().PurgeNonExistentOrInvalidItemsFromSelectedItemsCollection(GetPlayListView().SelectedItems)
 
@@ -123,7 +123,7 @@ Partial Public Class frmMainForm
 
         vFrmAppendText.ShowDialog()
 
-        If vFrmAppendText.GetOutcome() = AppendTextForm.DialogOutcome.Cancel Or vFrmAppendText.GetOutcome() = AppendTextForm.DialogOutcome.NoItemSelected Then Exit Sub
+        If vFrmAppendText.GetOutcome() = AppendTextForm.DialogOutcome.Cancel Or vFrmAppendText.GetOutcome() = AppendTextForm.DialogOutcome.NoItemSelected Then vFrmAppendText.Dispose() : Exit Sub
 
         GetPlayerControl().PurgeNonExistentOrInvalidItemsFromSelectedItemsCollection(GetPlayListView().SelectedItems)
 
@@ -205,6 +205,7 @@ Partial Public Class frmMainForm
                 SettingsHolder.Settings().AdvisoryRemoveAllTags = False
                 SettingsHolder.Settings().Save()
             End If
+            vFRMMessageCheck.Dispose()
         Else
             ' With the advisory turned off, removal goes ahead without asking.
             vProceed = True
@@ -244,6 +245,7 @@ Partial Public Class frmMainForm
                 SettingsHolder.Settings().AdvisoryRemoveLyrics = False
                 SettingsHolder.Settings().Save()
             End If
+            vFRMMessageCheck.Dispose()
         Else
             vProceed = True
         End If
@@ -280,6 +282,7 @@ Partial Public Class frmMainForm
                 SettingsHolder.Settings().AdvisoryRemoveArtwork = False
                 SettingsHolder.Settings().Save()
             End If
+            vFRMMessageCheck.Dispose()
         Else
             vProceed = True
         End If
