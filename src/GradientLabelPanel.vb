@@ -159,12 +159,14 @@ Public NotInheritable Class GradientLabelPanel : Inherits Panel
 
     Private Sub RePaint()
 
-        ' Disposes the old brush first. An empty ClientRectangle makes LinearGradientBrush throw,
-        ' leaving the disposed brush in the field; OnPaintBackground then falls back to the plain
+        ' Disposes the old brush first. An empty ClientRectangle cannot hold a LinearGradientBrush,
+        ' so the disposed brush stays in the field; OnPaintBackground then falls back to the plain
         ' background.
         If Me.m_GradBrush IsNot Nothing Then Me.m_GradBrush.Dispose()
 
-        Me.m_GradBrush = New Drawing2D.LinearGradientBrush(Me.ClientRectangle, Me.ForeColor, Me.BackColor, Me.m_GradAngle, True)
+        If Me.ClientRectangle.Width > 0 AndAlso Me.ClientRectangle.Height > 0 Then
+            Me.m_GradBrush = New Drawing2D.LinearGradientBrush(Me.ClientRectangle, Me.ForeColor, Me.BackColor, Me.m_GradAngle, True)
+        End If
 
         Me.Invalidate(True)
 
@@ -205,7 +207,7 @@ Public NotInheritable Class GradientLabelPanel : Inherits Panel
 
         ' Create a StringFormat object with the each line of text, and the block 
         ' of text centered on the page.
-        Dim stringFormat As New StringFormat()
+        Using stringFormat As New StringFormat()
         ' Caption centre is the client centre moved down by m_TextOffsetY: a 200 x 25 client with
         ' offset 4 gives (100, 16), as Convert.ToInt32 rounds 12.5 to 12.
         With stringFormat
@@ -215,7 +217,10 @@ Public NotInheritable Class GradientLabelPanel : Inherits Panel
         End With
 
         ' Draw text to screen.
-        e.Graphics.DrawString(Me.m_Text, Me.m_TextFont, New SolidBrush(Me.m_TextColor), Convert.ToInt32(Me.ClientSize.Width / 2), Convert.ToInt32(Me.ClientSize.Height / 2) + m_TextOffsetY, stringFormat)
+        Using textBrush As New SolidBrush(Me.m_TextColor)
+            e.Graphics.DrawString(Me.m_Text, Me.m_TextFont, textBrush, Convert.ToInt32(Me.ClientSize.Width / 2), Convert.ToInt32(Me.ClientSize.Height / 2) + m_TextOffsetY, stringFormat)
+        End Using
+        End Using
 
 
     End Sub
@@ -228,9 +233,9 @@ Public NotInheritable Class GradientLabelPanel : Inherits Panel
 
         Catch ex As Exception
 
-            ' Base OnResize, which raises the Resize event, runs only when RePaint throws.
-            MyBase.OnResize(e)
         End Try
+        ' Base OnResize raises the Resize event.
+        MyBase.OnResize(e)
 
     End Sub
     Protected Overrides Sub OnBackColorChanged(ByVal e As System.EventArgs)
