@@ -12,8 +12,8 @@ Friend NotInheritable Class GradientStyleEditor
         If (context IsNot Nothing) And (provider IsNot Nothing) Then
             Dim editorService As Windows.Forms.Design.IWindowsFormsEditorService = CType(provider.GetService(GetType(System.Windows.Forms.Design.IWindowsFormsEditorService)), Windows.Forms.Design.IWindowsFormsEditorService)
             If editorService IsNot Nothing Then
-                Dim Editor As New GradientPicker(editorService)
-                Dim sgc As New GradientProgressBar
+                Using Editor As New GradientPicker(editorService)
+                Dim sgc As GradientProgressBar
                 If context.Instance.GetType() Is GetType(GradientProgressBar) Then
                     sgc = CType(context.Instance, GradientProgressBar)
                 Else
@@ -42,6 +42,7 @@ Friend NotInheritable Class GradientStyleEditor
                 End With
                 editorService.DropDownControl(Editor)
                 Return (New GradientSettings(Editor.Stops, Editor.PathCenterPoint))
+                End Using
             End If
         End If
         Return MyBase.EditValue(context, provider, value)
