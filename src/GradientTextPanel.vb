@@ -159,12 +159,14 @@ Friend NotInheritable Class GradientTextPanel : Inherits Panel
 
     Private Sub RePaint()
 
-        ' Disposing before rebuilding means a throw below, as with an empty ClientRectangle,
+        ' Disposing before rebuilding means an empty ClientRectangle, which gets no new brush,
         ' leaves a disposed brush in the field; OnPaintBackground then paints the plain background
         ' instead.
         If Me.m_GradBrush IsNot Nothing Then Me.m_GradBrush.Dispose()
 
-        Me.m_GradBrush = New Drawing2D.LinearGradientBrush(Me.ClientRectangle, Me.ForeColor, Me.BackColor, Me.m_GradAngle, True)
+        If Me.ClientRectangle.Width > 0 AndAlso Me.ClientRectangle.Height > 0 Then
+            Me.m_GradBrush = New Drawing2D.LinearGradientBrush(Me.ClientRectangle, Me.ForeColor, Me.BackColor, Me.m_GradAngle, True)
+        End If
 
         Me.Invalidate(True)
 
@@ -206,7 +208,7 @@ Friend NotInheritable Class GradientTextPanel : Inherits Panel
 
         ' Create a StringFormat object with the each line of text, and the block 
         ' of text centered on the page.
-        Dim stringFormat As New StringFormat()
+        Using stringFormat As New StringFormat()
         ' Example: a 300 x 41 client with offset -3 centres the caption at (150, 17), because
         ' Convert.ToInt32 rounds 20.5 to the even 20.
         With stringFormat
@@ -216,7 +218,10 @@ Friend NotInheritable Class GradientTextPanel : Inherits Panel
         End With
 
         ' Draw text to screen.
-        e.Graphics.DrawString(Me.m_Text, Me.m_TextFont, New SolidBrush(Me.m_TextColor), Convert.ToInt32(Me.ClientSize.Width / 2), Convert.ToInt32(Me.ClientSize.Height / 2) + m_TextOffsetY, stringFormat)
+        Using textBrush As New SolidBrush(Me.m_TextColor)
+            e.Graphics.DrawString(Me.m_Text, Me.m_TextFont, textBrush, Convert.ToInt32(Me.ClientSize.Width / 2), Convert.ToInt32(Me.ClientSize.Height / 2) + m_TextOffsetY, stringFormat)
+        End Using
+        End Using
 
 
     End Sub
@@ -229,7 +234,8 @@ Friend NotInheritable Class GradientTextPanel : Inherits Panel
 
         Catch ex As Exception
 
-            ' Base OnResize, which raises Resize, runs only if RePaint throws.
+        Finally
+            ' Base OnResize, which raises Resize, runs whether or not RePaint throws.
             MyBase.OnResize(e)
         End Try
 
