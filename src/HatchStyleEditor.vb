@@ -56,12 +56,13 @@ Friend NotInheritable Class HatchStyleEditor
         Dim style As HatchStyle = CType(value, HatchStyle)
 
         ' ColorEnd is the hatch colour and ColorStart the background, matching PaintValue.
-        Dim listBox As New HatchStyleListBox(style.ToString, p.ColorEnd, p.ColorStart, edSvc)
-        ' DropDownControl blocks until the drop-down closes.
-        edSvc.DropDownControl(listBox)
+        Using listBox As New HatchStyleListBox(style.ToString, p.ColorEnd, p.ColorStart, edSvc)
+            ' DropDownControl blocks until the drop-down closes.
+            edSvc.DropDownControl(listBox)
 
-        ' The text is parsed ignoring case. Text that is not a HatchStyle name makes Parse throw.
-        Return CType([Enum].Parse(GetType(HatchStyle), listBox.Text, True), HatchStyle)
+            ' The text is parsed ignoring case. Text that is not a HatchStyle name makes Parse throw.
+            Return CType([Enum].Parse(GetType(HatchStyle), listBox.Text, True), HatchStyle)
+        End Using
 
     End Function
 
@@ -89,7 +90,11 @@ Friend NotInheritable Class HatchStyleEditor
             p = CType(_context.Instance, OptionsHolder).GetIcon()
         Else
 
-            p = CType(e.Context.Instance, GradientProgressBar)
+            If e.Context.Instance.GetType Is GetType(GradientProgressBar) Then
+                p = CType(e.Context.Instance, GradientProgressBar)
+            Else
+                p = CType(e.Context.Instance, OptionsHolder).GetIcon()
+            End If
         End If
 
 
