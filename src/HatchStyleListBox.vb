@@ -114,15 +114,18 @@ Friend NotInheritable Class HatchStyleListBox
 
             ' The text area is coloured by focus state, not by selection.
             If (e.State And DrawItemState.Focus) = 0 Then
-                grfx.FillRectangle(New SolidBrush(SystemColors.Window), stringRectangle)
-                grfx.DrawString(currentHatchStyleString, Me.Font, New SolidBrush(SystemColors.WindowText), stringRectangle, drawText)
+                grfx.FillRectangle(SystemBrushes.Window, stringRectangle)
+                grfx.DrawString(currentHatchStyleString, Me.Font, SystemBrushes.WindowText, stringRectangle, drawText)
             Else
-                grfx.FillRectangle(New SolidBrush(SystemColors.Highlight), stringRectangle)
-                grfx.DrawString(currentHatchStyleString, Me.Font, New SolidBrush(SystemColors.HighlightText), stringRectangle, drawText)
+                grfx.FillRectangle(SystemBrushes.Highlight, stringRectangle)
+                grfx.DrawString(currentHatchStyleString, Me.Font, SystemBrushes.HighlightText, stringRectangle, drawText)
             End If
 
             grfx.FillRectangle(currentHatchBrush, drawRectangle)
-            grfx.DrawRectangle(New Pen(Color.Black, 1), drawRectangle)
+            grfx.DrawRectangle(Pens.Black, drawRectangle)
+
+            currentHatchBrush.Dispose()
+            drawText.Dispose()
 
         End If
 
