@@ -296,10 +296,8 @@ Public NotInheritable Class MainFormSettings
         AppGlobals.MainForm.GroupBoxEditTagArtist.Text = AppGlobals.MainForm.GroupBoxEditTagArtist.Text.Replace("-", SharedState.SharedValue)
         AppGlobals.MainForm.GroupBoxAlbumArtist.Text = AppGlobals.MainForm.GroupBoxAlbumArtist.Text.Replace("-", SharedState.SharedValue)
         AppGlobals.MainForm.GroupBoxEditTagAlbum.Text = AppGlobals.MainForm.GroupBoxEditTagAlbum.Text.Replace("-", SharedState.SharedValue)
-        ' Takes its caption from GroupBoxEditTagArtist, which the lines above have already
-        ' rewritten, so whatever this box held before is discarded. This line must stay after the
-        ' GroupBoxEditTagArtist line.
-        AppGlobals.MainForm.GroupBoxNewArtistBandTag.Text = AppGlobals.MainForm.GroupBoxEditTagArtist.Text.Replace("-", SharedState.SharedValue)
+        ' Keeps its own caption and replaces the separators in it, like the lines above.
+        AppGlobals.MainForm.GroupBoxNewArtistBandTag.Text = AppGlobals.MainForm.GroupBoxNewArtistBandTag.Text.Replace("-", SharedState.SharedValue)
         AppGlobals.MainForm.GroupBoxReplaceArtistTag.Text = AppGlobals.MainForm.GroupBoxReplaceArtistTag.Text.Replace("-", SharedState.SharedValue)
         AppGlobals.MainForm.GroupBoxTrackName.Text = AppGlobals.MainForm.GroupBoxTrackName.Text.Replace("-", SharedState.SharedValue)
 
@@ -623,7 +621,7 @@ Public NotInheritable Class MainFormSettings
         SettingsHolder.Settings.frmEditTagComposersLocation = New System.Drawing.Point(0, 0)
         SettingsHolder.Settings.frmEditTagCommentsLocation = New System.Drawing.Point(0, 0)
         SettingsHolder.Settings.colTaggingListViewWidthComments = 150
-        SettingsHolder.Settings.colTaggingListViewIndexComments = 25
+        SettingsHolder.Settings.colTaggingListViewIndexComments = 26
         SettingsHolder.Settings.LastFileIOTaggingAddFolderPath = String.Empty
         SettingsHolder.Settings.LastFileIOTaggingAddFilePath = String.Empty
         SettingsHolder.Settings.LastFileIOTaggingComputerExplorerPath = String.Empty

@@ -1257,7 +1257,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("25")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("26")>  _
         Public Property colTaggingListViewIndexComments() As Integer
             Get
                 Return CType(Me("colTaggingListViewIndexComments"),Integer)
