@@ -548,12 +548,9 @@ Partial Friend NotInheritable Class AudioTagEditor
 
             Try
                 duration = _file.Properties.Duration
-                Dim durationText As String = duration.ToString
-                ' TimeSpan.ToString gives "hh:mm:ss.fffffff", so cutting 8 characters drops the
-                ' fraction, e.g. "00:03:45.1230000" becomes "00:03:45" and FormatDuration turns
-                ' that into "0:03:45". A duration with no fractional part has no fraction to cut,
-                ' so "00:03:45" becomes "" and the display text is empty.
-                _durationText = FormatDuration(Left(durationText, Len(durationText) - 8))
+                ' The fraction of the seconds is dropped before formatting, e.g. 3 min 45.123 s
+                ' gives "00:03:45" and FormatDuration turns that into "0:03:45".
+                _durationText = FormatDuration(New TimeSpan(duration.Ticks - (duration.Ticks Mod TimeSpan.TicksPerSecond)).ToString)
             Catch
                 ' Any failure reading or cutting the duration leaves ":" as the display text
                 ' instead of aborting the whole read.
@@ -756,7 +753,7 @@ Partial Friend NotInheritable Class AudioTagEditor
 
                 'Composer
                 If v2Tag.Composers.Length = 1 Then
-                    _id3v2Composers = Trim(generalTag.FirstComposer)
+                    _id3v2Composers = Trim(v2Tag.FirstComposer)
                     _composers = _id3v2Composers
                 ElseIf v2Tag.Composers.Length > 1 Then
                     Dim joined As String = String.Empty

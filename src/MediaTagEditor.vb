@@ -166,7 +166,7 @@ Friend NotInheritable Class MediaTagEditor
     End Function
 
     Public Function HasNoTags() As Boolean
-        Return Not (Me._hasTags = False And Me._hasId3v1 = False And Me._hasId3v2 = False)
+        Return (Me._hasTags = False And Me._hasId3v1 = False And Me._hasId3v2 = False)
     End Function
 
     Public Function AudioBitrate() As Integer
@@ -540,10 +540,9 @@ Friend NotInheritable Class MediaTagEditor
             Me._audioChannels = Me._tagFile.Properties.AudioChannels
             Try
                 durationSpan = Me._tagFile.Properties.Duration
-                ' Cuts the last eight characters of the TimeSpan text, which is the fractional
-                ' part when there is one. For example, 3 min 25.5 s gives "00:03:25.5000000",
-                ' which becomes "00:03:25" before NormalizeDuration shortens it.
-                Me._duration = NormalizeDuration(Left(durationSpan.ToString, durationSpan.ToString.Length - 8))
+                ' Drops the fractional part of the seconds before formatting. For example,
+                ' 3 min 25.5 s gives "00:03:25" before NormalizeDuration shortens it.
+                Me._duration = NormalizeDuration(New TimeSpan(durationSpan.Ticks - (durationSpan.Ticks Mod TimeSpan.TicksPerSecond)).ToString)
             Catch
                 ' always set the duration to something safe rather than fail
                 Me._duration = StringDecryptor.DecryptString(493760198)
@@ -744,7 +743,7 @@ Friend NotInheritable Class MediaTagEditor
                     End If
 
                     If id3v2Tag.Composers.Length = 1 Then
-                        Me._id3v2Composer = Trim(tag.FirstComposer)
+                        Me._id3v2Composer = Trim(id3v2Tag.FirstComposer)
                         Me._composer = Me._id3v2Composer
                     ElseIf (id3v2Tag.Composers.Length > 1) Then
 
@@ -1171,10 +1170,14 @@ Friend NotInheritable Class MediaTagEditor
             Dim file As TagLib.File = TagLib.File.Create(Me._filePath)
             Dim tag As TagLib.Tag = file.Tag
             Dim firstId3v1Tag As TagLib.Id3v1.Tag = file.GetTag(TagLib.TagTypes.Id3v1)
-            Dim secondId3v1Tag As TagLib.Id3v1.Tag = file.GetTag(TagLib.TagTypes.Id3v1)
+            Dim secondId3v1Tag As TagLib.Id3v2.Tag = file.GetTag(TagLib.TagTypes.Id3v2)
             tag.Lyrics = String.Empty
-            firstId3v1Tag.Lyrics = String.Empty
-            secondId3v1Tag.Lyrics = String.Empty
+            If firstId3v1Tag IsNot Nothing Then
+                firstId3v1Tag.Lyrics = String.Empty
+            End If
+            If secondId3v1Tag IsNot Nothing Then
+                secondId3v1Tag.Lyrics = String.Empty
+            End If
 
             file.Save()
             file = Nothing

@@ -1183,8 +1183,8 @@ Partial Public NotInheritable Class TagEditor
                 KillLyric As TagLib.Id3v1.Tag = CType(TagFile.GetTag(TagLib.TagTypes.Id3v1), TagLib.Id3v1.Tag)
 
             oTag.Lyrics = String.Empty
-            Id3_v1.Lyrics = String.Empty
-            KillLyric.Lyrics = String.Empty
+            If Id3_v1 IsNot Nothing Then Id3_v1.Lyrics = String.Empty
+            If KillLyric IsNot Nothing Then KillLyric.Lyrics = String.Empty
 
             TagFile.Save()
             TagFile = Nothing

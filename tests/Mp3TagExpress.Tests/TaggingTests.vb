@@ -33,7 +33,7 @@ Public Class TaggingTests
     ''' A main form as the program makes it, its tagging list filled from dir the way AddFolderToList
     ''' does (FileLoader, subfolders included). Returns the rows that are files, not folder headers.
     ''' </summary>
-    Private Shared Function LoadFolder(ByVal dir As String) As List(Of ListViewItem)
+    Private Shared Function LoadFolder(ByVal dir As String, Optional ByVal pattern As String = "*.mp3") As List(Of ListViewItem)
         AppGlobals._paths = New AppPaths()
         AppGlobals._licenseChecker = New TrialLicense()
         AppGlobals._sharedState = New FileLoadErrorLog()
@@ -43,7 +43,7 @@ Public Class TaggingTests
         Dim handle As IntPtr = lv.Handle
         ' The undo depth the main form's start sets from the settings.
         f._taggingUndoManager.SetMaxUndoLevels(SettingsHolder.Settings.OptionsMaxUndoLevels)
-        Dim loader As New FileLoader(lv, dir, "*.mp3", True, False, False)
+        Dim loader As New FileLoader(lv, dir, pattern, True, False, False)
         loader.Search()
         lv.Items.AddRange(CType(loader.GetItems().ToArray(GetType(ListViewItem)), ListViewItem()))
         Return lv.Items.Cast(Of ListViewItem)().Where(Function(r) Not f.IsRowHeader(r)).ToList()
@@ -221,6 +221,21 @@ Public Class TaggingTests
         Dim bare As New TagEditor(MakeMp3(Path.Combine(dir, "bare.mp3"), ""), ".mp3")
         bare.ReadTags()
         Assert.True(bare.HasNoTags())
+    End Sub
+
+    <Fact>
+    Public Sub RemoveLyricsClearsThemFromAFileWithoutId3v1()
+        Dim dir As String = NewFolder()
+        Dim flac As String = Path.Combine(dir, "a.flac")
+        Run("sox", "-n -r 22050 -c 1 """ & flac & """ synth 0.5 sine 440")
+        Dim tagFile As TagLib.File = TagLib.File.Create(flac)
+        tagFile.Tag.Lyrics = "Some words"
+        tagFile.Save()
+        Dim rows As List(Of ListViewItem) = LoadFolder(dir, "*.flac")
+        rows(0).Selected = True
+        WithDialogs(Sub() AppGlobals.MainForm._taggingListRemoveLyricsMenuItem.PerformClick(),
+                    Sub(dlg) dlg.AcceptButton.PerformClick())
+        Assert.True(String.IsNullOrEmpty(TagLib.File.Create(flac).Tag.Lyrics))
     End Sub
 
     <Fact>
