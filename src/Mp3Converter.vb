@@ -368,7 +368,9 @@ Friend NotInheritable Class Mp3Converter
             Try
                 oSong.LoadCover()
                 If Not oSong.GetCover() Is Nothing Then
-                    SaveTagPicture(dPath, CType(oSong.GetCover().Clone, Drawing.Image))
+                    Using cover As Drawing.Image = CType(oSong.GetCover().Clone, Drawing.Image)
+                        SaveTagPicture(dPath, cover)
+                    End Using
                 End If
             Catch ex As Exception
 
