@@ -168,8 +168,8 @@ Friend NotInheritable Class NameTable
         m_Colors(117) = "Salmon"
         m_Colors(118) = "SandyBrown"
         m_Colors(119) = "SeaGreen"
-        ' Lower-case first letter; a case-sensitive lookup must match it as stored.
-        m_Colors(120) = "seaShell"
+        ' Capitalised like every other entry; a case-sensitive lookup must match it as stored.
+        m_Colors(120) = "SeaShell"
         m_Colors(121) = "Sienna"
         m_Colors(122) = "Silver"
         m_Colors(123) = "SkyBlue"
