@@ -262,6 +262,7 @@ Friend NotInheritable Class Player
 
         If intStartAt > 0 Then
             Bass.BASS_ChannelSetPosition(m_intPlayerStream, CSng(intStartAt))
+            m_tmrPlayBack.Enabled = True
             Bass.BASS_ChannelPlay(m_intPlayerStream, False)
         Else
             ' No start at argument has been specified, so play from beginning
@@ -556,8 +557,8 @@ Friend NotInheritable Class Player
                     Dim intLevel As Integer = Bass.BASS_ChannelGetLevel(m_intPlayerStream)
                     ' Each channel level is 0 to 32768 and is divided by 4, giving 0 to 8192. A
                     ' word of 16384 gives 4096.
-                    m_intPcLeft = CInt(Utils.HighWord(intLevel) / 4) ' the left level
-                    m_intPcRight = CInt(Utils.LowWord(intLevel) / 4) ' the right level
+                    m_intPcLeft = CInt(Utils.LowWord(intLevel) / 4) ' the left level
+                    m_intPcRight = CInt(Utils.HighWord(intLevel) / 4) ' the right level
                 End If
 
                 ' Remaining time comes from the rounded length and position. A 240 s track at 75 s
