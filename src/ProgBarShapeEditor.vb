@@ -70,9 +70,14 @@ Friend NotInheritable Class ProgBarShapeEditor
             .TheShape.SetCorners(New ProgBar.CornersProperty(CSng(sld.GetCorners().UpperLeft * WidthMultiplier), CSng(sld.GetCorners().UpperRight * WidthMultiplier), CSng(sld.GetCorners().LowerLeft * WidthMultiplier), CSng(sld.GetCorners().LowerRight * WidthMultiplier)))
             .TheShape.SetFocalPoints(New NormalizedPointPair(sld.GetFocalPoints().GetStartPoint(), sld.GetFocalPoints().GetEndPoint()))
         End With
-        EditorService.ShowDialog(oEditor)
+        If EditorService.ShowDialog(oEditor) = System.Windows.Forms.DialogResult.Cancel Then
+            oEditor.Dispose()
+            Return value
+        End If
         sld.Refresh()
-        Return oEditor.TheShape.GetFocalPoints()
+        Dim oResult As Object = oEditor.TheShape.GetFocalPoints()
+        oEditor.Dispose()
+        Return oResult
     End Function
 
 #End Region
