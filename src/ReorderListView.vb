@@ -253,7 +253,6 @@ Friend Class ReorderListView
       If Not e.Data.GetDataPresent(DataFormats.Text) Then
         e.Effect = DragDropEffects.None
       Else
-        MyBase.OnDragEnter(e)
         Dim draggedItem As String
         draggedItem = CStr(e.Data.GetData(m_ControlFormat.GetType))
         If draggedItem.CompareTo(m_ControlFormat) = 0 Then
