@@ -337,9 +337,6 @@ Public NotInheritable Class ReorderableListView
 			Exit Sub
 		End If
 
-		' Tratamiento por omisión del evento
-		MyBase.OnDragEnter(e)
-
 		Dim data As String
 
 		data = CStr(e.Data.GetData(dragMarker.GetType))
