@@ -10,13 +10,14 @@ Imports System.Runtime.InteropServices
 Public NotInheritable Class SimpleSecureString
     Implements IDisposable
 
+    <NonSerialized> _
     Private mSecureString As SecureString
 
     ''' <summary>
     ''' The length is in bytes, not characters. For example, an 8-character string needs 8 * 2 =
     ''' 16.
     ''' </summary>
-    Private Declare Unicode Sub RtlZeroMemory Lib "kernel32.dll" (ByRef dst As String, ByVal length As Integer)
+    Private Declare Unicode Sub RtlZeroMemory Lib "kernel32.dll" (ByVal dst As IntPtr, ByVal length As Integer)
 
 #Region "Constructors &c"
 
@@ -88,7 +89,12 @@ Public NotInheritable Class SimpleSecureString
         If String.IsInterned(ps) IsNot Nothing Then Return False
 
         ' Overwrite the characters of a string that isn't interned
-        RtlZeroMemory(ps, ps.Length * 2)
+        Dim wipeHandle As GCHandle = GCHandle.Alloc(ps, GCHandleType.Pinned)
+        Try
+            RtlZeroMemory(wipeHandle.AddrOfPinnedObject(), ps.Length * 2)
+        Finally
+            wipeHandle.Free()
+        End Try
 
         Return True
     End Function
