@@ -151,10 +151,15 @@ CREATE TABLE IF NOT EXISTS [s493783027] (
 
     ''' <summary>Executes a query and returns the first column of the first row</summary>
     Public Function ExecuteScalar(sqlQuery As String) As Object
-        _DbServer.Open()
+        OpenConnection()
         Dim cmd As New SQLiteCommand(sqlQuery, _DbServer)
-        Dim cmdobject As Object = cmd.ExecuteScalar
-        _DbServer.Close()
+        Dim cmdobject As Object
+        Try
+            cmdobject = cmd.ExecuteScalar
+        Finally
+            _DbServer.Close()
+            cmd.Dispose()
+        End Try
         cmd = Nothing
         Return cmdobject
     End Function
@@ -177,7 +182,8 @@ CREATE TABLE IF NOT EXISTS [s493783027] (
         Catch ex As Exception
             Return False
         Finally
-            adp.Dispose()
+            CloseConnection()
+            If adp IsNot Nothing Then adp.Dispose()
         End Try
     End Function
 
@@ -193,16 +199,18 @@ CREATE TABLE IF NOT EXISTS [s493783027] (
             OpenConnection()
             adp = New SQLiteDataAdapter(sSql, _DbServer)
             adp.MissingSchemaAction = MissingSchemaAction.AddWithKey
-            adp.Fill(ds, tableNames)
+            Dim cb As New SQLiteCommandBuilder(adp)
             If ds.HasChanges Then
-                adp.Update(ds)
+                adp.Update(ds, tableNames)
             End If
+            adp.Fill(ds, tableNames)
             CloseConnection()
             Return True
         Catch ex As Exception
             Return False
         Finally
-            adp.Dispose()
+            CloseConnection()
+            If adp IsNot Nothing Then adp.Dispose()
         End Try
     End Function
 
@@ -246,7 +254,7 @@ CREATE TABLE IF NOT EXISTS [s493783027] (
             ' create the command
             sql = New SQLiteCommand(sqlQuery, _DbServer)
             ' open the connection
-            _DbServer.Open()
+            OpenConnection()
             ' execute
             cnt = sql.ExecuteNonQuery
             ' determine the new ID number
@@ -365,7 +373,7 @@ CREATE TABLE IF NOT EXISTS [s493783027] (
             ret = FormatStrings(value, 0, False, False)
         Else
             ' handle the non strings numbers and what ever else is not caught
-            ret = value.ToString
+            ret = Convert.ToString(value, Globalization.CultureInfo.InvariantCulture)
         End If
         ' if the end comma is set then add it to the string
         If endComma Then
