@@ -113,6 +113,7 @@ Public NotInheritable Class UpdateChecker
                 FormUpdateNotify.CurrentVersion = AppGlobals._session.GetMajorVersion() & StringDecryptor.DecryptString(493751079) & AppGlobals._session.GetMinorVersion() & StringDecryptor.DecryptString(493752398) & Utilities.FormatDate(AppGlobals._session.GetBuildDate())
                 FormUpdateNotify.NewVersion = strNewVerNumPadded & StringDecryptor.DecryptString(493752398) & Utilities.FormatDate(Utilities.ParseDate(strReleaseDate))
                 FormUpdateNotify.UpdateDetails = QueryUpdateDetails()
+                mstrUpdateVerNo = strNewVerNumPadded
                 FormUpdateNotify.IsManualCheck = mblnManualCheck
                 mblnUpdateAvailable = True
                 If mblnManualCheck = True Then
