@@ -19,6 +19,8 @@ Friend NotInheritable Class VolumeMixer
         <MarshalAs(UnmanagedType.I4)> ByVal hmxObj As Integer, _
         ByRef pmxcd As MixerControlDetails, _
         ByVal fdwDetails As Integer) As Integer
+    Private Declare Function mixerClose Lib "winmm.dll" ( _
+        ByVal hmx As Integer) As Integer
 
     Public Sub SetVolume(ByVal VolumePercentage As Integer)
         Dim ctl As MixerControl
@@ -30,13 +32,17 @@ Friend NotInheritable Class VolumeMixer
             Exit Sub
         End If
         'Get volume control
-        GetControl(outMixer, MIXERLINE_COMPONENTTYPE_DST_SPEAKERS, MIXERCONTROL_CONTROLTYPE_VOLUME, ctl)
+        If Not GetControl(outMixer, MIXERLINE_COMPONENTTYPE_DST_SPEAKERS, MIXERCONTROL_CONTROLTYPE_VOLUME, ctl) Then
+            Call mixerClose(outMixer)
+            Exit Sub
+        End If
         Dim vol As Integer
         ' "/" is floating-point division, so 50% of a Maximum of 65535 gives 32767.5, which
         ' converts to 32768. Integer division ("\") would give 0 for every value below 100.
         ' Nothing here limits VolumePercentage to 0..100.
         vol = ctl.Maximum * (VolumePercentage / 100)
         Call SetVol(outMixer, ctl, vol)
+        Call mixerClose(outMixer)
     End Sub
     Public Sub SetMute(ByVal turnOn As Boolean)
         Dim ctl As MixerControl
@@ -46,7 +52,10 @@ Friend NotInheritable Class VolumeMixer
         If i <> MMSYSERR_NOERROR Then
             Exit Sub
         End If
-        GetControl(outMixer, MIXERLINE_COMPONENTTYPE_DST_SPEAKERS, MIXERCONTROL_CONTROLTYPE_MUTE, ctl)
+        If Not GetControl(outMixer, MIXERLINE_COMPONENTTYPE_DST_SPEAKERS, MIXERCONTROL_CONTROLTYPE_MUTE, ctl) Then
+            Call mixerClose(outMixer)
+            Exit Sub
+        End If
         Dim vol As Integer
         ' The mute control takes a boolean value: 1 mutes and 0 unmutes.
         If turnOn Then
@@ -55,6 +64,7 @@ Friend NotInheritable Class VolumeMixer
             vol = 0
         End If
         Call SetVol(outMixer, ctl, vol)
+        Call mixerClose(outMixer)
     End Sub
     Private Function GetControl(ByVal mixer As Integer, ByVal Component As Integer, _
             ByVal Control As Integer, ByRef ctl As MixerControl) As Boolean
