@@ -190,7 +190,7 @@ Partial Class frmBatchAssignIRSCCodes
         Me.DataBindings.Add(New System.Windows.Forms.Binding("Location", My.MySettings.Default, "frmBatchAssignIRSCCodesLocation", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.KeyPreview = True
-        Me.Location = My.MySettings.Default.frmEditTagArtistLocation
+        Me.Location = My.MySettings.Default.frmBatchAssignIRSCCodesLocation
         Me.Name = "frmBatchAssignIRSCCodes"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
