@@ -98,7 +98,7 @@ Public Class frmBatchAssignIRSCCodes
 
         'Validate entries
 
-        If txtCountryCode.Text.Length <> 2 Then
+        If txtCountryCode.Text.Length <> 2 OrElse Not System.Text.RegularExpressions.Regex.IsMatch(txtCountryCode.Text, "^[A-Z]{2}\z") Then
 
             MsgBox("Malformed country code. Only two uppercase alphabetic characters allowed.")
 
@@ -108,7 +108,7 @@ Public Class frmBatchAssignIRSCCodes
 
         End If
 
-        If txtRegistrantCode.Text.Length <> 3 Then
+        If txtRegistrantCode.Text.Length <> 3 OrElse Not System.Text.RegularExpressions.Regex.IsMatch(txtRegistrantCode.Text, "^[A-Z0-9]{3}\z") Then
 
             MsgBox("Malformed registrant code. Only three uppercase alphanumeric characters allowed.")
 
@@ -160,7 +160,7 @@ Public Class frmBatchAssignIRSCCodes
         Next
 
         ' Fewer than five digits pass here. If Enter is pressed while this box has focus, its
-        ' Leave handler has not padded it yet, so the stored value can be shorter, e.g. "42".
+        ' Leave handler has not padded it yet, so the stored value is padded below, e.g. "00042".
         If txtStartingDesignationCode.Text.Length > 5 Then
 
             MsgBox("Malformed designation code. Only five numeric characters allowed or none at all.")
@@ -188,7 +188,7 @@ Public Class frmBatchAssignIRSCCodes
         sCC = txtCountryCode.Text
         sRC = txtRegistrantCode.Text
         sYR = txtYearOfReference.Text
-        sSD = txtStartingDesignationCode.Text
+        sSD = txtStartingDesignationCode.Text.PadLeft(5, "0"c)
 
         Me.Close()
 
