@@ -128,7 +128,7 @@ Public Class frmBulkRenameFiles
             Me.txtNewFilename.Text = Me._OrgFilename
         End If
 
-        Me.Text = Me.Text + Constants.cSpace + Constants.cLeftParenth + Me._SelectedItemsCount.ToString + Constants.cExclMark
+        Me.Text = Me.Text + Constants.cSpace + Constants.cLeftParenth + Me._SelectedItemsCount.ToString + ")"
 
         Me.ActiveControl = Me.btnOk
         Me.ActiveControl = Me.txtNewFilename
@@ -170,7 +170,7 @@ Public Class frmBulkRenameFiles
 
     Private Sub btnOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOk.Click
 
-        If Me.txtNewFilename.Text.Length = 0 Then
+        If Trim(Me.txtNewFilename.Text).Length = 0 Then
             MsgBox("The name cannot be empty.")
             Exit Sub
         End If
