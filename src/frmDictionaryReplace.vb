@@ -253,10 +253,10 @@ Public Class frmDictionaryReplace
 
         _formResult = FormResultType.OK
 
-        AppContext2.appSettings.frmReplaceTextApplyToArtist = _applyToArtist
-        AppContext2.appSettings.frmReplaceTextApplyToAlbum = _applyToAlbum
-        AppContext2.appSettings.frmReplaceTextApplyToTitle = Me._applyToTitle
-        AppContext2.appSettings.frmReplaceTextApplyToFileName = Me._applyToFileName
+        AppContext2.appSettings.frmDictionaryReplaceApplyToArtist = _applyToArtist
+        AppContext2.appSettings.frmDictionaryReplaceApplyToAlbum = _applyToAlbum
+        AppContext2.appSettings.frmDictionaryReplaceApplyToTitle = Me._applyToTitle
+        AppContext2.appSettings.frmDictionaryReplaceApplyToFileName = Me._applyToFileName
 
         Me.Close()
 
