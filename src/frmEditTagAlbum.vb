@@ -102,11 +102,17 @@ Public Class frmEditTagAlbum
         ' Empty text is skipped because CUInt cannot convert it; TextChanged has already reset the
         ' field to 0.
         If Me.txtYear.Text.Length > 0 Then
-            Me._year = CUInt(Me.txtYear.Text)
+            Try
+                Me._year = CUInt(Me.txtYear.Text)
+            Catch ex As Exception
+            End Try
         End If
 
         If Me.txtDiscNumber.Text.Length > 0 Then
-            Me._discNumber = CUInt(Me.txtDiscNumber.Text)
+            Try
+                Me._discNumber = CUInt(Me.txtDiscNumber.Text)
+            Catch ex As Exception
+            End Try
         End If
 
         Me.Close()
