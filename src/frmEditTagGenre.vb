@@ -54,6 +54,9 @@ Public Class frmEditTagGenre
     Private Sub frmEditTagGenre_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         Select Case e.KeyChar
             Case Chr(13)
+                If Me.ActiveControl Is cboV1Genre Then
+                    cboV1Genre_Leave(cboV1Genre, EventArgs.Empty)
+                End If
                 Me.btnOK_Click(New Object(), New EventArgs())
                 e.Handled = True
         End Select
