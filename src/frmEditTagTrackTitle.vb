@@ -99,6 +99,7 @@ Public Class frmEditTagTrackTitle
   Private Sub txtTrackNumber_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtTrackNumber.TextChanged
 
     If txtTrackNumber.Text.Length = 0 Then
+      Me._trackNumber = 0
       Exit Sub
     Else
       Try
