@@ -26,12 +26,13 @@ Public Class frmExportToCSV
         Try
 
             Dim bin As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-            Dim fs As System.IO.FileStream = New System.IO.FileStream(AppContext.Connection.CentralAppFolder & "\csvexportview.xml", IO.FileMode.Open)
+            Using fs As System.IO.FileStream = New System.IO.FileStream(AppContext.Connection.CentralAppFolder & "\csvexportview.xml", IO.FileMode.Open)
 
-            'Load listviewitems from serialized arraylist.
-            Me.ListViewCSVColumns.Items.AddRange(bin.Deserialize(fs).ToArray(GetType(System.Windows.Forms.ListViewItem)))
+                'Load listviewitems from serialized arraylist.
+                Me.ListViewCSVColumns.Items.AddRange(bin.Deserialize(fs).ToArray(GetType(System.Windows.Forms.ListViewItem)))
 
-            fs.Close()
+                fs.Close()
+            End Using
 
         Catch ex As Exception
             MsgBox("Mp3Tag Express error - " & ex.Message)
@@ -81,7 +82,7 @@ Public Class frmExportToCSV
         If AppContext2.UserSettings.LastCSVExportTargetPath.Length > 0 Then
             Me.FolderBrowserDialog1.SelectedPath = AppContext2.UserSettings.LastCSVExportTargetPath
         Else
-            Me.FolderBrowserDialog1.SelectedPath = Environment.SpecialFolder.MyComputer
+            Me.FolderBrowserDialog1.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.MyComputer)
         End If
 
         Dim result As DialogResult = Me.FolderBrowserDialog1.ShowDialog
@@ -247,7 +248,7 @@ Public Class frmExportToCSV
 
             For Each lvi As ListViewItem In lvw.Items
                 If lvi.Checked = True Then
-                    sb.Append(lvi.Text & SeparatorCharacter)
+                    sb.Append(lvi.Text & GetCSVString(lvi, SeparatorCharacter))
                 End If
             Next
 
@@ -397,7 +398,7 @@ Public Class frmExportToCSV
 
     Private Function GetCSVString(ByVal lvi As ListViewItem, ByVal strSeparatorChar As String) As String
 
-        If Not lvi.Tag Then
+        If lvi IsNot lvi.ListView.CheckedItems(lvi.ListView.CheckedItems.Count - 1) Then
             Return strSeparatorChar
         Else
             Return String.Empty
