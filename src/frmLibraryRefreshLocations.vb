@@ -81,6 +81,8 @@ Public Class frmLibraryRefreshLocations
             objSQL = New SqliteDatabase(strDirectoryToSearch)
         Catch ex As Exception
             System.Windows.Forms.Application.DoEvents()
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly)
+            Exit Sub
         End Try
         Try
             objSQL.OpenConnection()
