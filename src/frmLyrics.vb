@@ -284,6 +284,7 @@ Public Class frmLyrics
         End Try
         If Me.Lyrics.Length > 0 Then
             Me.SongTitle = txtTitle.Text
+            Me.Artist = txtArtist.Text
             Call RefreshLyrics(True)
             tsslStatus.Text = My.Resources.StatusBarInformation2277
             ' Set after RefreshLyrics because the refresh suppresses change tracking, so looked-up
