@@ -156,7 +156,7 @@ Partial Public Class frmMainForm
         Next
 
         GetFirstPictureBox.Image = row.Album.CoverImage
-        GetPlayListView.Focus()
+        GetTagListView.Focus()
       End If
     End If
 
