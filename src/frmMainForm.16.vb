@@ -408,9 +408,10 @@ GetOut:
 
     Private Sub UpdateTrackDetails(ByVal Item As ListViewItem)
         If Item Is Nothing Then Exit Sub
+        Dim AudioFile As TagEditor = Nothing
         Try
             GetFilePathLabel().Text = Item.SubItems(GetColumnHeaderTwelve().Index).Text
-            Dim AudioFile As New TagEditor(Item.SubItems(GetColumnHeaderTwelve().Index).Text)
+            AudioFile = New TagEditor(Item.SubItems(GetColumnHeaderTwelve().Index).Text)
             AudioFile.ReadTags()
             If AudioFile.GetErrorMessage().Length = 0 Then
                 GetLabelThree().Text = AudioFile.GetArtist()
@@ -458,6 +459,8 @@ GetOut:
             GetStatusLabel2().Text = "Error occured : " & ex.Message
             ' After an exception the lyrics window is not refreshed.
             Exit Sub
+        Finally
+            If AudioFile IsNot Nothing Then AudioFile.Dispose()
         End Try
         ' The lyrics window is reloaded only when it is visible and not minimized.
         If GetLyricsWindow().Visible AndAlso GetLyricsWindow().WindowState <> FormWindowState.Minimized Then
