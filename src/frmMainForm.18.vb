@@ -136,6 +136,7 @@ Partial Public Class frmMainForm
                 End If
             End If
         Catch ex As Exception
+            GetArtworkWindow().ArtworkImage = Nothing
         End Try
     End Sub
 
