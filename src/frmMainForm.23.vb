@@ -290,9 +290,12 @@ Partial Public Class frmMainForm
                 strLyric = Trim(GetLookupListView().FocusedItem.SubItems(GetColumnO().Index).Text)
             Else
                 Dim t0 As New TagEditor(GetLookupListView().FocusedItem.SubItems(GetColumnA().Index).Text)
-                t0.ReadTags()
-                strLyric = t0.GetLyrics()
-                t0.Dispose()
+                Try
+                    t0.ReadTags()
+                    strLyric = t0.GetLyrics()
+                Finally
+                    t0.Dispose()
+                End Try
             End If
         End If
         Dim strSongTitle As String = MediaHelpers.NormalizeTitle(Trim(GetLookupListView().FocusedItem.SubItems(GetColumnG().Index).Text), False, False)
