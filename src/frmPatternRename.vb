@@ -149,7 +149,7 @@ Public Class frmPatternRename
         lblFormatPreview.Text = String.Empty
         Dim previewString As String = String.Empty
         'Start building format display
-        previewString = cboTag1.Text
+        previewString = GetFormatTagName(cboTag1.Text)
         If cboTag2.Text <> "None" Then
             previewString &= GetSeparatorText(cboSeparator.Text, chkUsePadding.Checked) & GetFormatTagName(cboTag2.Text)
         End If
