@@ -43,6 +43,11 @@ Public Class frmRenameFilesWithNumber
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOk.Click
+        If Not IsNumeric(txtStartingValue.Text) Then
+            MessageBox.Show("Please enter a number for the starting value.")
+            txtStartingValue.Focus()
+            Exit Sub
+        End If
         PrFormResult = RenameDialogResult.Ok
         ' CInt rounds halves to even: "2.5" gives 2, "3.5" gives 4.
         PrStartingValue = CInt(txtStartingValue.Text)
