@@ -408,7 +408,7 @@ Public Class frmTrimSpecialChars
         txtReplaceSharpCharWith.Text = Utilities.DecodeSpaceRun(My.Settings.frmTrimSpecialCharsReplaceSharpCharWith)
         If txtReplaceSharpCharWith.Text.Length = 0 Then txtReplaceSharpCharWith.Text = "None"
 
-        txtReplacePercentTwentyWith.Text = My.Settings.frmTrimSpecialCharsReplacePercentTwentyWith
+        txtReplacePercentTwentyWith.Text = Utilities.DecodeSpaceRun(My.Settings.frmTrimSpecialCharsReplacePercentTwentyWith)
         If txtReplacePercentTwentyWith.Text.Length = 0 Then txtReplacePercentTwentyWith.Text = "None"
 
         ' If the stored count yields empty text, the TextChanged handler puts back a single
