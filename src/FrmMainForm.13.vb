@@ -19,7 +19,7 @@ Partial Public Class frmMainForm
         Dim vFrmEditComments As New frmEditTagComments
         ' The dialog is prefilled from the first selected item only, whatever the size of the
         ' selection.
-        vFrmEditComments.Comments = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderComments().Index).Text
+        vFrmEditComments.Comments = GetPlayListView().SelectedItems(0).SubItems(GetTaggingCommentsColumn().Index).Text
 
         vFrmEditComments.ShowDialog()
 
@@ -27,7 +27,7 @@ Partial Public Class frmMainForm
             ' Only the first selected item's comments are compared. If the edit matches that
             ' item's text, no item is written, even when other selected items hold different
             ' comments.
-            If vFrmEditComments.Comments <> CStr(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderComments().Index).Text) Then
+            If vFrmEditComments.Comments <> CStr(GetPlayListView().SelectedItems(0).SubItems(GetTaggingCommentsColumn().Index).Text) Then
                 ' The purge has to run before the editor is built. The editor takes the
                 ' SelectedItems collection when it is created, so it only sees items that survived
                 ' the purge.
@@ -152,16 +152,16 @@ Partial Public Class frmMainForm
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
         Dim vFrmEditTagGrouping As New frmEditTagGrouping
-        ' The grouping text comes from the column at GetColumnHeaderEight's index on the first
+        ' The grouping text comes from the column at GetTaggingGroupingColumn's index on the first
         ' selected item.
-        vFrmEditTagGrouping.Grouping = CStr(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderEight().Index).Text)
+        vFrmEditTagGrouping.Grouping = CStr(GetPlayListView().SelectedItems(0).SubItems(GetTaggingGroupingColumn().Index).Text)
 
         vFrmEditTagGrouping.ShowDialog()
 
         If vFrmEditTagGrouping.FormResult = frmEditTagGrouping.DialogOutcome.OK Then
             ' As with comments, only the first selected item's grouping is compared. An unchanged
             ' value there skips the write for the whole selection.
-            If vFrmEditTagGrouping.Grouping <> CStr(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderEight().Index).Text) Then
+            If vFrmEditTagGrouping.Grouping <> CStr(GetPlayListView().SelectedItems(0).SubItems(GetTaggingGroupingColumn().Index).Text) Then
                 GetPlayerControl().PurgeNonExistentOrInvalidItemsFromSelectedItemsCollection(GetPlayListView().SelectedItems)
 
                 Dim lvEditor As New TrackListEditor(GetPlayListView().SelectedItems)

@@ -9,7 +9,7 @@ Partial Public Class frmMainForm
     ''' <summary>
     ''' The empty-list check comes first because an empty list also has no selection. Checking the
     ''' list first gives the more specific message. Only the first selected item is used, and it
-    ''' passes the sub-item text in the column given by GetColumnHeaderTwelve.
+    ''' passes the sub-item text in the column given by GetTaggingFullFileNameColumn.
     ''' </summary>
     Private Sub HandleTrackSelection(ByVal sender As Object, ByVal e As System.EventArgs)
 
@@ -23,7 +23,7 @@ Partial Public Class frmMainForm
             Exit Sub
         End If
 
-        ShowLyricsForTrack(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderTwelve().Index).Text)
+        ShowLyricsForTrack(GetPlayListView().SelectedItems(0).SubItems(GetTaggingFullFileNameColumn().Index).Text)
 
     End Sub
 
@@ -459,7 +459,7 @@ Partial Public Class frmMainForm
             Exit Sub
         End If
 
-        ShowLyricsForTrack(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderTwelve().Index).Text)
+        ShowLyricsForTrack(GetPlayListView().SelectedItems(0).SubItems(GetTaggingFullFileNameColumn().Index).Text)
 
     End Sub
 

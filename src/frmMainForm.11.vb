@@ -162,9 +162,9 @@ Partial Public Class frmMainForm
         End If
 
         Try
-            GetFilePathLabel().Text = li.SubItems(GetColumnHeaderTwelve().Index).Text
+            GetFilePathLabel().Text = li.SubItems(GetTaggingFullFileNameColumn().Index).Text
             ' Column twelve's text is the key used for tag reading, lyrics lookup and bst.
-            Dim strArray As New TagEditor(li.SubItems(GetColumnHeaderTwelve().Index).Text)
+            Dim strArray As New TagEditor(li.SubItems(GetTaggingFullFileNameColumn().Index).Text)
 
             strArray.ReadTags()
 
@@ -180,8 +180,8 @@ Partial Public Class frmMainForm
                 GetLabel26().Text = strArray.GetAudioBitrate().ToString
                 GetLabel28().Text = strArray.GetSampleRate().ToString
 
-                If li.SubItems(GetColumnHeaderSeventeen().Index).Text = StringDecryptor.DecryptString(493764129) Or
-                   li.SubItems(GetColumnHeaderSeventeen().Index).Text = StringDecryptor.DecryptString(493762370) Then
+                If li.SubItems(GetTaggingHasArtworkColumn().Index).Text = StringDecryptor.DecryptString(493764129) Or
+                   li.SubItems(GetTaggingHasArtworkColumn().Index).Text = StringDecryptor.DecryptString(493762370) Then
                     If li.Tag IsNot Nothing Then
                         ' For either column-seventeen value the picture comes from a property of
                         ' li.Tag, fetched by name at run time; if it is missing, the Catch below
@@ -230,7 +230,7 @@ Partial Public Class frmMainForm
             If GetLyricsWindow().WindowState = FormWindowState.Minimized Then
                 Exit Sub
             End If
-            ShowLyricsForTrack(li.SubItems(GetColumnHeaderTwelve().Index).Text)
+            ShowLyricsForTrack(li.SubItems(GetTaggingFullFileNameColumn().Index).Text)
         End If
 
     End Sub
@@ -241,7 +241,7 @@ Partial Public Class frmMainForm
         ' same steps without that check, so change both together.
         If GetPlayListView().Focused = True AndAlso GetPlayListView().FocusedItem IsNot Nothing AndAlso IsRowHeader(GetPlayListView().FocusedItem) = False Then
             GetListControl().Stop()
-            GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+            GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetTaggingFullFileNameColumn().Index).Text)
             GetTitleLabel().Text = StringDecryptor.DecryptString(493800101)
             GetListControl().Play(0)
             GetTrackPositionBar().Maximum = GetListControl().GetLengthSeconds()
@@ -262,7 +262,7 @@ Partial Public Class frmMainForm
             Case Keys.Enter
                 If GetPlayListView().FocusedItem IsNot Nothing AndAlso IsRowHeader(GetPlayListView().FocusedItem) = False Then
                     GetListControl().Stop()
-                    GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+                    GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetTaggingFullFileNameColumn().Index).Text)
                     GetTitleLabel().Text = StringDecryptor.DecryptString(493800101)
                     GetListControl().Play(0)
                     GetTrackPositionBar().Maximum = GetListControl().GetLengthSeconds()

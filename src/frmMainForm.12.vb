@@ -146,7 +146,7 @@ Partial Public Class frmMainForm
             If Not IsRowHeader(row) Then
                 ' This filter must skip the same rows as the write loop below. Otherwise the
                 ' progress Maximum would not match the number of increments.
-                If row.SubItems(GetColumnHeaderEleven().Index).Text = StringDecryptor.DecryptString(493758860) Or row.SubItems(GetColumnHeaderEleven().Index).Text = StringDecryptor.DecryptString(493809019) Then
+                If row.SubItems(GetTaggingStatusColumn().Index).Text = StringDecryptor.DecryptString(493758860) Or row.SubItems(GetTaggingStatusColumn().Index).Text = StringDecryptor.DecryptString(493809019) Then
                     Continue For
                 End If
                 myCounter += 1
@@ -164,18 +164,18 @@ Partial Public Class frmMainForm
 
                 ' These are the same two status values skipped by the counting pass. Keep both
                 ' filters identical.
-                If row.SubItems(GetColumnHeaderEleven().Index).Text = StringDecryptor.DecryptString(493758860) OrElse row.SubItems(GetColumnHeaderEleven().Index).Text = StringDecryptor.DecryptString(493809019) Then
+                If row.SubItems(GetTaggingStatusColumn().Index).Text = StringDecryptor.DecryptString(493758860) OrElse row.SubItems(GetTaggingStatusColumn().Index).Text = StringDecryptor.DecryptString(493809019) Then
                     Continue For
                 End If
 
                 ' Dir$ returns an empty string when the path does not exist. Such rows get a
                 ' status text and are not written.
-                If Len(Dir$(row.SubItems(GetColumnHeaderTwelve().Index).Text, FileAttribute.Normal)) > 0 Then ' file exists
+                If Len(Dir$(row.SubItems(GetTaggingFullFileNameColumn().Index).Text, FileAttribute.Normal)) > 0 Then ' file exists
                     If TagWriter(row) Then
                         myFinalTagCount += 1
                     End If
                 Else
-                    row.SubItems(GetColumnHeaderEleven().Index).Text = StringDecryptor.DecryptString(493808999)
+                    row.SubItems(GetTaggingStatusColumn().Index).Text = StringDecryptor.DecryptString(493808999)
                     Application.DoEvents()
                 End If
 
@@ -223,7 +223,7 @@ Partial Public Class frmMainForm
         For Each selectRow As ListViewItem In GetPlayListView().SelectedItems
             If Not IsRowHeader(selectRow) Then
                 ' Only the first of the two statuses that SaveAllTags skips is skipped here.
-                If selectRow.SubItems(GetColumnHeaderEleven().Index).Text = StringDecryptor.DecryptString(493758860) Then
+                If selectRow.SubItems(GetTaggingStatusColumn().Index).Text = StringDecryptor.DecryptString(493758860) Then
                     Continue For
                 End If
                 If TagWriter(selectRow) Then
@@ -288,7 +288,7 @@ Partial Public Class frmMainForm
                 Dim myListViewItem As ListViewItem
                 ' FindItemWithText returns the first item whose text begins with the key. Null
                 ' means the row is gone and focus is not restored.
-                myListViewItem = GetPlayListView().FindItemWithText(_lastFocusedItem.SubItems(GetColumnHeaderKey().Index).Text)
+                myListViewItem = GetPlayListView().FindItemWithText(_lastFocusedItem.SubItems(GetTaggingSeriesIdColumn().Index).Text)
                 If Not myListViewItem Is Nothing Then
                     Me.ActiveControl = GetPlayListView()
                     GetPlayListView().FocusedItem = myListViewItem
@@ -317,14 +317,14 @@ Partial Public Class frmMainForm
 
         ' The dialog is seeded from the first selected row only. With several rows selected, the
         ' other rows' values are not shown.
-        GetMultiEditWindow().Artist = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderTwo().Index).Text
-        GetMultiEditWindow().AlbumArtist = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeader01().Index).Text
-        GetMultiEditWindow().Album = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderThree().Index).Text
-        GetMultiEditWindow().Year = CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderFourteen().Index).Text), UInteger)
-        GetMultiEditWindow().DiscNumber = CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderFifteen().Index).Text), UInteger)
-        GetMultiEditWindow().V1Genre = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderSix().Index).Text
-        GetMultiEditWindow().V2Genre = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderSeven().Index).Text
-        GetMultiEditWindow().ParentFolder = Utilities.GetLastPathSegment(Utilities.GetDirectoryPath(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderTwelve().Index).Text))
+        GetMultiEditWindow().Artist = GetPlayListView().SelectedItems(0).SubItems(GetTaggingArtistColumn().Index).Text
+        GetMultiEditWindow().AlbumArtist = GetPlayListView().SelectedItems(0).SubItems(GetTaggingAlbumArtistColumn().Index).Text
+        GetMultiEditWindow().Album = GetPlayListView().SelectedItems(0).SubItems(GetTaggingAlbumColumn().Index).Text
+        GetMultiEditWindow().Year = CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetTaggingYearColumn().Index).Text), UInteger)
+        GetMultiEditWindow().DiscNumber = CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetTaggingDiscNumberColumn().Index).Text), UInteger)
+        GetMultiEditWindow().V1Genre = GetPlayListView().SelectedItems(0).SubItems(GetTaggingV1GenreColumn().Index).Text
+        GetMultiEditWindow().V2Genre = GetPlayListView().SelectedItems(0).SubItems(GetTaggingV2GenreColumn().Index).Text
+        GetMultiEditWindow().ParentFolder = Utilities.GetLastPathSegment(Utilities.GetDirectoryPath(GetPlayListView().SelectedItems(0).SubItems(GetTaggingFullFileNameColumn().Index).Text))
 
         ' Track number and title are offered only for a single selection. The flag set here also
         ' decides below whether those fields and Composers are applied.
@@ -334,12 +334,12 @@ Partial Public Class frmMainForm
             Try
                 ' A direct CType from an empty or non-numeric string throws, so the track number
                 ' falls back to 0. Other number fields go through ParseNumber instead.
-                GetMultiEditWindow().TrackNumber = CType(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderNine().Index).Text, UInteger)
+                GetMultiEditWindow().TrackNumber = CType(GetPlayListView().SelectedItems(0).SubItems(GetTaggingTrackNumberColumn().Index).Text, UInteger)
             Catch ex As Exception
                 GetMultiEditWindow().TrackNumber = 0
             End Try
 
-            GetMultiEditWindow().TrackTitle = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderFour().Index).Text
+            GetMultiEditWindow().TrackTitle = GetPlayListView().SelectedItems(0).SubItems(GetTaggingTitleColumn().Index).Text
 
         ElseIf GetPlayListView().SelectedItems.Count > 1 Then
 
@@ -347,8 +347,8 @@ Partial Public Class frmMainForm
 
         End If
 
-        GetMultiEditWindow().Grouping = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderEight().Index).Text
-        GetMultiEditWindow().Composers = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderSixteen().Index).Text
+        GetMultiEditWindow().Grouping = GetPlayListView().SelectedItems(0).SubItems(GetTaggingGroupingColumn().Index).Text
+        GetMultiEditWindow().Composers = GetPlayListView().SelectedItems(0).SubItems(GetTaggingComposersColumn().Index).Text
 
         GetMultiEditWindow().ShowDialog()
 
@@ -420,8 +420,8 @@ Partial Public Class frmMainForm
 
         Dim myFrmTagArtist As New frmEditTagArtist
 
-        myFrmTagArtist.Artist = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderTwo().Index).Text
-        myFrmTagArtist.AlbumArtist = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeader01().Index).Text
+        myFrmTagArtist.Artist = GetPlayListView().SelectedItems(0).SubItems(GetTaggingArtistColumn().Index).Text
+        myFrmTagArtist.AlbumArtist = GetPlayListView().SelectedItems(0).SubItems(GetTaggingAlbumArtistColumn().Index).Text
         myFrmTagArtist.ShowDialog()
 
         ' Unlike the album and title dialogs, an accepted dialog records undo and applies values
@@ -448,7 +448,7 @@ Partial Public Class frmMainForm
         End If
 
         Dim myFrmTagArtist As New frmEditTagAlbumArtist
-        myFrmTagArtist.AlbumArtist = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeader01().Index).Text
+        myFrmTagArtist.AlbumArtist = GetPlayListView().SelectedItems(0).SubItems(GetTaggingAlbumArtistColumn().Index).Text
         myFrmTagArtist.ShowDialog()
 
         If myFrmTagArtist.FormResult = frmEditTagAlbumArtist.AlbumArtistEditResult.Accepted Then
@@ -474,18 +474,18 @@ Partial Public Class frmMainForm
         End If
 
         Dim myFrmTag As New frmEditTagAlbum
-        myFrmTag.Album = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderThree().Index).Text
-        myFrmTag.Year = CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderFourteen().Index).Text), UInteger)
-        myFrmTag.DiscNumber = CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderFifteen().Index).Text), UInteger)
+        myFrmTag.Album = GetPlayListView().SelectedItems(0).SubItems(GetTaggingAlbumColumn().Index).Text
+        myFrmTag.Year = CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetTaggingYearColumn().Index).Text), UInteger)
+        myFrmTag.DiscNumber = CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetTaggingDiscNumberColumn().Index).Text), UInteger)
 
         myFrmTag.ShowDialog()
 
         If myFrmTag.FormResult = frmEditTagAlbum.EditResult.Accepted Then
             ' The values are compared with the first selected row only. Undo and edit happen only
             ' if at least one differs. Or evaluates all three comparisons.
-            If myFrmTag.Album <> GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderThree().Index).Text Or
-                 myFrmTag.Year <> CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderFourteen().Index).Text), UInteger) Or
-                 myFrmTag.DiscNumber <> CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderFifteen().Index).Text), UInteger) Then
+            If myFrmTag.Album <> GetPlayListView().SelectedItems(0).SubItems(GetTaggingAlbumColumn().Index).Text Or
+                 myFrmTag.Year <> CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetTaggingYearColumn().Index).Text), UInteger) Or
+                 myFrmTag.DiscNumber <> CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetTaggingDiscNumberColumn().Index).Text), UInteger) Then
                 GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
                 With New TrackListEditor(GetPlayListView().SelectedItems)
@@ -509,16 +509,16 @@ Partial Public Class frmMainForm
         End If
 
         Dim myFrmTag As New frmEditTagTrackTitle
-        myFrmTag.TrackTitle = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderFour().Index).Text
-        myFrmTag.TrackNumber = CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderNine().Index).Text), UInteger)
+        myFrmTag.TrackTitle = GetPlayListView().SelectedItems(0).SubItems(GetTaggingTitleColumn().Index).Text
+        myFrmTag.TrackNumber = CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetTaggingTrackNumberColumn().Index).Text), UInteger)
 
         myFrmTag.ShowDialog()
 
         If myFrmTag.FormResult = frmEditTagTrackTitle.EditResult.Accepted Then
             ' The change test uses the first selected row only. If that row already matches, no
             ' selected row is edited.
-            If myFrmTag.TrackTitle <> GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderFour().Index).Text Or
-                 myFrmTag.TrackNumber <> CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderNine().Index).Text), UInteger) Then
+            If myFrmTag.TrackTitle <> GetPlayListView().SelectedItems(0).SubItems(GetTaggingTitleColumn().Index).Text Or
+                 myFrmTag.TrackNumber <> CType(Utilities.ParseNumber(GetPlayListView().SelectedItems(0).SubItems(GetTaggingTrackNumberColumn().Index).Text), UInteger) Then
                 GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
                 With New TrackListEditor(GetPlayListView().SelectedItems)
@@ -540,12 +540,12 @@ Partial Public Class frmMainForm
         End If
 
         Dim myFrmTag As New frmEditTagComposers
-        myFrmTag.Composers = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderSixteen().Index).Text
+        myFrmTag.Composers = GetPlayListView().SelectedItems(0).SubItems(GetTaggingComposersColumn().Index).Text
         myFrmTag.ShowDialog()
 
         If myFrmTag.FormResult = frmEditTagComposers.DialogOutcome.Accepted Then
             ' No undo entry is recorded when the text equals the first selected row's value.
-            If myFrmTag.Composers <> GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderSixteen().Index).Text Then
+            If myFrmTag.Composers <> GetPlayListView().SelectedItems(0).SubItems(GetTaggingComposersColumn().Index).Text Then
                 GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
                 With New TrackListEditor(GetPlayListView().SelectedItems)
@@ -568,8 +568,8 @@ Partial Public Class frmMainForm
 
         Dim myFrmTag As New frmEditTagGenre
 
-        myFrmTag.V1Genre = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderSix().Index).Text
-        myFrmTag.V2Genre = GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderSeven().Index).Text
+        myFrmTag.V1Genre = GetPlayListView().SelectedItems(0).SubItems(GetTaggingV1GenreColumn().Index).Text
+        myFrmTag.V2Genre = GetPlayListView().SelectedItems(0).SubItems(GetTaggingV2GenreColumn().Index).Text
 
         myFrmTag.ShowDialog()
 

@@ -240,7 +240,7 @@ Partial Public Class frmMainForm
             Exit Sub
         End If
 
-        Dim strFilePath As String = Utilities.GetDirectoryPath(GetPlayListView().SelectedItems.Item(0).SubItems(GetColumnHeaderTwelve().Index).Text)
+        Dim strFilePath As String = Utilities.GetDirectoryPath(GetPlayListView().SelectedItems.Item(0).SubItems(GetTaggingFullFileNameColumn().Index).Text)
 
         Dim frm As New frmBulkRenameFiles()
 
@@ -249,7 +249,7 @@ Partial Public Class frmMainForm
         If Len(p_strFileName) > 0 Then
             frm.OrgFilename = p_strFileName
         Else
-            frm.OrgFilename = Utilities.GetFileNameFromPath(GetPlayListView().SelectedItems.Item(0).SubItems(GetColumnHeaderTwelve().Index).Text)
+            frm.OrgFilename = Utilities.GetFileNameFromPath(GetPlayListView().SelectedItems.Item(0).SubItems(GetTaggingFullFileNameColumn().Index).Text)
         End If
 
         frm.FilePath = strFilePath
@@ -296,7 +296,7 @@ Partial Public Class frmMainForm
         End If
 
         Dim frm As New frmRenameFile()
-        frm.FileName = Utilities.GetFileNameFromPath(GetPlayListView().SelectedItems.Item(0).SubItems(GetColumnHeaderTwelve().Index).Text)
+        frm.FileName = Utilities.GetFileNameFromPath(GetPlayListView().SelectedItems.Item(0).SubItems(GetTaggingFullFileNameColumn().Index).Text)
 
         ' Apply (or a confirmed move or close) renames the file of the row the dialog shows.
         AddHandler frm.CommitFileRenameToListViewItem, Sub(index As Integer) RenameRowFile(GetPlayListView().Items(index), frm.FileName)
@@ -310,8 +310,8 @@ Partial Public Class frmMainForm
     ''' </summary>
     Private Sub RenameRowFile(ByVal lstItem As ListViewItem, ByVal strNewFileName As String)
 
-        Dim strFilePath As String = Utilities.GetDirectoryPath(lstItem.SubItems(GetColumnHeaderTwelve().Index).Text)
-        Dim strName As String = Utilities.GetFileNameFromPath(lstItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+        Dim strFilePath As String = Utilities.GetDirectoryPath(lstItem.SubItems(GetTaggingFullFileNameColumn().Index).Text)
+        Dim strName As String = Utilities.GetFileNameFromPath(lstItem.SubItems(GetTaggingFullFileNameColumn().Index).Text)
 
         GetPlayerControl().bpp(GetPlayListView().SelectedItems)
 
@@ -330,13 +330,13 @@ Partial Public Class frmMainForm
 
             ' The list columns change only after the move succeeds, so a failed rename keeps
             ' the old path and name on screen.
-            lstItem.SubItems(GetColumnHeaderTwelve().Index).Text = strFilePath & "\" & Trim(strNewFileName)
-            lstItem.SubItems(GetColumnHeaderOne().Index).Text = Trim(strNewFileName)
-            lstItem.SubItems(GetColumnHeaderEleven().Index).Text = "Renamed"
+            lstItem.SubItems(GetTaggingFullFileNameColumn().Index).Text = strFilePath & "\" & Trim(strNewFileName)
+            lstItem.SubItems(GetTaggingFileNameColumn().Index).Text = Trim(strNewFileName)
+            lstItem.SubItems(GetTaggingStatusColumn().Index).Text = "Renamed"
 
         Catch ex As Exception
 
-            lstItem.SubItems(GetColumnHeaderEleven().Index).Text = "Error: " & ex.Message
+            lstItem.SubItems(GetTaggingStatusColumn().Index).Text = "Error: " & ex.Message
 
         End Try
 
@@ -599,8 +599,8 @@ Partial Public Class frmMainForm
         ' (artist, album) before its window is shown.
         Dim lstItem As ListViewItem = GetPlayListView().SelectedItems.Item(0)
 
-        GetBrowser().SetArtistName(lstItem.SubItems(GetColumnHeaderTwo().Index).Text)
-        GetBrowser().SetAlbumTitle(lstItem.SubItems(GetColumnHeaderThree().Index).Text)
+        GetBrowser().SetArtistName(lstItem.SubItems(GetTaggingArtistColumn().Index).Text)
+        GetBrowser().SetAlbumTitle(lstItem.SubItems(GetTaggingAlbumColumn().Index).Text)
         GetBrowser().RestoreFormState()
 
     End Sub

@@ -29,31 +29,31 @@ Partial Public Class frmMainForm
           If row.SelectedTrack > 0 Then
             ' SelectedTrack is 1-based, and 0 means no single track was chosen, so every selected
             ' row receives the same track here.
-            lsiTrackToUpdate.SubItems(GetColumnHeaderFour.Index).Text = row.Album.Tracks(row.SelectedTrack - 1).Title
-            lsiTrackToUpdate.SubItems(GetColumnHeaderNine.Index).Text = row.Album.Tracks(row.SelectedTrack - 1).Credit
-            lsiTrackToUpdate.SubItems(GetColumnHeaderTwo.Index).Text = row.Album.ArtistName
-            lsiTrackToUpdate.SubItems(GetColumnHeaderSixteen.Index).Text = row.Album.AlbumTitle
-            lsiTrackToUpdate.SubItems(GetColumnHeaderThree.Index).Text = row.Album.ReleaseDate
+            lsiTrackToUpdate.SubItems(GetTaggingTitleColumn.Index).Text = row.Album.Tracks(row.SelectedTrack - 1).Title
+            lsiTrackToUpdate.SubItems(GetTaggingTrackNumberColumn.Index).Text = row.Album.Tracks(row.SelectedTrack - 1).Credit
+            lsiTrackToUpdate.SubItems(GetTaggingArtistColumn.Index).Text = row.Album.ArtistName
+            lsiTrackToUpdate.SubItems(GetTaggingComposersColumn.Index).Text = row.Album.AlbumTitle
+            lsiTrackToUpdate.SubItems(GetTaggingAlbumColumn.Index).Text = row.Album.ReleaseDate
             ' Keeps the first four characters, e.g. a release date "1999-05-01" in Description gives
             ' "1999"; a shorter or Nothing description yields the whole or an empty string.
-            lsiTrackToUpdate.SubItems(GetColumnHeaderFourteen.Index).Text = Strings.Left(row.Album.Description, 4)
-            lsiTrackToUpdate.SubItems(GetColumnHeaderSix.Index).Text = row.Album.Copyright
-            lsiTrackToUpdate.SubItems(GetColumnHeaderSeven.Index).Text = row.Album.Copyright
+            lsiTrackToUpdate.SubItems(GetTaggingYearColumn.Index).Text = Strings.Left(row.Album.Description, 4)
+            lsiTrackToUpdate.SubItems(GetTaggingV1GenreColumn.Index).Text = row.Album.Copyright
+            lsiTrackToUpdate.SubItems(GetTaggingV2GenreColumn.Index).Text = row.Album.Copyright
           Else
-            lsiTrackToUpdate.SubItems(GetColumnHeaderTwo.Index).Text = row.Album.ArtistName
-            lsiTrackToUpdate.SubItems(GetColumnHeaderSixteen.Index).Text = row.Album.AlbumTitle
-            lsiTrackToUpdate.SubItems(GetColumnHeaderThree.Index).Text = row.Album.ReleaseDate
-            lsiTrackToUpdate.SubItems(GetColumnHeaderFourteen.Index).Text = Strings.Left(row.Album.Description, 4)
-            lsiTrackToUpdate.SubItems(GetColumnHeaderSix.Index).Text = row.Album.Copyright
-            lsiTrackToUpdate.SubItems(GetColumnHeaderSeven.Index).Text = row.Album.Copyright
+            lsiTrackToUpdate.SubItems(GetTaggingArtistColumn.Index).Text = row.Album.ArtistName
+            lsiTrackToUpdate.SubItems(GetTaggingComposersColumn.Index).Text = row.Album.AlbumTitle
+            lsiTrackToUpdate.SubItems(GetTaggingAlbumColumn.Index).Text = row.Album.ReleaseDate
+            lsiTrackToUpdate.SubItems(GetTaggingYearColumn.Index).Text = Strings.Left(row.Album.Description, 4)
+            lsiTrackToUpdate.SubItems(GetTaggingV1GenreColumn.Index).Text = row.Album.Copyright
+            lsiTrackToUpdate.SubItems(GetTaggingV2GenreColumn.Index).Text = row.Album.Copyright
 
             ' intImageRowIndex pairs rows with tracks by position: the first selected row gets
             ' Tracks(0), the second Tracks(1), and so on; it advances only in this branch.
             If row.MatchTracks Then
               ' Place the song information to the subitem row for the cell
-              lsiTrackToUpdate.SubItems(GetColumnHeaderFour.Index).Text = row.Album.Tracks(intImageRowIndex).Title
-              lsiTrackToUpdate.SubItems(GetColumnHeaderNine.Index).Text = row.Album.Tracks(intImageRowIndex).Credit
-              lsiTrackToUpdate.SubItems(GetColumnHeaderSixteen.Index).Text = row.Album.Tracks(intImageRowIndex).Genres(0)
+              lsiTrackToUpdate.SubItems(GetTaggingTitleColumn.Index).Text = row.Album.Tracks(intImageRowIndex).Title
+              lsiTrackToUpdate.SubItems(GetTaggingTrackNumberColumn.Index).Text = row.Album.Tracks(intImageRowIndex).Credit
+              lsiTrackToUpdate.SubItems(GetTaggingComposersColumn.Index).Text = row.Album.Tracks(intImageRowIndex).Genres(0)
 
               Dim strGenre As String = String.Empty
               For Each strSubGenre As String In row.Album.Tracks(intImageRowIndex).Genres
@@ -63,7 +63,7 @@ Partial Public Class frmMainForm
               ' genre; if the separator's length changes, this count must change with it. Genres
               ' must hold at least one entry, since Genres(0) above throws on an empty list.
               strGenre = Strings.Left(strGenre, Len(strGenre) - 3)
-              lsiTrackToUpdate.SubItems(GetColumnHeaderSixteen.Index).Text = strGenre
+              lsiTrackToUpdate.SubItems(GetTaggingComposersColumn.Index).Text = strGenre
 
               intImageRowIndex += 1
             End If
@@ -73,13 +73,13 @@ Partial Public Class frmMainForm
           If Not (row.Album.CoverImage Is Nothing) Then
             ' The marker written depends on whether the cell was empty, so a row with no prior
             ' cover gets a different value from one whose cover is replaced.
-            lsiTrackToUpdate.SubItems(GetColumnHeaderSeventeen.Index).Text = If(lsiTrackToUpdate.SubItems(GetColumnHeaderSeventeen.Index).Text = String.Empty, StringDecryptor.DecryptString(493764129), StringDecryptor.DecryptString(493762370))
+            lsiTrackToUpdate.SubItems(GetTaggingHasArtworkColumn.Index).Text = If(lsiTrackToUpdate.SubItems(GetTaggingHasArtworkColumn.Index).Text = String.Empty, StringDecryptor.DecryptString(493764129), StringDecryptor.DecryptString(493762370))
             ' Every updated row and the picture box hold the same Image instance, not separate
             ' copies.
             lsiTrackToUpdate.Tag = row.Album.CoverImage
           End If
           ' Update the processed status
-          lsiTrackToUpdate.SubItems(GetColumnHeaderEleven.Index).Text = StringDecryptor.DecryptString(493761692)
+          lsiTrackToUpdate.SubItems(GetTaggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
           AppGlobals.MainForm.GetPlayListView.SetModified(True)
         Next
 
@@ -105,32 +105,32 @@ Partial Public Class frmMainForm
         For Each lsiTrackToUpdate As ListViewItem In GetTagListView.SelectedItems
 
           If row.SelectedTrack > 0 Then
-            lsiTrackToUpdate.SubItems(GetColumnG.Index).Text = row.Album.Tracks(row.SelectedTrack - 1).Title
-            lsiTrackToUpdate.SubItems(GetColumnF.Index).Text = row.Album.Tracks(row.SelectedTrack - 1).Credit
-            lsiTrackToUpdate.SubItems(GetColumnD.Index).Text = row.Album.ArtistName
-            lsiTrackToUpdate.SubItems(GetColumnL.Index).Text = row.Album.AlbumTitle
-            lsiTrackToUpdate.SubItems(GetColumnE.Index).Text = row.Album.ReleaseDate
-            lsiTrackToUpdate.SubItems(GetColumnH.Index).Text = Strings.Left(row.Album.Description, 4)
-            lsiTrackToUpdate.SubItems(GetColumnI.Index).Text = row.Album.Copyright
+            lsiTrackToUpdate.SubItems(GetAutoLookupTrackTitleColumn.Index).Text = row.Album.Tracks(row.SelectedTrack - 1).Title
+            lsiTrackToUpdate.SubItems(GetAutoLookupTrackNumberColumn.Index).Text = row.Album.Tracks(row.SelectedTrack - 1).Credit
+            lsiTrackToUpdate.SubItems(GetAutoLookupArtistColumn.Index).Text = row.Album.ArtistName
+            lsiTrackToUpdate.SubItems(GetAutoLookupComposersColumn.Index).Text = row.Album.AlbumTitle
+            lsiTrackToUpdate.SubItems(GetAutoLookupAlbumColumn.Index).Text = row.Album.ReleaseDate
+            lsiTrackToUpdate.SubItems(GetAutoLookupYearColumn.Index).Text = Strings.Left(row.Album.Description, 4)
+            lsiTrackToUpdate.SubItems(GetAutoLookupGenreColumn.Index).Text = row.Album.Copyright
           Else
-            lsiTrackToUpdate.SubItems(GetColumnD.Index).Text = row.Album.ArtistName
-            lsiTrackToUpdate.SubItems(GetColumnL.Index).Text = row.Album.AlbumTitle
-            lsiTrackToUpdate.SubItems(GetColumnE.Index).Text = row.Album.ReleaseDate
-            lsiTrackToUpdate.SubItems(GetColumnH.Index).Text = Strings.Left(row.Album.Description, 4)
-            lsiTrackToUpdate.SubItems(GetColumnI.Index).Text = row.Album.Copyright
+            lsiTrackToUpdate.SubItems(GetAutoLookupArtistColumn.Index).Text = row.Album.ArtistName
+            lsiTrackToUpdate.SubItems(GetAutoLookupComposersColumn.Index).Text = row.Album.AlbumTitle
+            lsiTrackToUpdate.SubItems(GetAutoLookupAlbumColumn.Index).Text = row.Album.ReleaseDate
+            lsiTrackToUpdate.SubItems(GetAutoLookupYearColumn.Index).Text = Strings.Left(row.Album.Description, 4)
+            lsiTrackToUpdate.SubItems(GetAutoLookupGenreColumn.Index).Text = row.Album.Copyright
 
             If row.MatchTracks Then
               ' Place the song information to the subitem row for the cell
-              lsiTrackToUpdate.SubItems(GetColumnG.Index).Text = row.Album.Tracks(intImageRowIndex).Title
-              lsiTrackToUpdate.SubItems(GetColumnF.Index).Text = row.Album.Tracks(intImageRowIndex).Credit
-              lsiTrackToUpdate.SubItems(GetColumnL.Index).Text = row.Album.Tracks(intImageRowIndex).Genres(0)
+              lsiTrackToUpdate.SubItems(GetAutoLookupTrackTitleColumn.Index).Text = row.Album.Tracks(intImageRowIndex).Title
+              lsiTrackToUpdate.SubItems(GetAutoLookupTrackNumberColumn.Index).Text = row.Album.Tracks(intImageRowIndex).Credit
+              lsiTrackToUpdate.SubItems(GetAutoLookupComposersColumn.Index).Text = row.Album.Tracks(intImageRowIndex).Genres(0)
 
               Dim strGenre As String = String.Empty
               For Each strSubGenre As String In row.Album.Tracks(intImageRowIndex).Genres
                 strGenre = strGenre & strSubGenre & StringDecryptor.DecryptString(493760240)
               Next
               strGenre = Strings.Left(strGenre, Len(strGenre) - 3)
-              lsiTrackToUpdate.SubItems(GetColumnL.Index).Text = strGenre
+              lsiTrackToUpdate.SubItems(GetAutoLookupComposersColumn.Index).Text = strGenre
               intImageRowIndex += 1
 
             End If
@@ -139,12 +139,12 @@ Partial Public Class frmMainForm
 
           ' Update the thumbnail image icon after the full row refresh
           If Not (row.Album.CoverImage Is Nothing) Then
-            lsiTrackToUpdate.SubItems(GetColumnJ.Index).Text = If(lsiTrackToUpdate.SubItems(GetColumnJ.Index).Text = String.Empty, StringDecryptor.DecryptString(493764129), StringDecryptor.DecryptString(493762370))
+            lsiTrackToUpdate.SubItems(GetAutoLookupHasArtworkColumn.Index).Text = If(lsiTrackToUpdate.SubItems(GetAutoLookupHasArtworkColumn.Index).Text = String.Empty, StringDecryptor.DecryptString(493764129), StringDecryptor.DecryptString(493762370))
             lsiTrackToUpdate.Tag = row.Album.CoverImage
           End If
 
           ' Update the processed status for this run
-          lsiTrackToUpdate.SubItems(GetColumnB.Index).Text = StringDecryptor.DecryptString(493810820)
+          lsiTrackToUpdate.SubItems(GetAutoLookupStatusColumn.Index).Text = StringDecryptor.DecryptString(493810820)
 
           ' Check the row
           _isFiltered = True
@@ -201,7 +201,7 @@ Partial Public Class frmMainForm
 
       ' Column twelve holds the file path; a track already in the tag list is skipped rather than
       ' added twice.
-      Dim lsiExistingTrack As ListViewItem = GetTagListView.FindItemWithText(lsiSourceTrack.SubItems(GetColumnHeaderTwelve.Index).Text)
+      Dim lsiExistingTrack As ListViewItem = GetTagListView.FindItemWithText(lsiSourceTrack.SubItems(GetTaggingFullFileNameColumn.Index).Text)
       If lsiExistingTrack IsNot Nothing Then
         Continue For
       End If
@@ -213,29 +213,29 @@ Partial Public Class frmMainForm
         aryValues(intIndex) = String.Empty
       Next
 
-      aryValues(0) = lsiSourceTrack.SubItems(GetColumnHeaderTwelve.Index).Text
-      aryValues(AppGlobals.MainForm.GetColumnB.Index) = StringDecryptor.DecryptString(493757798)
-      aryValues(AppGlobals.MainForm.GetColumnC.Index) = lsiSourceTrack.SubItems(GetColumnHeaderOne.Index).Text
-      aryValues(AppGlobals.MainForm.GetColumnD.Index) = lsiSourceTrack.SubItems(GetColumnHeaderTwo.Index).Text
-      aryValues(AppGlobals.MainForm.GetColumnE.Index) = lsiSourceTrack.SubItems(GetColumnHeaderThree.Index).Text
-      aryValues(AppGlobals.MainForm.GetColumnF.Index) = lsiSourceTrack.SubItems(GetColumnHeaderNine.Index).Text.ToString()
-      aryValues(AppGlobals.MainForm.GetColumnG.Index) = lsiSourceTrack.SubItems(GetColumnHeaderFour.Index).Text
-      aryValues(AppGlobals.MainForm.GetColumnH.Index) = lsiSourceTrack.SubItems(GetColumnHeaderFourteen.Index).Text.ToString()
-      aryValues(AppGlobals.MainForm.GetColumnI.Index) = lsiSourceTrack.SubItems(GetColumnHeaderSix.Index).Text
-      If lsiSourceTrack.SubItems(GetColumnHeaderSeventeen.Index).Text = StringDecryptor.DecryptString(493759120) Then
-        aryValues(AppGlobals.MainForm.GetColumnJ.Index) = StringDecryptor.DecryptString(493759120)
+      aryValues(0) = lsiSourceTrack.SubItems(GetTaggingFullFileNameColumn.Index).Text
+      aryValues(AppGlobals.MainForm.GetAutoLookupStatusColumn.Index) = StringDecryptor.DecryptString(493757798)
+      aryValues(AppGlobals.MainForm.GetAutoLookupFileNameColumn.Index) = lsiSourceTrack.SubItems(GetTaggingFileNameColumn.Index).Text
+      aryValues(AppGlobals.MainForm.GetAutoLookupArtistColumn.Index) = lsiSourceTrack.SubItems(GetTaggingArtistColumn.Index).Text
+      aryValues(AppGlobals.MainForm.GetAutoLookupAlbumColumn.Index) = lsiSourceTrack.SubItems(GetTaggingAlbumColumn.Index).Text
+      aryValues(AppGlobals.MainForm.GetAutoLookupTrackNumberColumn.Index) = lsiSourceTrack.SubItems(GetTaggingTrackNumberColumn.Index).Text.ToString()
+      aryValues(AppGlobals.MainForm.GetAutoLookupTrackTitleColumn.Index) = lsiSourceTrack.SubItems(GetTaggingTitleColumn.Index).Text
+      aryValues(AppGlobals.MainForm.GetAutoLookupYearColumn.Index) = lsiSourceTrack.SubItems(GetTaggingYearColumn.Index).Text.ToString()
+      aryValues(AppGlobals.MainForm.GetAutoLookupGenreColumn.Index) = lsiSourceTrack.SubItems(GetTaggingV1GenreColumn.Index).Text
+      If lsiSourceTrack.SubItems(GetTaggingHasArtworkColumn.Index).Text = StringDecryptor.DecryptString(493759120) Then
+        aryValues(AppGlobals.MainForm.GetAutoLookupHasArtworkColumn.Index) = StringDecryptor.DecryptString(493759120)
       Else
-        aryValues(AppGlobals.MainForm.GetColumnJ.Index) = String.Empty
+        aryValues(AppGlobals.MainForm.GetAutoLookupHasArtworkColumn.Index) = String.Empty
       End If
-      If lsiSourceTrack.SubItems(GetColumnHeaderFifteen.Index).Text = StringDecryptor.DecryptString(493759120) Then
-        aryValues(AppGlobals.MainForm.GetColumnK.Index) = StringDecryptor.DecryptString(493759120)
+      If lsiSourceTrack.SubItems(GetTaggingDiscNumberColumn.Index).Text = StringDecryptor.DecryptString(493759120) Then
+        aryValues(AppGlobals.MainForm.GetAutoLookupHasLyricsColumn.Index) = StringDecryptor.DecryptString(493759120)
       Else
-        aryValues(AppGlobals.MainForm.GetColumnK.Index) = String.Empty
+        aryValues(AppGlobals.MainForm.GetAutoLookupHasLyricsColumn.Index) = String.Empty
       End If
-      aryValues(AppGlobals.MainForm.GetColumnL.Index) = lsiSourceTrack.SubItems(GetColumnHeaderSixteen.Index).Text
-      aryValues(AppGlobals.MainForm.GetColumnN.Index) = String.Empty
-      aryValues(AppGlobals.MainForm.GetColumnM.Index) = String.Empty
-      aryValues(AppGlobals.MainForm.GetColumnO.Index) = String.Empty
+      aryValues(AppGlobals.MainForm.GetAutoLookupComposersColumn.Index) = lsiSourceTrack.SubItems(GetTaggingComposersColumn.Index).Text
+      aryValues(AppGlobals.MainForm.GetAutoLookupReleasePuidColumn.Index) = String.Empty
+      aryValues(AppGlobals.MainForm.GetAutoLookupTrackPuidColumn.Index) = String.Empty
+      aryValues(AppGlobals.MainForm.GetAutoLookupLyricsContentColumn.Index) = String.Empty
 
       Dim lsiNewTrack As New ListViewItem()
       lsiNewTrack.Text = DirectCast(aryValues(0), String)
@@ -247,20 +247,20 @@ Partial Public Class frmMainForm
       Try
         ' The cover, and lyrics when flagged, are read from the file only when the source row
         ' carries the cover marker.
-        If lsiSourceTrack.SubItems(GetColumnHeaderSeventeen.Index).Text = StringDecryptor.DecryptString(493759120) Then
+        If lsiSourceTrack.SubItems(GetTaggingHasArtworkColumn.Index).Text = StringDecryptor.DecryptString(493759120) Then
           Dim objTagEditor As TagEditor = Nothing
           Try
-            objTagEditor = New TagEditor(lsiSourceTrack.SubItems(GetColumnHeaderTwelve.Index).Text)
+            objTagEditor = New TagEditor(lsiSourceTrack.SubItems(GetTaggingFullFileNameColumn.Index).Text)
             objTagEditor.ReadTags()
             objTagEditor.LoadCover()
             lsiNewTrack.Tag = objTagEditor.GetCover()
-            If lsiSourceTrack.SubItems(GetColumnHeaderFifteen.Index).Text = StringDecryptor.DecryptString(493759120) Then
-              lsiNewTrack.SubItems(AppGlobals.MainForm.GetColumnO.Index).Text = objTagEditor.GetLyrics()
+            If lsiSourceTrack.SubItems(GetTaggingDiscNumberColumn.Index).Text = StringDecryptor.DecryptString(493759120) Then
+              lsiNewTrack.SubItems(AppGlobals.MainForm.GetAutoLookupLyricsContentColumn.Index).Text = objTagEditor.GetLyrics()
             End If
           Catch ex As Exception
             ' A failed tag read still adds the row, but with the cover column cleared so it does
             ' not claim a cover it lacks.
-            lsiNewTrack.SubItems(AppGlobals.MainForm.GetColumnJ.Index).Text = String.Empty
+            lsiNewTrack.SubItems(AppGlobals.MainForm.GetAutoLookupHasArtworkColumn.Index).Text = String.Empty
           Finally
             If objTagEditor IsNot Nothing Then
               objTagEditor.Dispose()
@@ -314,9 +314,9 @@ Partial Public Class frmMainForm
       End If
 
       If Not AppGlobals.MainForm.IsRowHeader(lsiTrack) Then
-        Dim strArtist As String = lsiTrack.SubItems(GetColumnHeaderTwo.Index).Text
-        Dim strAlbum As String = lsiTrack.SubItems(GetColumnHeaderThree.Index).Text
-        Dim strFileName As String = lsiTrack.SubItems(GetColumnHeaderTwelve.Index).Text
+        Dim strArtist As String = lsiTrack.SubItems(GetTaggingArtistColumn.Index).Text
+        Dim strAlbum As String = lsiTrack.SubItems(GetTaggingAlbumColumn.Index).Text
+        Dim strFileName As String = lsiTrack.SubItems(GetTaggingFullFileNameColumn.Index).Text
         ' Rows lacking either artist or album are not searched but still count toward progress.
         If Len(strArtist) > 0 AndAlso Len(strAlbum) > 0 Then
           frmProgressWindow.ProgressMsg = StringDecryptor.DecryptString(493810774) & strFileName & StringDecryptor.DecryptString(493758948)
@@ -327,12 +327,12 @@ Partial Public Class frmMainForm
           If objSearcher.GetSearchParams.IsAvailable AndAlso objSearcher.GetSearchParams.CoverImage IsNot Nothing Then
             ' Cloned so each row owns its own image, independent of the searcher's copy.
             lsiTrack.Tag = objSearcher.GetSearchParams.CoverImage.Clone()
-            If lsiTrack.SubItems(GetColumnHeaderSeventeen.Index).Text = String.Empty Then
-              lsiTrack.SubItems(GetColumnHeaderSeventeen.Index).Text = StringDecryptor.DecryptString(493764129)
+            If lsiTrack.SubItems(GetTaggingHasArtworkColumn.Index).Text = String.Empty Then
+              lsiTrack.SubItems(GetTaggingHasArtworkColumn.Index).Text = StringDecryptor.DecryptString(493764129)
             Else
-              lsiTrack.SubItems(GetColumnHeaderSeventeen.Index).Text = StringDecryptor.DecryptString(493762370)
+              lsiTrack.SubItems(GetTaggingHasArtworkColumn.Index).Text = StringDecryptor.DecryptString(493762370)
             End If
-            lsiTrack.SubItems(GetColumnHeaderEleven.Index).Text = StringDecryptor.DecryptString(493761692)
+            lsiTrack.SubItems(GetTaggingStatusColumn.Index).Text = StringDecryptor.DecryptString(493761692)
             Application.DoEvents()
           End If
         End If

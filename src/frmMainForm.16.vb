@@ -26,8 +26,8 @@ Partial Public Class frmMainForm
             ' form process its cancel click.
             If Progress.IsCancelled Then Exit For
             If Not AppGlobals.MainForm.IsRowHeader(LVI) Then
-                Dim ArtistName As String = LVI.SubItems(AppGlobals.MainForm.GetColumnHeaderTwo().Index).Text
-                Dim SongName As String = MediaHelpers.NormalizeTitle(Trim(LVI.SubItems(AppGlobals.MainForm.GetColumnHeaderFour().Index).Text), False, False)
+                Dim ArtistName As String = LVI.SubItems(AppGlobals.MainForm.GetTaggingArtistColumn().Index).Text
+                Dim SongName As String = MediaHelpers.NormalizeTitle(Trim(LVI.SubItems(AppGlobals.MainForm.GetTaggingTitleColumn().Index).Text), False, False)
                 ' Rows missing an artist or a title are skipped, but they still count toward
                 ' progress.
                 If ArtistName.Length > 0 AndAlso SongName.Length > 0 Then
@@ -39,14 +39,14 @@ Partial Public Class frmMainForm
                         Fetcher.LookupGenre()
                         ' An empty result leaves both the file and the row unchanged.
                         If Fetcher.Genre().Length > 0 Then
-                            LVI.SubItems(AppGlobals.MainForm.GetColumnHeaderLyrics().Index).Text = StringDecryptor.DecryptString(493759120)
-                            Dim ThisTrack As New TagEditor(LVI.SubItems(GetColumnHeaderTwelve().Index).Text)
+                            LVI.SubItems(AppGlobals.MainForm.GetTaggingHasLyricsColumn().Index).Text = StringDecryptor.DecryptString(493759120)
+                            Dim ThisTrack As New TagEditor(LVI.SubItems(GetTaggingFullFileNameColumn().Index).Text)
                             Try
                                 ThisTrack.WriteLyrics(Fetcher.Genre())
-                                LVI.SubItems(GetColumnHeaderEleven().Index).Text = StringDecryptor.DecryptString(493811179)
+                                LVI.SubItems(GetTaggingStatusColumn().Index).Text = StringDecryptor.DecryptString(493811179)
                                 Application.DoEvents()
                             Catch ex As Exception
-                                LVI.SubItems(GetColumnHeaderEleven().Index).Text = "Error! " & ex.Message
+                                LVI.SubItems(GetTaggingStatusColumn().Index).Text = "Error! " & ex.Message
                                 Application.DoEvents()
                             Finally
                                 ThisTrack.Dispose()
@@ -54,7 +54,7 @@ Partial Public Class frmMainForm
                             End Try
                         End If
                     Catch ex As Exception
-                        LVI.SubItems(AppGlobals.MainForm.GetColumnHeaderEleven().Index).Text = StringDecryptor.DecryptString(493783459) & ex.Message
+                        LVI.SubItems(AppGlobals.MainForm.GetTaggingStatusColumn().Index).Text = StringDecryptor.DecryptString(493783459) & ex.Message
                         Application.DoEvents()
                     End Try
                 End If
@@ -79,7 +79,7 @@ Partial Public Class frmMainForm
             MsgBox(StringDecryptor.DecryptString(493811004), MsgBoxStyle.OkOnly)
             Exit Sub
         End If
-        Dim FileName As String = Utilities.GetDirectoryPath(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderTwelve().Index).Text)
+        Dim FileName As String = Utilities.GetDirectoryPath(GetPlayListView().SelectedItems(0).SubItems(GetTaggingFullFileNameColumn().Index).Text)
         Dim File As New IO.FileInfo(FileName & StringDecryptor.DecryptString(493811050))
         ' The user can decline overwriting an existing export. Nothing is written then.
         If File.Exists Then
@@ -107,7 +107,7 @@ Partial Public Class frmMainForm
         If IsListViewSelection(GetPlayListView()) = False Then Exit Function
 
         'Setup the initial load parameters
-        GetTagFileDialog().InitialDirectory = Utilities.GetDirectoryPath(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderTwelve().Index).Text)
+        GetTagFileDialog().InitialDirectory = Utilities.GetDirectoryPath(GetPlayListView().SelectedItems(0).SubItems(GetTaggingFullFileNameColumn().Index).Text)
         GetTagFileDialog().ShowDialog()
         If GetTagFileDialog().FileNames.Length = 0 Then Exit Function
         Dim ArtworkImagePath As String = GetTagFileDialog().FileNames(0)
@@ -115,14 +115,14 @@ Partial Public Class frmMainForm
         Dim ArtworkImage As Bitmap = Bitmap.FromFile(ArtworkImagePath)
         'copy this artwork to all the selected items
         For Each LVI As ListViewItem In GetPlayListView().SelectedItems
-            Dim FilePath As String = LVI.SubItems(AppGlobals.MainForm.GetColumnHeaderTwelve().Index).Text
+            Dim FilePath As String = LVI.SubItems(AppGlobals.MainForm.GetTaggingFullFileNameColumn().Index).Text
             Dim ErrorMessage As String = MediaHelpers.EmbedAlbumArt(FilePath, ArtworkImage)
             ' An empty message from EmbedAlbumArt means success.
             If ErrorMessage.Length = 0 Then
-                LVI.SubItems(AppGlobals.MainForm.GetColumnHeaderSeventeen().Index).Text = StringDecryptor.DecryptString(493759120)
-                LVI.SubItems(AppGlobals.MainForm.GetColumnHeaderEleven().Index).Text = StringDecryptor.DecryptString(493809019)
+                LVI.SubItems(AppGlobals.MainForm.GetTaggingHasArtworkColumn().Index).Text = StringDecryptor.DecryptString(493759120)
+                LVI.SubItems(AppGlobals.MainForm.GetTaggingStatusColumn().Index).Text = StringDecryptor.DecryptString(493809019)
             Else
-                LVI.SubItems(AppGlobals.MainForm.GetColumnHeaderEleven().Index).Text = "Error! " & ErrorMessage
+                LVI.SubItems(AppGlobals.MainForm.GetTaggingStatusColumn().Index).Text = "Error! " & ErrorMessage
             End If
         Next
         ArtworkImage.Dispose()
@@ -144,9 +144,9 @@ Partial Public Class frmMainForm
         ThisTrack.ReadTags()
         ' Title, artist and composer come from the focused row's columns, while the lyrics come
         ' from the file at FilePath.
-        Dim SongName As String = MediaHelpers.NormalizeTitle(Trim(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderFour().Index).Text), False, False)
-        Dim ArtistName As String = Trim(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwo().Index).Text)
-        Dim Composer As String = Trim(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderSixteen().Index).Text)
+        Dim SongName As String = MediaHelpers.NormalizeTitle(Trim(GetPlayListView().FocusedItem.SubItems(GetTaggingTitleColumn().Index).Text), False, False)
+        Dim ArtistName As String = Trim(GetPlayListView().FocusedItem.SubItems(GetTaggingArtistColumn().Index).Text)
+        Dim Composer As String = Trim(GetPlayListView().FocusedItem.SubItems(GetTaggingComposersColumn().Index).Text)
         Dim Lyrics As String = ThisTrack.GetLyrics()
         If GetLyricsWindow() Is Nothing Or GetLyricsWindow().IsDisposed Then
             SetLyricsWindow(Nothing)
@@ -176,17 +176,17 @@ Partial Public Class frmMainForm
         ' lyrics column and still writes an empty string to the file.
         If FormLyrics.HasChanges = True Then
             If Len(Lyrics) > 0 Then
-                LVI.SubItems(GetColumnHeaderLyrics().Index).Text = StringDecryptor.DecryptString(493759120)
+                LVI.SubItems(GetTaggingHasLyricsColumn().Index).Text = StringDecryptor.DecryptString(493759120)
             Else
-                LVI.SubItems(GetColumnHeaderLyrics().Index).Text = String.Empty
+                LVI.SubItems(GetTaggingHasLyricsColumn().Index).Text = String.Empty
             End If
-            Dim FilePath As String = LVI.SubItems(GetColumnHeaderTwelve().Index).Text
+            Dim FilePath As String = LVI.SubItems(GetTaggingFullFileNameColumn().Index).Text
             Dim ThisTrack As New TagEditor(FilePath)
             Try
                 ThisTrack.WriteLyrics(Lyrics)
-                LVI.SubItems(GetColumnHeaderEleven().Index).Text = StringDecryptor.DecryptString(493811179)
+                LVI.SubItems(GetTaggingStatusColumn().Index).Text = StringDecryptor.DecryptString(493811179)
             Catch ex As Exception
-                LVI.SubItems(GetColumnHeaderEleven().Index).Text = "Error! " & ex.Message
+                LVI.SubItems(GetTaggingStatusColumn().Index).Text = "Error! " & ex.Message
             Finally
                 ' Releases the file whether or not the write succeeded.
                 ThisTrack.Dispose()
@@ -253,12 +253,12 @@ Partial Public Class frmMainForm
     Public Function IsRowHeader(ByVal p_lvItem As ListViewItem) As Boolean
         With p_lvItem
             ' Empty text means a normal track row.
-            If .SubItems(GetColumnHeaderThirteen().Index).Text.Length <= 0 Then
+            If .SubItems(GetTaggingIsRowHeaderColumn().Index).Text.Length <= 0 Then
                 GoTo GetOut
             End If
             ' A non-empty column thirteen must hold text CBool accepts, such as "True", "False" or
             ' a number. Any other text throws InvalidCastException.
-            If CBool(p_lvItem.SubItems(GetColumnHeaderThirteen().Index).Text) Then Return True
+            If CBool(p_lvItem.SubItems(GetTaggingIsRowHeaderColumn().Index).Text) Then Return True
 GetOut:
             Return False
         End With
@@ -295,7 +295,7 @@ GetOut:
             Exit Sub
         End If
         GetListControl().Stop()
-        GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+        GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetTaggingFullFileNameColumn().Index).Text)
         GetTitleLabel().Text = StringDecryptor.DecryptString(493800101)
         GetListControl().Play(0)
         ' The position bar's range is the track length reported by the player.
@@ -341,7 +341,7 @@ GetOut:
 
         GetPlayListView().Items(Index).Focused = False
         GetPlayListView().Items(Index).Selected = False
-        Dim Txt As String = GetPlayListView().Items(Index - 1).SubItems(GetColumnHeaderThirteen().Index).Text
+        Dim Txt As String = GetPlayListView().Items(Index - 1).SubItems(GetTaggingIsRowHeaderColumn().Index).Text
         If Txt = StringDecryptor.DecryptString(493758853) Then
             ' Rows whose column thirteen text matches the marker are skipped. For example, with
             ' item 5 focused and items 4 and 3 marked, the loop stops at 2 and selects it. If only
@@ -350,7 +350,7 @@ GetOut:
             While Txt = StringDecryptor.DecryptString(493758853)
                 Index = Index - 1
                 If Index < 0 Then Exit Sub
-                Txt = GetPlayListView().Items(Index).SubItems(GetColumnHeaderThirteen().Index).Text
+                Txt = GetPlayListView().Items(Index).SubItems(GetTaggingIsRowHeaderColumn().Index).Text
             End While
         Else
             Index = Index - 1
@@ -358,7 +358,7 @@ GetOut:
         GetPlayListView().Focus()
         GetPlayListView().Items(Index).Selected = True
         GetPlayListView().Items(Index).Focused = True
-        GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+        GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetTaggingFullFileNameColumn().Index).Text)
         GetListControl().Play(0)
         UpdateTrackDetails(GetPlayListView().FocusedItem)
     End Sub
@@ -385,14 +385,14 @@ GetOut:
         End If
         GetPlayListView().Items(Index).Focused = False
         GetPlayListView().Items(Index).Selected = False
-        Dim Txt As String = GetPlayListView().Items(Index + 1).SubItems(GetColumnHeaderThirteen().Index).Text
+        Dim Txt As String = GetPlayListView().Items(Index + 1).SubItems(GetTaggingIsRowHeaderColumn().Index).Text
         If Txt = StringDecryptor.DecryptString(493758853) Then
             ' Mirrors the backward walk. Running past the last item exits with the old item
             ' already deselected and nothing selected.
             While Txt = StringDecryptor.DecryptString(493758853)
                 Index = Index + 1
                 If Index = GetPlayListView().Items.Count Then Exit Sub
-                Txt = GetPlayListView().Items(Index).SubItems(GetColumnHeaderThirteen().Index).Text
+                Txt = GetPlayListView().Items(Index).SubItems(GetTaggingIsRowHeaderColumn().Index).Text
             End While
         Else
             Index = Index + 1
@@ -400,7 +400,7 @@ GetOut:
         GetPlayListView().Focus()
         GetPlayListView().Items(Index).Selected = True
         GetPlayListView().Items(Index).Focused = True
-        GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetColumnHeaderTwelve().Index).Text)
+        GetListControl().SetFilePath(GetPlayListView().FocusedItem.SubItems(GetTaggingFullFileNameColumn().Index).Text)
         GetListControl().Play(0)
         UpdateTrackDetails(GetPlayListView().FocusedItem)
 
@@ -410,8 +410,8 @@ GetOut:
         If Item Is Nothing Then Exit Sub
         Dim AudioFile As TagEditor = Nothing
         Try
-            GetFilePathLabel().Text = Item.SubItems(GetColumnHeaderTwelve().Index).Text
-            AudioFile = New TagEditor(Item.SubItems(GetColumnHeaderTwelve().Index).Text)
+            GetFilePathLabel().Text = Item.SubItems(GetTaggingFullFileNameColumn().Index).Text
+            AudioFile = New TagEditor(Item.SubItems(GetTaggingFullFileNameColumn().Index).Text)
             AudioFile.ReadTags()
             If AudioFile.GetErrorMessage().Length = 0 Then
                 GetLabelThree().Text = AudioFile.GetArtist()
@@ -427,7 +427,7 @@ GetOut:
                 GetLabel28().Text = TmpAudioValue.ToString
                 ' When column seventeen holds either marker, the artwork comes from the item's Tag
                 ' object. Otherwise it is loaded from the file's embedded picture.
-                If Item.SubItems(GetColumnHeaderSeventeen().Index).Text = StringDecryptor.DecryptString(493764129) Or Item.SubItems(GetColumnHeaderSeventeen().Index).Text = StringDecryptor.DecryptString(493762370) Then
+                If Item.SubItems(GetTaggingHasArtworkColumn().Index).Text = StringDecryptor.DecryptString(493764129) Or Item.SubItems(GetTaggingHasArtworkColumn().Index).Text = StringDecryptor.DecryptString(493762370) Then
                     If Not (Item.Tag Is Nothing) Then
                         GetLogoPictureBox().Image = CType(CallByName(Item.Tag, StringDecryptor.DecryptString(493791868), CallType.Get), Image)
                         If GetArtworkWindow().Visible Then
@@ -464,7 +464,7 @@ GetOut:
         End Try
         ' The lyrics window is reloaded only when it is visible and not minimized.
         If GetLyricsWindow().Visible AndAlso GetLyricsWindow().WindowState <> FormWindowState.Minimized Then
-            ShowLyricsForTrack(Item.SubItems(GetColumnHeaderTwelve().Index).Text)
+            ShowLyricsForTrack(Item.SubItems(GetTaggingFullFileNameColumn().Index).Text)
         End If
     End Sub
 

@@ -115,7 +115,7 @@ Partial Public Class frmMainForm
         ' message. Both checks must pass before SelectedItems(0) can be indexed.
         If GetPlayListView().Items.Count = 0 Then MsgBox(StringDecryptor.DecryptString(493808012)) : Exit Sub
         If GetPlayListView().SelectedItems.Count = 0 Then MsgBox(StringDecryptor.DecryptString(493808123)) : Exit Sub
-        ShowLyricsForTrack(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderTwelve().Index).Text)
+        ShowLyricsForTrack(GetPlayListView().SelectedItems(0).SubItems(GetTaggingFullFileNameColumn().Index).Text)
 
     End Sub
 
@@ -416,7 +416,7 @@ Partial Public Class frmMainForm
         ' IsListViewSelection must pass before SelectedItems(0) is read below. Without a selection
         ' the handler does nothing.
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
-        Dim folderPath As String = Utilities.GetDirectoryPath(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderTwelve().Index).Text)
+        Dim folderPath As String = Utilities.GetDirectoryPath(GetPlayListView().SelectedItems(0).SubItems(GetTaggingFullFileNameColumn().Index).Text)
         ' An empty directory path means no folder could be taken from the stored path. In that
         ' case only the status message is shown and Explorer is not opened.
         If folderPath.Length > 0 Then
@@ -515,15 +515,15 @@ Partial Public Class frmMainForm
                 ' then the columns for headers twelve, one, two, three, nine, four, five and the
                 ' last header, then one empty trailing column. The file list's columns must match
                 ' this order. Reordering these lines moves data into the wrong columns.
-                newItem.Text = item.SubItems(GetColumnHeaderMain().Index).Text
-                newItem.SubItems.Add(item.SubItems(GetColumnHeaderTwelve().Index).Text)
-                newItem.SubItems.Add(item.SubItems(GetColumnHeaderOne().Index).Text)
-                newItem.SubItems.Add(item.SubItems(GetColumnHeaderTwo().Index).Text)
-                newItem.SubItems.Add(item.SubItems(GetColumnHeaderThree().Index).Text)
-                newItem.SubItems.Add(item.SubItems(GetColumnHeaderNine().Index).Text)
-                newItem.SubItems.Add(item.SubItems(GetColumnHeaderFour().Index).Text)
-                newItem.SubItems.Add(item.SubItems(GetColumnHeaderFive().Index).Text)
-                newItem.SubItems.Add(item.SubItems(GetColumnHeaderLast().Index).Text)
+                newItem.Text = item.SubItems(GetTaggingSeriesIdColumn().Index).Text
+                newItem.SubItems.Add(item.SubItems(GetTaggingFullFileNameColumn().Index).Text)
+                newItem.SubItems.Add(item.SubItems(GetTaggingFileNameColumn().Index).Text)
+                newItem.SubItems.Add(item.SubItems(GetTaggingArtistColumn().Index).Text)
+                newItem.SubItems.Add(item.SubItems(GetTaggingAlbumColumn().Index).Text)
+                newItem.SubItems.Add(item.SubItems(GetTaggingTrackNumberColumn().Index).Text)
+                newItem.SubItems.Add(item.SubItems(GetTaggingTitleColumn().Index).Text)
+                newItem.SubItems.Add(item.SubItems(GetTaggingTimeColumn().Index).Text)
+                newItem.SubItems.Add(item.SubItems(GetTaggingHasLyricsColumn().Index).Text)
                 ' The trailing empty column keeps the copied row as wide as the file list expects.
                 newItem.SubItems.Add(String.Empty)
                 GetFileList().Items.Add(newItem)

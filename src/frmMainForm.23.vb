@@ -59,12 +59,12 @@ Partial Public Class frmMainForm
         Dim oItem As ListViewItem
         For Each oItem In GetPlayListView().SelectedItems
             Dim sS As New ResultsDialog.ResultItem
-            sS.Title = oItem.SubItems(GetColumnHeaderTwelve().Index).Text
+            sS.Title = oItem.SubItems(GetTaggingFullFileNameColumn().Index).Text
             ' CUInt throws on empty, non-numeric or negative text, which leaves 0; 0 then becomes
             ' 192, so "" gives 192 and "128" stays 128.
             Dim intBitRate As UInteger = 0
             Try
-                intBitRate = CUInt(oItem.SubItems(GetColumnHeaderNineteen().Index).Text)
+                intBitRate = CUInt(oItem.SubItems(GetTaggingBitRateColumn().Index).Text)
             Catch ex As Exception
                 intBitRate = 0
             End Try
@@ -119,7 +119,7 @@ Partial Public Class frmMainForm
         GetPlayListView().BeginUpdate()
         For Each oItem As ListViewItem In GetPlayListView().SelectedItems
             If Not IsRowHeader(oItem) Then
-                Dim strPath As String = oItem.SubItems(GetColumnHeaderTwelve().Index).Text
+                Dim strPath As String = oItem.SubItems(GetTaggingFullFileNameColumn().Index).Text
                 Dim fi As New FileInfo(strPath)
                 If fi.Exists Then
                     ' Playback stops before the delete so the player does not hold the file open.
@@ -131,7 +131,7 @@ Partial Public Class frmMainForm
                         intDeleted += 1
                         oItem.Remove()
                     Catch ex As Exception
-                        oItem.SubItems(GetColumnHeaderEleven().Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
+                        oItem.SubItems(GetTaggingStatusColumn().Index).Text = StringDecryptor.DecryptString(493760228) & ex.Message
                     Finally
                         fi = Nothing
                     End Try
@@ -283,13 +283,13 @@ Partial Public Class frmMainForm
         Dim strLyric As String = String.Empty
         ' Lyrics are read only for rows of this tag version; any other row opens the window with
         ' empty lyrics.
-        If GetLookupListView().FocusedItem.SubItems(GetColumnTagVersion().Index).Text = StringDecryptor.DecryptString(493759120) Then
+        If GetLookupListView().FocusedItem.SubItems(GetAutoLookupHasLyricsColumn().Index).Text = StringDecryptor.DecryptString(493759120) Then
             ' Lyrics already held in the row are used first, and the file's tags are read only
             ' when that column is blank.
-            If Trim(GetLookupListView().FocusedItem.SubItems(GetColumnO().Index).Text).Length > 0 Then
-                strLyric = Trim(GetLookupListView().FocusedItem.SubItems(GetColumnO().Index).Text)
+            If Trim(GetLookupListView().FocusedItem.SubItems(GetAutoLookupLyricsContentColumn().Index).Text).Length > 0 Then
+                strLyric = Trim(GetLookupListView().FocusedItem.SubItems(GetAutoLookupLyricsContentColumn().Index).Text)
             Else
-                Dim t0 As New TagEditor(GetLookupListView().FocusedItem.SubItems(GetColumnA().Index).Text)
+                Dim t0 As New TagEditor(GetLookupListView().FocusedItem.SubItems(GetAutoLookupFullFileNameColumn().Index).Text)
                 Try
                     t0.ReadTags()
                     strLyric = t0.GetLyrics()
@@ -298,8 +298,8 @@ Partial Public Class frmMainForm
                 End Try
             End If
         End If
-        Dim strSongTitle As String = MediaHelpers.NormalizeTitle(Trim(GetLookupListView().FocusedItem.SubItems(GetColumnG().Index).Text), False, False)
-        Dim strArtist As String = Trim(GetLookupListView().FocusedItem.SubItems(GetColumnD().Index).Text)
+        Dim strSongTitle As String = MediaHelpers.NormalizeTitle(Trim(GetLookupListView().FocusedItem.SubItems(GetAutoLookupTrackTitleColumn().Index).Text), False, False)
+        Dim strArtist As String = Trim(GetLookupListView().FocusedItem.SubItems(GetAutoLookupArtistColumn().Index).Text)
         ' The window is recreated after the user closes it, and the lyrics font is applied only
         ' when it is created.
         If GetLyricsWindow() Is Nothing = True OrElse GetLyricsWindow().IsDisposed Then
@@ -355,11 +355,11 @@ Partial Public Class frmMainForm
             ' to the first value; if none qualify, no lookup object is created.
             Dim al As New List(Of ItemLookupClient.InputItem)
             For Each oItem As ListViewItem In GetLookupListView().Items
-                If oItem.SubItems(GetColumnLookupStatus().Index).Text = StringDecryptor.DecryptString(493757798) Or _
-                  oItem.SubItems(GetColumnLookupStatus().Index).Text = StringDecryptor.DecryptString(493815628) Then
-                    oItem.SubItems(GetColumnLookupStatus().Index).Text = StringDecryptor.DecryptString(493757798)
+                If oItem.SubItems(GetAutoLookupStatusColumn().Index).Text = StringDecryptor.DecryptString(493757798) Or _
+                  oItem.SubItems(GetAutoLookupStatusColumn().Index).Text = StringDecryptor.DecryptString(493815628) Then
+                    oItem.SubItems(GetAutoLookupStatusColumn().Index).Text = StringDecryptor.DecryptString(493757798)
                     Dim d As New ItemLookupClient.InputItem
-                    d.Code = oItem.SubItems(GetColumnA().Index).Text
+                    d.Code = oItem.SubItems(GetAutoLookupFullFileNameColumn().Index).Text
                     al.Add(d)
                 End If
             Next

@@ -56,19 +56,19 @@ Partial Public Class frmMainForm
 				End Select
 
 				If GetTenthCheckBox().Checked Then
-					item.SubItems(GetColumnD().Index).Text = result.ItemId
+					item.SubItems(GetAutoLookupArtistColumn().Index).Text = result.ItemId
 				End If
 
 				If GetNinthCheckBox().Checked Then
-					item.SubItems(GetColumnE().Index).Text = result.Title
+					item.SubItems(GetAutoLookupAlbumColumn().Index).Text = result.Title
 				End If
 
 				If GetSeventhCheckBox().Checked Then
-					item.SubItems(GetColumnF().Index).Text = Utilities.ToStringOrEmpty(result.Number)
+					item.SubItems(GetAutoLookupTrackNumberColumn().Index).Text = Utilities.ToStringOrEmpty(result.Number)
 				End If
 
 				If GetSixthCheckBox().Checked Then
-					item.SubItems(GetColumnG().Index).Text = result.Name
+					item.SubItems(GetAutoLookupTrackTitleColumn().Index).Text = result.Name
 				End If
 
 				If GetEighthCheckBox().Checked Then
@@ -81,14 +81,14 @@ Partial Public Class frmMainForm
 						Dim releaseDate As DateTime = CDate(result.Group)
 						Dim releaseYear As Integer = releaseDate.Year
 						yearText = releaseYear.ToString()
-						item.SubItems(GetColumnH().Index).Text = yearText
+						item.SubItems(GetAutoLookupYearColumn().Index).Text = yearText
 					Catch ex As Exception
-						item.SubItems(GetColumnH().Index).Text = String.Empty
+						item.SubItems(GetAutoLookupYearColumn().Index).Text = String.Empty
 					End Try
 				End If
 
 				If GetFifthCheckBox().Checked Then
-					item.SubItems(GetColumnI().Index).Text = result.Category
+					item.SubItems(GetAutoLookupGenreColumn().Index).Text = result.Category
 				End If
 
 				If GetFourthCheckBox().Checked Then
@@ -99,39 +99,39 @@ Partial Public Class frmMainForm
 						If result.Icon IsNot Nothing Then
 							' The new art column text depends on the text the column had
 							' before.
-							If item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493759120) Then
-								item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493762370)
+							If item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493759120) Then
+								item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493762370)
 							Else
-								item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493764129)
+								item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493764129)
 							End If
 							item.Tag = result.Icon.Clone()
 						ElseIf result.ImageLarge IsNot Nothing Then
-							If item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493759120) Then
-								item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493762370)
+							If item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493759120) Then
+								item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493762370)
 							Else
-								item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493764129)
+								item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493764129)
 							End If
 							item.Tag = result.ImageLarge.Clone()
 						Else
-							item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493814825)
+							item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493814825)
 						End If
 					ElseIf GetNavigator().GetSecondaryMode() = ItemLookupClient.SecondaryMode.retrieve Then
 						If result.ImageSmall IsNot Nothing Then
-							If item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493759120) Then
-								item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493762370)
+							If item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493759120) Then
+								item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493762370)
 							Else
-								item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493764129)
+								item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493764129)
 							End If
 							item.Tag = result.ImageSmall.Clone()
 						ElseIf result.Icon IsNot Nothing Then
-							If item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493759120) Then
-								item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493762370)
+							If item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493759120) Then
+								item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493762370)
 							Else
-								item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493764129)
+								item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493764129)
 							End If
 							item.Tag = result.Icon.Clone()
 						Else
-							item.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493814825)
+							item.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493814825)
 						End If
 					End If
 				End If
@@ -167,10 +167,10 @@ Partial Public Class frmMainForm
 							' "Rock" and "Pop" with separator S give "RockSPopS", which
 							' becomes "RockSPop".
 							optionText = Strings.Left(optionText, Len(optionText) - 3)
-							item.SubItems(GetColumnL().Index).Text = optionText
+							item.SubItems(GetAutoLookupComposersColumn().Index).Text = optionText
 						End If
 					Else
-						item.SubItems(GetColumnL().Index).Text = String.Empty
+						item.SubItems(GetAutoLookupComposersColumn().Index).Text = String.Empty
 					End If
 				End If
 
@@ -216,8 +216,8 @@ Partial Public Class frmMainForm
 
 	Private Sub SetWorkerStatus(ByVal text As String)
 		If text.Length > 0 Then
-			Me._lookupState.Item.SubItems(Me.GetColumnN().Index).Text = StringTable.DecryptString(493759120)
-			_lookupState.Item.SubItems(GetColumnO().Index).Text = text
+			Me._lookupState.Item.SubItems(Me.GetAutoLookupReleasePuidColumn().Index).Text = StringTable.DecryptString(493759120)
+			_lookupState.Item.SubItems(GetAutoLookupLyricsContentColumn().Index).Text = text
 		End If
 	End Sub
 
@@ -322,8 +322,8 @@ Partial Public Class frmMainForm
 		' The first selected row is used, which is not always the focused row.
 		Dim focusedListViewItem As ListViewItem = GetResultsList().SelectedItems(0)
 
-		GetTagEditor().SetArtistName(focusedListViewItem.SubItems(GetColumnD().Index).Text)
-		GetTagEditor().SetAlbumTitle(focusedListViewItem.SubItems(GetColumnE().Index).Text)
+		GetTagEditor().SetArtistName(focusedListViewItem.SubItems(GetAutoLookupArtistColumn().Index).Text)
+		GetTagEditor().SetAlbumTitle(focusedListViewItem.SubItems(GetAutoLookupAlbumColumn().Index).Text)
 		GetTagEditor().SetSearchQuery(StringTable.DecryptString(493811468))
 
 		Call GetTagEditor().RestoreFormState()
@@ -375,20 +375,20 @@ Partial Public Class frmMainForm
 		Dim fResult As Boolean = False
 
 		For Each objItem As ListViewItem In GetResultsList().SelectedItems
-			objItem.SubItems(GetColumnD().Index).Text = _copiedItem.SubItems(GetColumnD().Index).Text
-			objItem.SubItems(GetColumnE().Index).Text = _copiedItem.SubItems(GetColumnE().Index).Text
-			objItem.SubItems(GetColumnH().Index).Text = _copiedItem.SubItems(GetColumnH().Index).Text
-			objItem.SubItems(GetColumnI().Index).Text = _copiedItem.SubItems(GetColumnI().Index).Text
+			objItem.SubItems(GetAutoLookupArtistColumn().Index).Text = _copiedItem.SubItems(GetAutoLookupArtistColumn().Index).Text
+			objItem.SubItems(GetAutoLookupAlbumColumn().Index).Text = _copiedItem.SubItems(GetAutoLookupAlbumColumn().Index).Text
+			objItem.SubItems(GetAutoLookupYearColumn().Index).Text = _copiedItem.SubItems(GetAutoLookupYearColumn().Index).Text
+			objItem.SubItems(GetAutoLookupGenreColumn().Index).Text = _copiedItem.SubItems(GetAutoLookupGenreColumn().Index).Text
 
 			If _copiedItem.Tag IsNot Nothing Then
 				' The same image object is assigned to every selected row; it is not copied.
 				objItem.Tag = _copiedItem.Tag
 
 				If CType(objItem.Tag, Image) IsNot Nothing Then
-					If objItem.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493759120) Then
-						objItem.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493762370)
+					If objItem.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493759120) Then
+						objItem.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493762370)
 					Else
-						objItem.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493764129)
+						objItem.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493764129)
 					End If
 				End If
 			End If
@@ -427,13 +427,13 @@ Partial Public Class frmMainForm
 			Dim blnWasSet As Boolean = (Not objItem.Tag Is Nothing)
 
 			objItem.Tag = Clipboard.GetImage.Clone
-			objItem.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493762370)
+			objItem.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493762370)
 
 			If blnWasSet Then
-				objItem.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493762370)
+				objItem.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493762370)
 				objItem.SubItems(GetStatusColumn().Index).Text = StringTable.DecryptString(493815182)
 			Else
-				objItem.SubItems(GetColumnJ().Index).Text = StringTable.DecryptString(493764129)
+				objItem.SubItems(GetAutoLookupHasArtworkColumn().Index).Text = StringTable.DecryptString(493764129)
 				objItem.SubItems(GetStatusColumn().Index).Text = StringTable.DecryptString(493815198)
 			End If
 

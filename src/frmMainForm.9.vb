@@ -322,7 +322,7 @@ Partial Class frmMainForm
         End If
         ' Only the first selected item is used, even when several tracks are selected. The column
         ' header's Index is used as the subitem index, so subitems must stay in column order.
-        ShowLyricsForTrack(GetPlayListView().SelectedItems(0).SubItems(GetColumnHeaderTwelve().Index).Text)
+        ShowLyricsForTrack(GetPlayListView().SelectedItems(0).SubItems(GetTaggingFullFileNameColumn().Index).Text)
     End Sub
 
 

@@ -44,11 +44,7 @@ Partial Public Class frmMainForm
         Return _audioPlaylistListView
     End Function
 
-    Friend Function GetColumnHeaderMain() As System.Windows.Forms.ColumnHeader
-        Return _taggingSeriesIdColumn
-    End Function
-
-    Friend Function GetColumnHeaderKey() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingSeriesIdColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingSeriesIdColumn
     End Function
 
@@ -56,87 +52,83 @@ Partial Public Class frmMainForm
         Return _taggingSeriesIdColumn
     End Function
 
-    Friend Function GetColumnHeaderThirteen() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingIsRowHeaderColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingIsRowHeaderColumn
     End Function
 
-    Friend Function GetColumnHeaderTwelve() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingFullFileNameColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingFullFileNameColumn
     End Function
 
-    Friend Function GetColumnHeaderEleven() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingStatusColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingStatusColumn
     End Function
 
-    Friend Function GetColumnHeaderOne() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingFileNameColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingFileNameColumn
     End Function
 
-    Friend Function GetColumnHeaderTwo() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingArtistColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingArtistColumn
     End Function
 
-    Friend Function GetColumnHeader01() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingAlbumArtistColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingAlbumArtistColumn
     End Function
 
-    Friend Function GetColumnHeaderThree() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingAlbumColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingAlbumColumn
     End Function
 
-    Friend Function GetColumnHeaderNine() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingTrackNumberColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingTrackNumberColumn
     End Function
 
-    Friend Function GetColumnHeaderFour() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingTitleColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingTitleColumn
     End Function
 
-    Friend Function GetColumnHeaderFive() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingTimeColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingTimeColumn
     End Function
 
-    Friend Function GetColumnHeaderSix() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingV1GenreColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingV1GenreColumn
     End Function
 
-    Friend Function GetColumnHeaderSeven() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingV2GenreColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingV2GenreColumn
     End Function
 
-    Friend Function GetColumnHeaderEight() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingGroupingColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingGroupingColumn
     End Function
 
-    Friend Function GetColumnHeaderFourteen() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingYearColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingYearColumn
     End Function
 
-    Friend Function GetColumnHeaderFifteen() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingDiscNumberColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingDiscNumberColumn
     End Function
 
-    Friend Function GetColumnHeaderSixteen() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingComposersColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingComposersColumn
     End Function
 
-    Friend Function GetColumnHeaderSeventeen() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingHasArtworkColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingHasArtworkColumn
     End Function
 
-    Friend Function GetColumnHeaderLyrics() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingHasLyricsColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingHasLyricsColumn
     End Function
 
-    Friend Function GetColumnHeaderLast() As System.Windows.Forms.ColumnHeader
-        Return _taggingHasLyricsColumn
-    End Function
-
-    Friend Function GetColumnHeaderNineteen() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingBitRateColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingBitRateColumn
     End Function
 
-    Friend Function GetColumnHeaderComments() As System.Windows.Forms.ColumnHeader
+    Friend Function GetTaggingCommentsColumn() As System.Windows.Forms.ColumnHeader
         Return _taggingCommentsColumn
     End Function
 
@@ -148,72 +140,64 @@ Partial Public Class frmMainForm
         Return _playerFullFileNameColumn
     End Function
 
-    Friend Function GetColumnA() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupFullFileNameColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupFullFileNameColumn
     End Function
 
-    Friend Function GetColumnB() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupStatusColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupStatusColumn
     End Function
 
-    Friend Function GetColumnC() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupFileNameColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupFileNameColumn
     End Function
 
-    Friend Function GetColumnD() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupArtistColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupArtistColumn
     End Function
 
-    Friend Function GetColumnE() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupAlbumColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupAlbumColumn
     End Function
 
-    Friend Function GetColumnF() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupTrackNumberColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupTrackNumberColumn
     End Function
 
-    Friend Function GetColumnG() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupTrackTitleColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupTrackTitleColumn
     End Function
 
-    Friend Function GetColumnH() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupYearColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupYearColumn
     End Function
 
-    Friend Function GetColumnI() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupGenreColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupGenreColumn
     End Function
 
-    Friend Function GetColumnJ() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupHasArtworkColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupHasArtworkColumn
     End Function
 
-    Friend Function GetColumnK() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupHasLyricsColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupHasLyricsColumn
     End Function
 
-    Friend Function GetColumnL() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupComposersColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupComposersColumn
     End Function
 
-    Friend Function GetColumnM() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupTrackPuidColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupTrackPuidColumn
     End Function
 
-    Friend Function GetColumnN() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupReleasePuidColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupReleasePuidColumn
     End Function
 
-    Friend Function GetColumnO() As System.Windows.Forms.ColumnHeader
+    Friend Function GetAutoLookupLyricsContentColumn() As System.Windows.Forms.ColumnHeader
         Return _autoLookupLyricsContentColumn
-    End Function
-
-    Friend Function GetColumnLookupStatus() As System.Windows.Forms.ColumnHeader
-        Return _autoLookupStatusColumn
-    End Function
-
-    Friend Function GetColumnTagVersion() As System.Windows.Forms.ColumnHeader
-        Return _autoLookupHasLyricsColumn
     End Function
 
     Friend Function GetStatusColumn() As System.Windows.Forms.ColumnHeader

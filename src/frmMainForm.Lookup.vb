@@ -49,21 +49,21 @@ Partial Public Class frmMainForm
     ''' cannot be written; the row then keeps its check.
     ''' </summary>
     Private Function GetTagInfo(ByVal item As ListViewItem) As Boolean
-        Dim filePath As String = item.SubItems(GetColumnA().Index).Text
+        Dim filePath As String = item.SubItems(GetAutoLookupFullFileNameColumn().Index).Text
         If Not File.Exists(filePath) Then Return False
         Try
             Using media As TagLib.File = TagLib.File.Create(filePath)
                 Dim tag As TagLib.Tag = media.GetTag(TagLib.TagTypes.Id3v2, True)
-                tag.Performers = New String() {item.SubItems(GetColumnD().Index).Text}
-                tag.Album = item.SubItems(GetColumnE().Index).Text
+                tag.Performers = New String() {item.SubItems(GetAutoLookupArtistColumn().Index).Text}
+                tag.Album = item.SubItems(GetAutoLookupAlbumColumn().Index).Text
                 Dim number As UInteger
-                If UInteger.TryParse(item.SubItems(GetColumnF().Index).Text, number) Then tag.Track = number
-                tag.Title = item.SubItems(GetColumnG().Index).Text
+                If UInteger.TryParse(item.SubItems(GetAutoLookupTrackNumberColumn().Index).Text, number) Then tag.Track = number
+                tag.Title = item.SubItems(GetAutoLookupTrackTitleColumn().Index).Text
                 Dim year As UInteger
-                If UInteger.TryParse(item.SubItems(GetColumnH().Index).Text, year) Then tag.Year = year
-                If item.SubItems(GetColumnI().Index).Text.Length > 0 Then tag.Genres = New String() {item.SubItems(GetColumnI().Index).Text}
-                If item.SubItems(GetColumnL().Index).Text.Length > 0 Then tag.Composers = New String() {item.SubItems(GetColumnL().Index).Text}
-                If item.SubItems(GetColumnO().Index).Text.Length > 0 Then tag.Lyrics = item.SubItems(GetColumnO().Index).Text
+                If UInteger.TryParse(item.SubItems(GetAutoLookupYearColumn().Index).Text, year) Then tag.Year = year
+                If item.SubItems(GetAutoLookupGenreColumn().Index).Text.Length > 0 Then tag.Genres = New String() {item.SubItems(GetAutoLookupGenreColumn().Index).Text}
+                If item.SubItems(GetAutoLookupComposersColumn().Index).Text.Length > 0 Then tag.Composers = New String() {item.SubItems(GetAutoLookupComposersColumn().Index).Text}
+                If item.SubItems(GetAutoLookupLyricsContentColumn().Index).Text.Length > 0 Then tag.Lyrics = item.SubItems(GetAutoLookupLyricsContentColumn().Index).Text
                 If TypeOf item.Tag Is Image Then
                     Using stream As New MemoryStream()
                         CType(item.Tag, Image).Save(stream, Imaging.ImageFormat.Jpeg)
