@@ -9,23 +9,11 @@ Partial Public NotInheritable Class ListViewHistory
         RecordSelection(Items)
     End Sub
 
-    Public Sub bpp(ByVal Items As ListView.SelectedListViewItemCollection)
-        RecordSelection(Items)
-    End Sub
-
     Public Sub LoadSelection(ByVal Items As ListView.SelectedListViewItemCollection)
         RecordSelection(Items)
     End Sub
 
     Public Sub ClearUndoValues()
-        Reset()
-    End Sub
-
-    Public Function bpn() As Boolean
-        Return GetHasChanges()
-    End Function
-
-    Public Sub bpr()
         Reset()
     End Sub
 

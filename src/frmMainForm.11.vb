@@ -379,8 +379,8 @@ Partial Public Class frmMainForm
         GetFileExplorer().SetTaggingListView(Nothing)
         GetFileExplorer().GetRefreshButton().Text = StringDecryptor.DecryptString(493770564)
 
-        If GetPlayerControl().bpn() Then
-            GetPlayerControl().bpr()
+        If GetPlayerControl().GetHasChanges() Then
+            GetPlayerControl().ClearUndoValues()
         End If
 
         GetHelpMenuItem().Text = StringDecryptor.DecryptString(493784743)

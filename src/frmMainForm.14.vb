@@ -8,14 +8,14 @@ Partial Public Class frmMainForm
 
     ''' <summary>
     ''' Each SetStatusForSelection action follows the same order: exit quietly on an empty
-    ''' selection, call bpp with the selection, paste one fixed value, then return focus to the
+    ''' selection, call RecordUndoValues with the selection, paste one fixed value, then return focus to the
     ''' list.
     ''' </summary>
     Private Sub SetStatusForSelectionFirst()
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         _statusReporter.PasteValues(StringDecryptor.DecryptString(493759477))
 
@@ -27,7 +27,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         ' The guard above rules out a count of zero, so one of the two branches below always runs.
         Dim intCount As Integer = ListViewSelectionItemCount(GetPlayListView())
@@ -46,7 +46,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         _statusReporter.PasteValues(StringDecryptor.DecryptString(493763061))
 
@@ -84,7 +84,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         _statusReporter.PasteValues(StringDecryptor.DecryptString(493759254))
 
@@ -97,13 +97,13 @@ Partial Public Class frmMainForm
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
         ' The paste runs only when the stored text matches the value being pasted, and otherwise
-        ' the message is shown and bpp is never called.
+        ' the message is shown and RecordUndoValues is never called.
         If _statusReporter.GetStoredText() <> StringDecryptor.DecryptString(493759348) Then
             MsgBox(StringDecryptor.DecryptString(493809977))
             Exit Sub
         End If
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         _statusReporter.PasteValues(StringDecryptor.DecryptString(493759348))
 
@@ -115,7 +115,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         _statusReporter.PasteValues(StringDecryptor.DecryptString(493759277))
 
@@ -127,7 +127,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         _statusReporter.PasteSequentially()
 
@@ -139,7 +139,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         _statusReporter.PasteValues(StringDecryptor.DecryptString(493758526))
 
@@ -157,7 +157,7 @@ Partial Public Class frmMainForm
             Exit Sub
         End If
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         _statusReporter.ApplyAnchorToSelection()
 
@@ -169,7 +169,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         _statusReporter.PasteValues(StringDecryptor.DecryptString(493759307))
 
@@ -181,7 +181,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         Dim lst As ListView.SelectedListViewItemCollection = GetPlayListView().SelectedItems
         ' A new TrackListEditor is built from the current selection for each action, so later
@@ -196,7 +196,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         Dim lst As ListView.SelectedListViewItemCollection = GetPlayListView().SelectedItems
         Dim st As New TrackListEditor(lst)
@@ -209,7 +209,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         Dim lst As ListView.SelectedListViewItemCollection = GetPlayListView().SelectedItems
         Dim st As New TrackListEditor(lst)
@@ -222,7 +222,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         Dim lst As ListView.SelectedListViewItemCollection = GetPlayListView().SelectedItems
         Dim st As New TrackListEditor(lst)
@@ -268,8 +268,8 @@ Partial Public Class frmMainForm
             Dim strMaskSeparator As String = frm.MaskSeparator
             Dim iNumberStep As Integer = frm.NumberStep
 
-            ' bpp runs only after the user confirms, just before the files are renamed.
-            GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+            ' RecordUndoValues runs only after the user confirms, just before the files are renamed.
+            GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
             Dim lst As ListView.SelectedListViewItemCollection = GetPlayListView().SelectedItems
             Dim st As New TrackListEditor(lst)
@@ -313,7 +313,7 @@ Partial Public Class frmMainForm
         Dim strFilePath As String = Utilities.GetDirectoryPath(lstItem.SubItems(GetTaggingFullFileNameColumn().Index).Text)
         Dim strName As String = Utilities.GetFileNameFromPath(lstItem.SubItems(GetTaggingFullFileNameColumn().Index).Text)
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         Try
 
@@ -346,7 +346,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         Dim lst As ListView.SelectedListViewItemCollection = GetPlayListView().SelectedItems
         Dim st As New TrackListEditor(lst)
@@ -377,7 +377,7 @@ Partial Public Class frmMainForm
 
             Dim IntSeedValue As Integer = frm.StartingValue
 
-            GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+            GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
             Dim lst As ListView.SelectedListViewItemCollection = GetPlayListView().SelectedItems
             Dim st As New TrackListEditor(lst)
@@ -394,7 +394,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         Dim lst As ListView.SelectedListViewItemCollection = GetPlayListView().SelectedItems
         Dim st As New TrackListEditor(lst)
@@ -407,7 +407,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         Dim lst As ListView.SelectedListViewItemCollection = GetPlayListView().SelectedItems
         Dim st As New TrackListEditor(lst)
@@ -420,7 +420,7 @@ Partial Public Class frmMainForm
 
         If Not IsListViewSelection(GetPlayListView()) Then Exit Sub
 
-        GetPlayerControl().bpp(GetPlayListView().SelectedItems)
+        GetPlayerControl().RecordUndoValues(GetPlayListView().SelectedItems)
 
         Dim lst As ListView.SelectedListViewItemCollection = GetPlayListView().SelectedItems
         Dim st As New TrackListEditor(lst)
