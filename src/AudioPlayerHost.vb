@@ -42,7 +42,7 @@ Friend NotInheritable Class AudioPlayerHost
 #Region "Public"
     Public Event CloseRequested As CloseRequestedHandler
     ''' <summary>
-    ''' Reports the flag set by Dispose6, not whether the window itself has closed.
+    ''' Reports the flag set by Dispose, not whether the window itself has closed.
     ''' </summary>
     Public Function IsDisposed() As Boolean
         Return Closing
@@ -67,7 +67,7 @@ Friend NotInheritable Class AudioPlayerHost
     ''' The window is disposed at most once and only on the Dispose path; the flags are set on every
     ''' call, so repeated Dispose calls are harmless.
     ''' </summary>
-    Protected Sub Dispose6(ByVal disposing As Boolean)
+    Protected Sub Dispose(ByVal disposing As Boolean)
         If Not alreadyDisposed Then
             If disposing Then
                 AudioPlayerUI.Dispose() : AudioPlayerUI = Nothing
@@ -77,7 +77,7 @@ Friend NotInheritable Class AudioPlayerHost
         Closing = True
     End Sub
     Public Sub Dispose() Implements IDisposable.Dispose
-        Dispose6(True) : GC.SuppressFinalize(Me)
+        Dispose(True) : GC.SuppressFinalize(Me)
     End Sub
 #End Region
 

@@ -117,11 +117,11 @@ Public NotInheritable Class FileScanner
     ''' used.
     ''' </summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Me.Dispose5(True)
+        Me.Dispose(True)
         GC.SuppressFinalize(Me)
     End Sub
 
-    Protected Sub Dispose5(ByVal disposing As Boolean)
+    Protected Sub Dispose(ByVal disposing As Boolean)
 
         Me.m_FileSearch.Dispose()
 

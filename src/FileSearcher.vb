@@ -177,14 +177,14 @@ Public NotInheritable Class FileSearcher
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Dispose4(True)
+        Dispose(True)
         GC.SuppressFinalize(Me)
     End Sub
 
     ''' <summary>
     ''' Holds nothing to release; it only sets the flag.
     ''' </summary>
-    Protected Sub Dispose4(ByVal disposing As Boolean)
+    Protected Sub Dispose(ByVal disposing As Boolean)
         If Not disposed Then
         End If
         disposed = True

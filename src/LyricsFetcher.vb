@@ -22,11 +22,11 @@ Public NotInheritable Class LyricsFetcher
     Private Shared ReadOnly _lyricsRegex As New Regex(StringDecryptor.DecryptString(493821242), RegexOptions.Compiled)
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Me.Dispose3(True)
+        Me.Dispose(True)
         GC.SuppressFinalize(Me)
     End Sub
 
-    Protected Sub Dispose3(ByVal disposing As Boolean)
+    Protected Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
             If Not Me._lyricWiki Is Nothing Then
                 Me._lyricWiki.Dispose()

@@ -1295,14 +1295,14 @@ Friend NotInheritable Class MediaTagEditor
     End Function
 
     Public Sub Dispose() Implements System.IDisposable.Dispose
-        Me.Dispose2(True)
+        Me.Dispose(True)
         System.GC.SuppressFinalize(Me)
     End Sub
 
     ''' <summary>
     ''' Only drops the tag file reference. Nothing else held by this instance is released here.
     ''' </summary>
-    Protected Sub Dispose2(ByVal disposing As Boolean)
+    Protected Sub Dispose(ByVal disposing As Boolean)
         Me._tagFile = Nothing
     End Sub
 
