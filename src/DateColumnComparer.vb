@@ -17,8 +17,8 @@ Public NotInheritable Class DateColumnComparer
         Dim itemX As ListViewItem = CType(x, ListViewItem)
         Dim itemY As ListViewItem = CType(y, ListViewItem)
 
-        ' Or evaluates both sides, so the column must exist on both items. Blank rows are equal to
-        ' each other and sort after dated rows in ascending order.
+        ' The column must exist on both items. Blank rows are equal to each other and sort after
+        ' dated rows in ascending order.
         Dim blankX As Boolean = itemX.SubItems(_column).Text = String.Empty
         Dim blankY As Boolean = itemY.SubItems(_column).Text = String.Empty
 

@@ -1169,14 +1169,14 @@ Friend NotInheritable Class MediaTagEditor
             ' here.
             Dim file As TagLib.File = TagLib.File.Create(Me._filePath)
             Dim tag As TagLib.Tag = file.Tag
-            Dim firstId3v1Tag As TagLib.Id3v1.Tag = file.GetTag(TagLib.TagTypes.Id3v1)
-            Dim secondId3v1Tag As TagLib.Id3v2.Tag = file.GetTag(TagLib.TagTypes.Id3v2)
+            Dim id3v1Tag As TagLib.Id3v1.Tag = file.GetTag(TagLib.TagTypes.Id3v1)
+            Dim id3v2Tag As TagLib.Id3v2.Tag = file.GetTag(TagLib.TagTypes.Id3v2)
             tag.Lyrics = String.Empty
-            If firstId3v1Tag IsNot Nothing Then
-                firstId3v1Tag.Lyrics = String.Empty
+            If id3v1Tag IsNot Nothing Then
+                id3v1Tag.Lyrics = String.Empty
             End If
-            If secondId3v1Tag IsNot Nothing Then
-                secondId3v1Tag.Lyrics = String.Empty
+            If id3v2Tag IsNot Nothing Then
+                id3v2Tag.Lyrics = String.Empty
             End If
 
             file.Save()

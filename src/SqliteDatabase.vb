@@ -177,7 +177,6 @@ CREATE TABLE IF NOT EXISTS [s493783027] (
             adp = New SQLiteDataAdapter(sSql, _DbServer)
             adp.MissingSchemaAction = MissingSchemaAction.AddWithKey
             adp.Fill(ds, tableNames)
-            CloseConnection()
             Return True
         Catch ex As Exception
             Return False
@@ -204,7 +203,6 @@ CREATE TABLE IF NOT EXISTS [s493783027] (
                 adp.Update(ds, tableNames)
             End If
             adp.Fill(ds, tableNames)
-            CloseConnection()
             Return True
         Catch ex As Exception
             Return False

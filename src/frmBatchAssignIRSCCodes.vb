@@ -98,7 +98,7 @@ Public Class frmBatchAssignIRSCCodes
 
         'Validate entries
 
-        If txtCountryCode.Text.Length <> 2 OrElse Not System.Text.RegularExpressions.Regex.IsMatch(txtCountryCode.Text, "^[A-Z]{2}\z") Then
+        If Not System.Text.RegularExpressions.Regex.IsMatch(txtCountryCode.Text, "^[A-Z]{2}\z") Then
 
             MsgBox("Malformed country code. Only two uppercase alphabetic characters allowed.")
 
@@ -108,7 +108,7 @@ Public Class frmBatchAssignIRSCCodes
 
         End If
 
-        If txtRegistrantCode.Text.Length <> 3 OrElse Not System.Text.RegularExpressions.Regex.IsMatch(txtRegistrantCode.Text, "^[A-Z0-9]{3}\z") Then
+        If Not System.Text.RegularExpressions.Regex.IsMatch(txtRegistrantCode.Text, "^[A-Z0-9]{3}\z") Then
 
             MsgBox("Malformed registrant code. Only three uppercase alphanumeric characters allowed.")
 

@@ -30,8 +30,6 @@ Public Class frmExportToCSV
 
                 'Load listviewitems from serialized arraylist.
                 Me.ListViewCSVColumns.Items.AddRange(bin.Deserialize(fs).ToArray(GetType(System.Windows.Forms.ListViewItem)))
-
-                fs.Close()
             End Using
 
         Catch ex As Exception
