@@ -107,11 +107,11 @@ Partial Friend NotInheritable Class CdRipperForm
     Private Sub SaveTrackListFile(ByVal folder As String, ByVal lines As Collection, ByVal album As String, ByVal artist As String)
         Dim fileName As String = String.Empty
         ' The name is album, then " - artist" when an artist is given. An empty album gives " -
-        ' artist.m3u", and both empty give ".m3u".
+        ' artist.m3u", and both empty give ".m3u". It is sanitized as the rip's folder names are.
         If Len(album) > 0 Then fileName = album
         If Len(artist) > 0 Then fileName = fileName & " - " & artist
 
-        fileName = fileName & ".m3u"
+        fileName = PathUtil.SanitizeFileName(fileName) & ".m3u"
 
         Dim fileNumber As Integer = FreeFile()
         ' OpenMode.Output replaces any existing file of this name.

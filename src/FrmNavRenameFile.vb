@@ -49,8 +49,8 @@ Public Class frmRenameFile
         'check to see if there is a file rename action that is pending
         Dim li As Integer = AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0)
         If m_blnFileRenameActionPending = True Then
-            ' Yes commits the pending name to the selected row; No closes without committing it.
-            If MsgBox("In order to commit the change please press the [Apply] button." & vbCrLf & vbCrLf & "OK to exit the form and lose your change?", MsgBoxStyle.YesNo, "File Rename") = MsgBoxResult.Yes Then
+            ' No commits the pending name to the selected row; Yes closes without committing it.
+            If MsgBox("In order to commit the change please press the [Apply] button." & vbCrLf & vbCrLf & "OK to exit the form and lose your change?", MsgBoxStyle.YesNo, "File Rename") = MsgBoxResult.No Then
                 RaiseEvent CommitFileRenameToListViewItem(li)
                 m_blnFileRenameActionPending = False
             End If
@@ -146,8 +146,8 @@ Public Class frmRenameFile
         Dim li As Integer = AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0)
         'apply whatever changes to the listview object
         If m_blnFileRenameActionPending = True Then
-            ' Commits to the row being left, before the selection moves.
-            If MsgBox("In order to commit the change please press the [Apply] button." & vbCrLf & vbCrLf & "OK to exit the form and lose your change?", MsgBoxStyle.YesNo, "File Rename") = MsgBoxResult.Yes Then
+            ' No commits to the row being left, before the selection moves.
+            If MsgBox("In order to commit the change please press the [Apply] button." & vbCrLf & vbCrLf & "OK to exit the form and lose your change?", MsgBoxStyle.YesNo, "File Rename") = MsgBoxResult.No Then
                 RaiseEvent CommitFileRenameToListViewItem(li)
                 m_blnFileRenameActionPending = False
             End If
@@ -208,7 +208,7 @@ Public Class frmRenameFile
         Dim li As Integer = AppGlobals.MainForm._fileTaggingListView.SelectedIndices(0)
         'apply whatever changes to the listview object
         If m_blnFileRenameActionPending = True Then
-            If MsgBox("In order to commit the change please press the [Apply] button." & vbCrLf & vbCrLf & "OK to exit the form and lose your change?", MsgBoxStyle.YesNo, "File Rename") = MsgBoxResult.Yes Then
+            If MsgBox("In order to commit the change please press the [Apply] button." & vbCrLf & vbCrLf & "OK to exit the form and lose your change?", MsgBoxStyle.YesNo, "File Rename") = MsgBoxResult.No Then
                 RaiseEvent CommitFileRenameToListViewItem(li)
             End If
         End If

@@ -610,7 +610,7 @@ Partial Public NotInheritable Class ItemLookupClient
 
                     result.Source = ResultSource.fromConsole
 
-                ElseIf remote.ParentCode.Length > 0 AndAlso remote.Key.Length > 0 Then
+                ElseIf Len(remote.ParentCode) > 0 AndAlso remote.Key.Length > 0 Then
 
                     ' This is the fallback when the details call found nothing. A stored-item
                     ' match still succeeds, but it returns before the album search below, so Icon,
@@ -710,7 +710,6 @@ Partial Public NotInheritable Class ItemLookupClient
             ' shell with a hidden window. Its result is read from the file, not from a stream.
             lookupProcess.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
             lookupProcess.Start()
-            lookupProcess.WaitForExit()
 
             Dim startTime As DateTime = Now
             Dim currentTime As DateTime = Now
@@ -839,8 +838,8 @@ Partial Public NotInheritable Class ItemLookupClient
             End With
 
             tagProcess = Process.Start(startInfo)
-            tagProcess.WaitForExit()
             output = tagProcess.StandardOutput.ReadToEnd()
+            tagProcess.WaitForExit()
             tagProcess.Dispose()
 
             If verbose Then

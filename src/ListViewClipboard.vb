@@ -63,9 +63,10 @@ Public NotInheritable Class ListViewClipboard
     End Function
     Public Sub CopyCell(ByVal value As String)
 
-        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count = 0 Then
             MsgBox(MSG_RowNotSelected, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
+            Exit Sub
         End If
         ' Only the first selected row is copied, and a row header copies nothing.
         If AppGlobals.MainForm.IsRowHeader(AppGlobals.MainForm._fileTaggingListView.SelectedItems(0)) Then
@@ -101,9 +102,10 @@ Public NotInheritable Class ListViewClipboard
         End If
     End Sub
     Public Sub CopyColumnValues()
-        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count = 0 Then
             MsgBox(MSG_RowNotSelected, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
+            Exit Sub
         End If
         Dim myTmp As String = String.Empty
         For Each objitem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
@@ -119,9 +121,10 @@ Public NotInheritable Class ListViewClipboard
         Clipboard.SetDataObject(Trim(myTmp))
     End Sub
     Public Sub CopySplitValues()
-        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count = 0 Then
             MsgBox(MSG_RowNotSelected, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
+            Exit Sub
         End If
         Dim myTmp As String = String.Empty
         Dim myTmpRow As String = String.Empty
@@ -160,9 +163,10 @@ Public NotInheritable Class ListViewClipboard
         Clipboard.SetDataObject(myTmp)
     End Sub
     Public Sub CopyItemText()
-        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count = 0 Then
             MsgBox(MSG_RowNotSelected, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
+            Exit Sub
         End If
         Dim myTmp As String = String.Empty
         For Each objitem As ListViewItem In AppGlobals.MainForm._fileTaggingListView.SelectedItems
@@ -194,6 +198,7 @@ Public NotInheritable Class ListViewClipboard
         If AppGlobals.MainForm._fileTaggingListView.FocusedItem Is Nothing Then
             MsgBox(MSG_RowNotSelected, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
+            Exit Sub
         End If
         ' A clone is stored, so edits made to the focused row after capture do not change what
         ' ApplyAnchorToSelection writes.
@@ -218,7 +223,7 @@ Public NotInheritable Class ListViewClipboard
     ''' Returns the number of non-header rows processed, or 0 when the paste is refused.
     ''' </summary>
     Public Function PasteValues(ByVal Value As String) As Integer
-        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count = 0 Then
             MsgBox(MSG_PasteNotSelected, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
             Return 0
@@ -341,9 +346,10 @@ Public NotInheritable Class ListViewClipboard
         Return cntlines
     End Function
     Public Sub PasteSequentially()
-        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count = 0 Then
             MsgBox(MSG_PasteNotSelected, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
+            Exit Sub
         End If
         Dim cntlines As Integer = 0
         Dim myClipboard As String = String.Empty
@@ -357,6 +363,7 @@ Public NotInheritable Class ListViewClipboard
         If myClipboard.Length = 0 Then
             MsgBox(MSG_ColumNoClipboardData, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
+            Exit Sub
         End If
         Dim arrElements() As String = myClipboard.Split("|"c)
         Dim arrPosSeq As Integer = 0
@@ -391,9 +398,10 @@ Public NotInheritable Class ListViewClipboard
         AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
     Public Sub PasteIntoRows()
-        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count = 0 Then
             MsgBox(MSG_PasteNotSelected, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
+            Exit Sub
         End If
         Dim cntlines As Integer = 0
         Dim myClipboard As String = String.Empty
@@ -408,6 +416,7 @@ Public NotInheritable Class ListViewClipboard
         If myClipboard.Length = 0 Then
             MsgBox(MSG_ListNoClipboardData, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
+            Exit Sub
         End If
         Dim arrElements() As String = myClipboard.Split("|"c)
         Dim arrPosSeq As Integer = 0
@@ -437,9 +446,10 @@ Public NotInheritable Class ListViewClipboard
         AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
     Public Sub ApplyAnchorToSelection()
-        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count = 0 Then
             MsgBox(MSG_PasteNotSelected, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
+            Exit Sub
         End If
 
         AppGlobals.MainForm.SetStatus(INF_ClipboardPasteRow, True)
@@ -464,9 +474,10 @@ Public NotInheritable Class ListViewClipboard
         AppGlobals.MainForm.SetStatus(String.Empty, False)
     End Sub
     Public Sub SetImageToSelection()
-        If AppGlobals.MainForm._fileTaggingListView.SelectedItems Is Nothing Then
+        If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count = 0 Then
             MsgBox(MSG_PasteNotSelected, MsgBoxStyle.OkOnly)
             AppGlobals.MainForm._fileTaggingListView.Focus()
+            Exit Sub
         End If
 
         Dim myImage As Image = Nothing

@@ -8,9 +8,9 @@ Public Class dlgExceptionReportError
     End Enum
 
     ''' <summary>
-    ''' Stays None if the window is closed without either button.
+    ''' Stays Aborted if the window is closed without either button.
     ''' </summary>
-    Private _resultCode As ReportChoice = ReportChoice.None
+    Private _resultCode As ReportChoice = ReportChoice.Aborted
     Private _comments As String = String.Empty
     Private _contactEmailAddress As String = String.Empty
 

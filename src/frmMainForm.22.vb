@@ -265,7 +265,7 @@ Partial Public Class frmMainForm
     Private Sub LoadPlaylist(ByVal fileName As String)
         If fileName = String.Empty Then fileName = AppGlobals._paths.GetDataFolder() & StringDecryptor.DecryptString(493814772)
         Try
-            Dim bf As New BinaryFormatter
+            Dim bf As New BinaryFormatter With {.Binder = New PlaylistBinder()}
             Dim fs As New FileStream(fileName, FileMode.Open)
             CallByName(GetFileList().Items, StringDecryptor.DecryptString(493814761), CallType.Method, CallByName(bf.Deserialize(fs), StringDecryptor.DecryptString(493814554), CallType.Get, GetType(ListViewItem)))
             fs.Close()
@@ -284,7 +284,7 @@ Partial Public Class frmMainForm
         If fileName = String.Empty Then fileName = AppGlobals._paths.GetDataFolder() & StringDecryptor.DecryptString(493814772)
 
         If GetFileList().Items.Count = 0 Then
-            Kill(fileName)
+            If File.Exists(fileName) Then Kill(fileName)
             Exit Sub
         End If
 
@@ -293,6 +293,24 @@ Partial Public Class frmMainForm
         f.Serialize(fs, New ArrayList(GetFileList().Items))
         fs.Close()
     End Sub
+
+    ''' <summary>
+    ''' Lets a playlist file name only the types a saved playlist holds: the list, its rows, and
+    ''' their colours and fonts. Any other type stops the load.
+    ''' </summary>
+    Private NotInheritable Class PlaylistBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Dim found As Type = Type.GetType(typeName & ", " & assemblyName, False)
+            If found Is GetType(ArrayList) OrElse found Is GetType(ListViewItem) OrElse found Is GetType(ListViewItem.ListViewSubItem) _
+                OrElse (found IsNot Nothing AndAlso found.DeclaringType Is GetType(ListViewItem.ListViewSubItem)) _
+                OrElse found Is GetType(Color) OrElse found Is GetType(Font) OrElse found Is GetType(FontStyle) OrElse found Is GetType(GraphicsUnit) Then
+                Return found
+            End If
+            Throw New System.Runtime.Serialization.SerializationException(typeName)
+        End Function
+    End Class
 
 #End Region
 

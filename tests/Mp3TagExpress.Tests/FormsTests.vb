@@ -36,4 +36,31 @@ Public Class FormsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The error window's Report... opens the report form; closing that form without either button
+    ''' sends nothing and opens nothing more.
+    ''' </summary>
+    <Fact>
+    Public Sub ErrorReportFormClosedWithoutAButtonSendsNothing()
+        Using handler As New dlgExceptionHandler
+            Dim seen As New List(Of Form)
+            Dim done As Boolean = False
+            Dim closer As New Threading.Thread(
+                Sub()
+                    While Not done
+                        Threading.Thread.Sleep(100)
+                        For Each frm As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not seen.Contains(x)).ToList()
+                            seen.Add(frm)
+                            frm.Invoke(New MethodInvoker(AddressOf frm.Close))
+                        Next
+                    End While
+                End Sub) With {.IsBackground = True}
+            closer.Start()
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(handler.btnReportToSupport, New Object() {EventArgs.Empty})
+            done = True
+            closer.Join()
+            Assert.Equal({GetType(dlgExceptionReportError)}, seen.Select(Function(x) x.GetType()).ToArray())
+        End Using
+    End Sub
+
 End Class

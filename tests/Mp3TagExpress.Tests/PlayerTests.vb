@@ -162,6 +162,20 @@ Public Class PlayerTests
     End Sub
 
     ''' <summary>
+    ''' The playlist tab's Save with an empty list and no saved playlist yet raises nothing and leaves
+    ''' no playlist file.
+    ''' </summary>
+    <Fact>
+    Public Sub SaveOfAnEmptyPlaylistWithNoSavedFileRaisesNothing()
+        AppGlobals._paths = New AppPaths()
+        AppGlobals.MainForm = New frmMainForm()
+        Dim saved As String = AppGlobals._paths.GetDataFolder() & StringDecryptor.DecryptString(493814772)
+        File.Delete(saved)
+        AppGlobals.MainForm._playlistSaveMenuItem.PerformClick()
+        Assert.False(File.Exists(saved))
+    End Sub
+
+    ''' <summary>
     ''' The equalizer switched on before any track is open (as the settings do at start): each track Play
     ''' opens carries the ten EQ effects with the bands' gains scaled by the preamp.
     ''' </summary>

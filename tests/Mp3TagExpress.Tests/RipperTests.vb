@@ -160,4 +160,18 @@ Public Class RipperTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The rip's track list is saved as "album - artist.m3u"; an album with a slash in its name gets
+    ''' the same sanitized name as the rip's folders.
+    ''' </summary>
+    <Fact>
+    Public Sub TrackListOfAnAlbumWithASlashInItsNameIsSaved()
+        Using form As New CdRipperForm
+            Dim lines As New Collection()
+            lines.Add("01 One.mp3")
+            GetType(CdRipperForm).GetMethod("SaveTrackListFile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, New Object() {_root, lines, "Live 1/2", "Band"})
+            Assert.Equal("01 One.mp3", File.ReadAllText(Path.Combine(_root, "Live 1-2 - Band.m3u")).Trim())
+        End Using
+    End Sub
+
 End Class

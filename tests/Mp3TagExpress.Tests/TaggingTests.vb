@@ -156,6 +156,35 @@ Public Class TaggingTests
     End Sub
 
     ''' <summary>
+    ''' Closing the rename window with an edited name asks whether to lose the change; Yes renames
+    ''' nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub RenameWindowClosedAnsweringYesToLoseTheChangeRenamesNothing()
+        Dim dir As String = NewFolder()
+        MakeMp3(Path.Combine(dir, "x.mp3"), "--ta X")
+        Dim rows As List(Of ListViewItem) = LoadFolder(dir)
+        Dim f As frmMainForm = AppGlobals.MainForm
+        rows(0).Selected = True
+        rows(0).Focused = True
+        Dim asked As Integer = 0
+        WithDialogs(Sub() f._taggingRenameSelectedFileMenuItem.PerformClick(),
+                    Sub(dlg)
+                        Dim frm As frmRenameFile = TryCast(dlg, frmRenameFile)
+                        If frm Is Nothing Then
+                            asked += 1
+                            dlg.AcceptButton.PerformClick()
+                        ElseIf frm.txtFileName.Text <> "new.mp3" Then
+                            frm.txtFileName.Text = "new.mp3"
+                            frm.BeginInvoke(New MethodInvoker(AddressOf frm.Close))
+                        End If
+                    End Sub)
+        Assert.Equal(1, asked)
+        Assert.Equal({"x.mp3"}, Directory.GetFiles(dir).Select(Function(p) Path.GetFileName(p)).ToArray())
+        Assert.Equal("x.mp3", rows(0).SubItems(f._taggingFileNameColumn.Index).Text)
+    End Sub
+
+    ''' <summary>
     ''' Open in explorer hands the selected track's folder to Explorer, whose stand-in (stubs/ on
     ''' the PATH) adds each call as a line to ~/opened.log.
     ''' </summary>
@@ -192,22 +221,32 @@ Public Class TaggingTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' With nothing on the clipboard, Paste Artist, Title (parts in turn) and Album artist (into rows,
+    ''' as the list holds two) each show their message and leave the rows as they were.
+    ''' </summary>
     <Fact>
     Public Sub PasteWithAnEmptyClipboardChangesNothing()
         Dim dir As String = NewFolder()
-        MakeMp3(Path.Combine(dir, "a.mp3"), "--ta ""Keep Me""")
-        Dim rows As List(Of ListViewItem) = LoadFolder(dir)
+        MakeMp3(Path.Combine(dir, "a.mp3"), "--ta ""Keep Me"" --tt ""Keep Title""")
+        MakeMp3(Path.Combine(dir, "b.mp3"), "--ta Other")
+        Dim rows As List(Of ListViewItem) = LoadFolder(dir).OrderBy(Function(r) r.SubItems(AppGlobals.MainForm._taggingFileNameColumn.Index).Text).ToList()
         Dim f As frmMainForm = AppGlobals.MainForm
+        Dim status As String = rows(0).SubItems(f._taggingStatusColumn.Index).Text
         rows(0).Selected = True
         Clipboard.Clear()
         Dim shown As Integer = 0
-        WithDialogs(Sub() f._taggingPasteArtistMenuItem.PerformClick(),
-                    Sub(box)
-                        shown += 1
-                        box.Close()
-                    End Sub)
-        Assert.Equal(1, shown)
+        For Each item As ToolStripMenuItem In {f._taggingPasteArtistMenuItem, f._taggingPasteTitleMenuItem, f._taggingPasteAlbumArtistMenuItem}
+            WithDialogs(Sub() item.PerformClick(),
+                        Sub(box)
+                            shown += 1
+                            box.Close()
+                        End Sub)
+        Next
+        Assert.Equal(3, shown)
         Assert.Equal("Keep Me", rows(0).SubItems(f._taggingArtistColumn.Index).Text)
+        Assert.Equal("Keep Title", rows(0).SubItems(f._taggingTitleColumn.Index).Text)
+        Assert.Equal(status, rows(0).SubItems(f._taggingStatusColumn.Index).Text)
     End Sub
 
     <Fact>
