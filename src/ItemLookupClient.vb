@@ -236,6 +236,7 @@ Partial Public NotInheritable Class ItemLookupClient
 
         'holds the collection of music files that are selected in the gui
         items = inputItems
+        workerError = String.Empty
 
         ' items now refers to the caller's list, not a copy. It is enumerated with For Each on the
         ' worker thread, so adding or removing entries during a run makes the enumerator throw,

@@ -117,7 +117,7 @@ Public NotInheritable Class ListViewClipboard
                 myTmp = myTmp & objItem2.SubItems(AppGlobals.MainForm._taggingTitleColumn.Index).Text & vbCrLf
             End If
         Next
-        myTmp = Left(myTmp, Len(myTmp) - 1)
+        If Right(myTmp, 2) = vbCrLf Then myTmp = Left(myTmp, Len(myTmp) - 2)
         Clipboard.SetDataObject(Trim(myTmp))
     End Sub
     Public Sub CopySplitValues()
@@ -159,7 +159,7 @@ Public NotInheritable Class ListViewClipboard
                 End If
             End If
         Next
-        If Right(myTmp, 1) = vbCrLf Then myTmp = Left(myTmp, Len(myTmp) - 1)
+        If Right(myTmp, 2) = vbCrLf Then myTmp = Left(myTmp, Len(myTmp) - 2)
         Clipboard.SetDataObject(myTmp)
     End Sub
     Public Sub CopyItemText()
@@ -190,7 +190,7 @@ Public NotInheritable Class ListViewClipboard
             End If
         Next
         If AppGlobals.MainForm._fileTaggingListView.SelectedItems.Count > 1 Then
-            myTmp = Left(myTmp, Len(myTmp) - 1)
+            If Right(myTmp, 2) = vbCrLf Then myTmp = Left(myTmp, Len(myTmp) - 2)
         End If
         Clipboard.SetDataObject(myTmp)
     End Sub
@@ -216,7 +216,7 @@ Public NotInheritable Class ListViewClipboard
                 myTmp = myTmp & objItem2.SubItems(AppGlobals.MainForm._taggingArtistColumn.Index).Text & vbCrLf
             End If
         Next
-        myTmp = Left(myTmp, Len(myTmp) - 1)
+        If Right(myTmp, 2) = vbCrLf Then myTmp = Left(myTmp, Len(myTmp) - 2)
         Clipboard.SetDataObject(Trim(myTmp))
     End Sub
     ''' <summary>

@@ -250,6 +250,25 @@ Public Class TaggingTests
     End Sub
 
     <Fact>
+    Public Sub CopyOfSeveralRowsPutsOneLinePerRowWithNoLineBreakAfterTheLast()
+        Dim dir As String = NewFolder()
+        MakeMp3(Path.Combine(dir, "a.mp3"), "--ta ArtA --tt TitleA")
+        MakeMp3(Path.Combine(dir, "b.mp3"), "--ta ArtB --tt TitleB")
+        For Each row As ListViewItem In LoadFolder(dir)
+            row.Selected = True
+        Next
+        Dim f As frmMainForm = AppGlobals.MainForm
+        f._taggingCopyTitleMenuItem.PerformClick()
+        Assert.Equal("TitleA" & vbCrLf & "TitleB", Clipboard.GetText())
+        f._taggingCopyArtistMenuItem.PerformClick()
+        Assert.Equal("ArtA" & vbCrLf & "ArtB", Clipboard.GetText())
+        f._taggingCopyFileNameMenuItem.PerformClick()
+        Assert.Equal("a" & vbCrLf & "b", Clipboard.GetText())
+        f._taggingCopyComposersMenuItem.PerformClick()
+        Assert.False(Clipboard.GetText().EndsWith(vbLf))
+    End Sub
+
+    <Fact>
     Public Sub Mp3WithoutId3v2LoadsAndOnlyAnUntaggedFileHasNoTags()
         Dim dir As String = NewFolder()
         Dim v1 As New TagEditor(MakeMp3(Path.Combine(dir, "v1.mp3"), "--id3v1-only --ta ""Only V1"""), ".mp3")
